@@ -1,0 +1,56 @@
+Imports it.zenvozo.base
+
+Public Class FrmGiunti
+
+    Public finestra As New ClsFinestraApollo(Prog.Clima)
+
+    Private Sub FrmGiunti_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+        ' BOpa 1 shows both groups side by side, and 2 moves the panel group into the glass
+        ' group's slot at x=15.
+        Select Case finestra.BOpa
+            Case 0
+                grpVetro.Visible = True
+                grpPannello.Visible = False
+            Case 1
+                grpVetro.Visible = True
+                grpPannello.Visible = True
+                grpPannello.Left = 360
+            Case 2
+                grpVetro.Visible = False
+                grpPannello.Visible = True
+                grpPannello.Left = 15
+        End Select
+        lblLg.Text = finestra.GiuntoTrasp.LunghTot.ToString("0.00")
+        ' Assigning the text raises TxtPsiG_TextChanged, which writes the rounded text back into
+        ' Psi, so 0.0456 becomes 0.046 after each activation.
+        txtPsiG.Text = finestra.GiuntoTrasp.Psi.ToString("0.000")
+        ' CheckedChanged fires only when the value differs, and that handler overwrites txtPsiG
+        ' again.
+        chkMiglio.Checked = finestra.GiuntoTrasp.BMiglio = 1
+        lblLp.Text = finestra.GiuntoPann.LunghTot.ToString("0.00")
+        txtPsiP.Text = finestra.GiuntoPann.Psi.ToString("0.000")
+    End Sub
+
+    Private Sub ChkMiglio_CheckedChanged(sender As Object, e As EventArgs) Handles chkMiglio.CheckedChanged
+        finestra.GiuntoTrasp.BMiglio = Convert.ToByte(chkMiglio.Checked)
+        txtPsiG.Text = finestra.GiuntoTrasp.Psi.ToString("0.000")
+    End Sub
+
+    Public Sub New()
+        InitializeComponent()
+        Call modCom.Inizializza(Me)
+        pnlInfo.BackColor = ZenvozoGraf.colApollo
+    End Sub
+
+    Private Sub TxtPsiP_TextChanged(sender As Object, e As EventArgs) Handles txtPsiP.TextChanged
+        finestra.GiuntoPann.Psi = ZenvozoUtil.Val(txtPsiP.Text)
+    End Sub
+
+    Private Sub TxtPsiG_TextChanged(sender As Object, e As EventArgs) Handles txtPsiG.TextChanged
+        finestra.GiuntoTrasp.Psi = ZenvozoUtil.Val(txtPsiG.Text)
+    End Sub
+
+    Private Sub BtnCalcPsi_Click(sender As Object, e As EventArgs) Handles btnCalcPsi.Click
+        txtPsiG.Text = finestra.GiuntoTrasp.Psi.ToString("0.000")
+    End Sub
+End Class
