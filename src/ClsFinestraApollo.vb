@@ -1,6 +1,6 @@
 Imports it.anit.base
 
-Public Class ClsFinestraApollo
+Partial Public Class ClsFinestraApollo
     Inherits ClsFinestra
 
     Public bRel As Boolean
@@ -27,17 +27,9 @@ Public Class ClsFinestraApollo
         End Set
     End Property
 
-    Public Sub New()
-        MyBase.New()
-        MyBase.Pann = New ClsPareteApollo
-    End Sub
 #End Region
 
 #Region "Copia"
-    Protected Overrides Function CreaCopia() As ClsInvolucro
-        ' The cast throws unless the base copy returns a ClsFinestraApollo.
-        Return CType(MyBase.CreaCopia(), ClsFinestraApollo)
-    End Function
     Public Shadows Function Clone() As ClsFinestraApollo
         Return CType(CreaCopia(), ClsFinestraApollo)
     End Function
@@ -124,29 +116,29 @@ Public Class ClsFinestraApollo
     End Sub
 #End Region
 #Region "Report"
-    Public Overrides Function CreaDoc() As MigraDoc.DocumentObjectModel.Document
-        Dim doc As New MigraDoc.DocumentObjectModel.Document
+    Public Overrides Function CreaDoc() As MigraDocCore.DocumentObjectModel.Document
+        Dim doc As New MigraDocCore.DocumentObjectModel.Document
         doc.UseCmykColor = True
-        Dim sec As MigraDoc.DocumentObjectModel.Section = doc.AddSection
+        Dim sec As MigraDocCore.DocumentObjectModel.Section = doc.AddSection
         ' Definisce gli stili
         Prog.DefinisciStili(sec)
 
         Dim tab = sec.AddTable
         tab.AddColumn("17cm").Shading.Color = AnitRtfRep.lightGray
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddRow.Cells(0).AddParagraph("RELAZIONE - ANALISI SINGOLO SERRAMENTO").Style = "Heading1"
 
         sec.AddParagraph()
 
-        Dim p1 As MigraDoc.DocumentObjectModel.Paragraph = sec.AddParagraph(String.Format("Serramento: {0}", Descr), "Heading3")
+        Dim p1 As MigraDocCore.DocumentObjectModel.Paragraph = sec.AddParagraph(String.Format("Serramento: {0}", Descr), "Heading3")
         ScriviDettaglioFin(sec)
         ' The footer is defined only after all the content sections are in place.
         Prog.DefinisciFooter(sec)
         Return doc
     End Function
 
-    Public Sub ScriviDettaglioFin(sec As MigraDoc.DocumentObjectModel.Section)
+    Public Sub ScriviDettaglioFin(sec As MigraDocCore.DocumentObjectModel.Section)
 
         ScriviGeom(sec)
         ScriviTelaio(sec)
@@ -165,12 +157,12 @@ Public Class ClsFinestraApollo
 
     End Sub
 
-    Private Sub ScriviGeom(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviGeom(sec As MigraDocCore.DocumentObjectModel.Section)
         ' Dati geometrici
         sec.AddParagraph("Dati geometrici", "Heading4")
         Dim tab = sec.AddTable
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
-        tab.Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
         tab.AddColumn("5cm")
         tab.AddColumn("2cm")
         tab.AddColumn("10cm")
@@ -222,7 +214,7 @@ Public Class ClsFinestraApollo
         ' Only rows that received a label get shading and borders, so the empty rows stay
         ' invisible.
         For i = 0 To 7
-            If tab(i, 1).Elements.OfType(Of MigraDoc.DocumentObjectModel.Paragraph).Any Then
+            If tab(i, 1).Elements.OfType(Of MigraDocCore.DocumentObjectModel.Paragraph).Any Then
                 tab(i, 1).Shading.Color = AnitRtfRep.lightGray
                 tab(i, 1).Borders.Width = 1
                 tab(i, 2).Borders.Width = 1
@@ -232,13 +224,13 @@ Public Class ClsFinestraApollo
     End Sub
 
     ' Telaio
-    Private Sub ScriviTelaio(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviTelaio(sec As MigraDocCore.DocumentObjectModel.Section)
         sec.AddParagraph("Telaio", "Heading4")
         Dim tab = sec.AddTable
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
-        tab.AddColumn("10cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
 
         If Not String.IsNullOrEmpty(Telaio.Descr) Then
             With tab.AddRow
@@ -259,15 +251,15 @@ Public Class ClsFinestraApollo
     End Sub
 
     ' Superficie vetrata
-    Private Sub ScriviVetri(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviVetri(sec As MigraDocCore.DocumentObjectModel.Section)
 
         ' Vetri
         sec.AddParagraph("Superficie vetrata", "Heading4")
         Dim tab = sec.AddTable
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
-        tab.AddColumn("10cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
         If Not String.IsNullOrEmpty(Telaio.Descr) Then
             With tab.AddRow
                 .Cells(0).AddParagraph("Nome")
@@ -292,14 +284,14 @@ Public Class ClsFinestraApollo
         End With
     End Sub
 
-    Private Sub ScriviPann(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviPann(sec As MigraDocCore.DocumentObjectModel.Section)
         ' Pannello opaco
         sec.AddParagraph("Pannello opaco", "Heading4")
         Dim tab = sec.AddTable
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
-        tab.AddColumn("10cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
 
         If Not String.IsNullOrEmpty(Telaio.Descr) Then
             With tab.AddRow
@@ -335,14 +327,14 @@ Public Class ClsFinestraApollo
 
     End Sub
 
-    Private Sub ScriviGiunti(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviGiunti(sec As MigraDocCore.DocumentObjectModel.Section)
         ' Giunto
         sec.AddParagraph("Giunzioni", "Heading4")
         Dim tab = sec.AddTable
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
-        tab.AddColumn("10cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
 
         If BOpa < 2 Then
             With tab.AddRow
@@ -372,14 +364,14 @@ Public Class ClsFinestraApollo
         End If
 
     End Sub
-    Private Sub ScriviOscur(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviOscur(sec As MigraDocCore.DocumentObjectModel.Section)
         ' Chiusura oscurante
         sec.AddParagraph("Chiusure oscuranti", "Heading4")
         Dim tab = sec.AddTable
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
-        tab.AddColumn("10cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
         With tab.AddRow
             .Cells(0).AddParagraph("Tipo di chiusura oscurante")
             .Cells(1).AddParagraph(TipoOscurDescr(Oscur.TipoTapp))
@@ -402,7 +394,7 @@ Public Class ClsFinestraApollo
         End With
     End Sub
 
-    Private Sub ScriviScherm(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviScherm(sec As MigraDocCore.DocumentObjectModel.Section)
         ' Schermature mobili
         sec.AddParagraph("Schermature mobili", "Heading4")
 
@@ -414,11 +406,11 @@ Public Class ClsFinestraApollo
         End If
         Dim tab = sec.AddTable
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
-        tab.AddColumn("10cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
 
-        Dim riga As MigraDoc.DocumentObjectModel.Tables.Row = tab.AddRow
+        Dim riga As MigraDocCore.DocumentObjectModel.Tables.Row = tab.AddRow
         riga.Cells(0).AddParagraph("Tipo di calcolo")
         If Scherm.TipoCalc = 2 Then
             ' EN 13363-1
@@ -469,17 +461,17 @@ Public Class ClsFinestraApollo
 
     End Sub
 
-    Private Sub ScriviRis(sec As MigraDoc.DocumentObjectModel.Section)
+    Private Sub ScriviRis(sec As MigraDocCore.DocumentObjectModel.Section)
         ' Risultati
         Dim R As Integer = 2
         sec.AddParagraph("Risultati", "Heading4")
         Dim tab = sec.AddTable
         tab.Borders.Width = 1
-        tab.Rows.VerticalAlignment = MigraDoc.DocumentObjectModel.Tables.VerticalAlignment.Center
+        tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
-        tab.AddColumn("3.5cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
-        tab.AddColumn("3.5cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
-        tab.AddColumn("3cm").Format.Alignment = MigraDoc.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("3.5cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("3.5cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
+        tab.AddColumn("3cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
         tab.AddRow()
         tab.AddRow()
         tab.AddRow()

@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 ''' <summary>
 ''' Each InitGraf routine creates img and g and sets mScalaX/mScalaY. The Disegna routines draw on

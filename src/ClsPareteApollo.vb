@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Public Class ClsPareteApollo
     Inherits ClsPareteTermica
@@ -14,7 +14,7 @@ Public Class ClsPareteApollo
         Return CreaCopia()
     End Function
 
-    Public Overrides Sub Salva(cnn As SQLite.SQLiteConnection, ByRef bSalva As ZenvozoIO.Salva)
+    Public Overrides Sub Salva(cnn As SQLite.SQLiteConnection, ByRef bSalva As AnitIO.Salva)
         If String.IsNullOrEmpty(Descr) Then
             MessageBox.Show("Inserisci la descrizione dell'elemento da salvare", "!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
             Exit Sub
@@ -35,7 +35,7 @@ Public Class ClsPareteApollo
             Dim R As SQLite.SQLiteDataReader = cmd.ExecuteReader
 
             If R.HasRows Then
-                If bSalva = ZenvozoIO.Salva.Sovrascrivi OrElse bSalva = ZenvozoIO.Salva.Chiedi Then
+                If bSalva = AnitIO.Salva.Sovrascrivi OrElse bSalva = AnitIO.Salva.Chiedi Then
                     Dim f As New FrmSalvaProgToArch
                     f.lblSalva.Text = $"Elemento '{Descr}' già presente, sovrascrivere?"
 
@@ -45,12 +45,12 @@ Public Class ClsPareteApollo
                     f = Nothing
                     ' A negative dialog result means the user declined, so nothing is saved.
                     If bSalva < 0 Then Exit Sub
-                ElseIf bSalva = ZenvozoIO.Salva.Ignora Then
+                ElseIf bSalva = AnitIO.Salva.Ignora Then
                     If MessageBox.Show($"Elemento '{Descr}' già presente, sovrascrivere?", "Salva", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                         R.Close()
                         Exit Sub
                     End If
-                    bSalva = ZenvozoIO.Salva.Sovrascrivi
+                    bSalva = AnitIO.Salva.Sovrascrivi
                 End If
                 R.Read()
                 ' The existing ID is reused, so the overwritten entry keeps its key.
@@ -67,7 +67,7 @@ Public Class ClsPareteApollo
                 ' new ID is 8.
                 cmd.CommandText = $"SELECT IFNULL(MAX({sID}), 0) FROM pannelli"
                 ID = CInt(cmd.ExecuteScalar) + 1
-                If bSalva <= 0 Then bSalva = ZenvozoIO.Salva.Sovrascrivi
+                If bSalva <= 0 Then bSalva = AnitIO.Salva.Sovrascrivi
             End If
         Catch ex As Exception
             ' When the table is missing it is created, and ID keeps its starting value 1.

@@ -1,8 +1,8 @@
 Imports System.Data.OleDb
-Imports it.zenvozo.base
-Imports MigraDoc.DocumentObjectModel
-Imports MigraDoc.DocumentObjectModel.Tables
-Imports it.zenvozo.base.ZenvozoRtfRep
+Imports it.anit.base
+Imports MigraDocCore.DocumentObjectModel
+Imports MigraDocCore.DocumentObjectModel.Tables
+Imports it.anit.base.AnitRtfRep
 
 ''' <summary>
 ''' Apollo project: holds the windows and the user transmittance, builds the report and loads and
@@ -21,11 +21,11 @@ Public Class ClsProgApollo
     Public Overrides Sub ColForm(ByRef frm As Form)
         frm.BackColor = System.Drawing.Color.White
         frm.Icon = My.Resources.apollo
-        ZenvozoForm.ColControlli(frm.Controls, ApplCol)
+        AnitForm.ColControlli(frm.Controls, ApplCol)
     End Sub
 
     Sub New()
-        ApplCol = ZenvozoGraf.colApollo
+        ApplCol = AnitGraf.colApollo
         Clima = New ClsClima()
     End Sub
 
@@ -115,7 +115,7 @@ Public Class ClsProgApollo
         ' row on entry, and the legenda data table needs at least 60 rows. Rows 1-3 come from data
         ' rows 0-2, rows 5-36 from data rows 28-59, and rows 38-40 from data rows 22-24.
         Dim tab As Table = sec.LastTable
-        Dim dt As DataTable = dsZenvozo.Tables("legenda")
+        Dim dt As DataTable = dsAnit.Tables("legenda")
         For i = 1 To 3
             tab.AddRow()
             tab(i, 0).AddParagraph(dt.Rows(i - 1)("Grandezza").ToString)
@@ -164,7 +164,7 @@ Public Class ClsProgApollo
 
     Public Overrides Sub ScriviClima(ByRef sec As Section)
         MyBase.ScriviClima(sec)
-        Dim dt As DataTable = dsZenvozo.Tables("legenda")
+        Dim dt As DataTable = dsAnit.Tables("legenda")
         ''Dati del Mesi
         sec.AddParagraph()
         Dim tab As Table = sec.AddTable

@@ -26,7 +26,7 @@ Partial Class FrmApriFin
         Dim DataGridViewCellStyle12 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle13 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
         Dim DataGridViewCellStyle14 As System.Windows.Forms.DataGridViewCellStyle = New System.Windows.Forms.DataGridViewCellStyle()
-        Me.btnApri = New System.Windows.Forms.Button()
+        Me.btnApriMany = New System.Windows.Forms.Button()
         Me.btnElim = New System.Windows.Forms.Button()
         Me.grdFin = New System.Windows.Forms.DataGridView()
         Me.ChkSel = New System.Windows.Forms.CheckBox()
@@ -42,16 +42,16 @@ Partial Class FrmApriFin
         Me.Panel1.SuspendLayout()
         Me.SuspendLayout()
         '
-        'btnApri
+        'btnApriMany
         '
-        Me.btnApri.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
-        Me.btnApri.Enabled = False
-        Me.btnApri.Location = New System.Drawing.Point(483, 16)
-        Me.btnApri.Name = "btnApri"
-        Me.btnApri.Size = New System.Drawing.Size(80, 40)
-        Me.btnApri.TabIndex = 1
-        Me.btnApri.Text = "Apri"
-        Me.btnApri.UseVisualStyleBackColor = True
+        Me.btnApriMany.Anchor = CType((System.Windows.Forms.AnchorStyles.Bottom Or System.Windows.Forms.AnchorStyles.Right), System.Windows.Forms.AnchorStyles)
+        Me.btnApriMany.Enabled = False
+        Me.btnApriMany.Location = New System.Drawing.Point(483, 16)
+        Me.btnApriMany.Name = "btnApriMany"
+        Me.btnApriMany.Size = New System.Drawing.Size(80, 40)
+        Me.btnApriMany.TabIndex = 1
+        Me.btnApriMany.Text = "Apri"
+        Me.btnApriMany.UseVisualStyleBackColor = True
         '
         'btnElim
         '
@@ -109,7 +109,7 @@ Partial Class FrmApriFin
         Me.Panel1.Controls.Add(Me.ChkSel)
         Me.Panel1.Controls.Add(Me.grdFin)
         Me.Panel1.Controls.Add(Me.btnElim)
-        Me.Panel1.Controls.Add(Me.btnApri)
+        Me.Panel1.Controls.Add(Me.btnApriMany)
         Me.Panel1.Dock = System.Windows.Forms.DockStyle.Fill
         Me.Panel1.Location = New System.Drawing.Point(0, 0)
         Me.Panel1.Name = "Panel1"
@@ -197,7 +197,7 @@ Partial Class FrmApriFin
         Me.ResumeLayout(False)
 
     End Sub
-    Friend WithEvents btnApri As System.Windows.Forms.Button
+    Friend WithEvents btnApriMany As System.Windows.Forms.Button
     Friend WithEvents btnElim As System.Windows.Forms.Button
     Friend WithEvents grdFin As System.Windows.Forms.DataGridView
     Friend WithEvents ChkSel As System.Windows.Forms.CheckBox

@@ -5,6 +5,9 @@ Imports it.anit.base.AnitGraf
 Imports it.anit.base.AnitForm
 
 Public Class FrmApriFin
+    ''' <summary>Creates the window an archive row is opened into, and adds it to the project.</summary>
+    Public CallNewFinestra As Func(Of ClsFinestra)
+    Public CallAddFinestra As Action(Of ClsInvolucro)
 
     Private Sub FrmApriFin_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         Carica()
@@ -14,7 +17,7 @@ Public Class FrmApriFin
     ''' Reloads the list and disables both buttons until a row is ticked again.
     ''' </summary>
     Private Sub Carica()
-        btnApri.Enabled = False
+        btnApriMany.Enabled = False
         btnElim.Enabled = False
 
         CaricaFinestre(grdFin, txtFiltro.Text)
@@ -34,12 +37,12 @@ Public Class FrmApriFin
         End If
     End Sub
 
-    Private Sub BtnApri_Click(sender As Object, e As EventArgs) Handles btnApri.Click
+    Private Sub BtnApri_Click(sender As Object, e As EventArgs) Handles btnApriMany.Click
         For Each riga As DataGridViewRow In (From x As DataGridViewRow In grdFin.Rows.OfType(Of DataGridViewRow) Where CBool(x.Cells("colChk").Value))
             Dim key As Integer = CInt(riga.HeaderCell.Value)
-            Dim finestra As New ClsFinestraApollo(Prog.ClimaOra)
+            Dim finestra As ClsFinestra = CallNewFinestra()
             finestra.Apri(connUte, key)
-            FrmFinestre.Aggiungi(DirectCast(finestra.Clone, ClsFinestraApollo))
+            CallAddFinestra(finestra.Clone)
         Next
         Close()
         DialogResult = System.Windows.Forms.DialogResult.OK
@@ -59,7 +62,7 @@ Public Class FrmApriFin
             row.Cells("colChk").Value = ChkSel.Checked
         Next
         ' Stays disabled when the header box is ticked on an empty list.
-        btnApri.Enabled = ChkSel.Checked AndAlso grdFin.Rows.OfType(Of DataGridViewRow)().Any()
+        btnApriMany.Enabled = ChkSel.Checked AndAlso grdFin.Rows.OfType(Of DataGridViewRow)().Any()
         btnElim.Enabled = ChkSel.Checked AndAlso grdFin.Rows.OfType(Of DataGridViewRow)().Any()
     End Sub
 
@@ -75,7 +78,7 @@ Public Class FrmApriFin
         If grdFin.CurrentCell.RowIndex >= 0 AndAlso grdFin.CurrentCell.ColumnIndex >= grdFin.Columns.IndexOf(grdFin.Columns("colChk")) AndAlso grdFin.IsCurrentCellDirty Then
             If grdFin.CurrentCell.ColumnIndex = grdFin.Columns.IndexOf(grdFin.Columns("colChk")) Then
                 grdFin.CommitEdit(DataGridViewDataErrorContexts.Commit)
-                btnApri.Enabled = grdFin.Rows.Cast(Of DataGridViewRow)().Any(Function(x) Convert.ToBoolean(x.Cells("colChk").Value))
+                btnApriMany.Enabled = grdFin.Rows.Cast(Of DataGridViewRow)().Any(Function(x) Convert.ToBoolean(x.Cells("colChk").Value))
                 btnElim.Enabled = grdFin.Rows.Cast(Of DataGridViewRow)().Any(Function(x) Convert.ToBoolean(x.Cells("colChk").Value))
             End If
         End If

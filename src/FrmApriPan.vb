@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 Imports System.Data.SQLite
 
 Public Class FrmApriPan

@@ -1,7 +1,7 @@
 Imports System.Data.SQLite
-Imports it.zenvozo.base
-Imports it.zenvozo.base.ZenvozoIO
-Imports it.zenvozo.base.ZenvozoEnv
+Imports it.anit.base
+Imports it.anit.base.AnitIO
+Imports it.anit.base.AnitEnv
 
 Public Class FrmApriVet
 

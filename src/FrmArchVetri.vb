@@ -1,14 +1,14 @@
 Option Explicit On
 
 Imports System.Data.SQLite
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Public Class FrmArchVetri
   Private vet As New ClsVetro
   Private provDato As String = ""
   Private Sub BtnElim_Click(sender As Object, e As EventArgs) Handles btnElim.Click
     ' Deletion always targets connUte; the button stays disabled for literature data.
-    Dim cmd As New SQLiteCommand("", ZenvozoIO.connUte)
+    Dim cmd As New SQLiteCommand("", AnitIO.connUte)
     '' Chiedi conferma
     If MessageBox.Show("Eliminare gli elementi selezionati?", "Elimina", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Return
     Dim id As Integer
@@ -71,7 +71,7 @@ Public Class FrmArchVetri
       txtRho.Focus()
       Return
     End If
-    vet.Salva(ZenvozoIO.connUte)
+    vet.Salva(AnitIO.connUte)
     MessageBox.Show("Salvataggio completato")
     ' Unchecking and then checking again forces CheckedChanged to fire even when "Utente" was
     ' already selected, so the grid reloads and shows the saved glass.
@@ -88,10 +88,10 @@ Public Class FrmArchVetri
     ' Literature glass is read over OLE DB from conn; user and company glass is read over SQLite
     ' from connUte.
     If provDato = "biblio" Then
-      Dim cmd As New OleDb.OleDbCommand(strSQL, ZenvozoIO.conn)
+      Dim cmd As New OleDb.OleDbCommand(strSQL, AnitIO.conn)
       drVetri = cmd.ExecuteReader
     Else
-      Dim cmd As New SQLiteCommand(strSQL, ZenvozoIO.connUte)
+      Dim cmd As New SQLiteCommand(strSQL, AnitIO.connUte)
       drVetri = cmd.ExecuteReader()
     End If
     drVetri.Read()
@@ -144,7 +144,7 @@ Public Class FrmArchVetri
   End Sub
 
   Private Sub GrdVetri_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles grdVetri.ColumnWidthChanged
-    ZenvozoForm.DisegnaChkSelInGrd(chkSel, grdVetri, 0)
+    AnitForm.DisegnaChkSelInGrd(chkSel, grdVetri, 0)
   End Sub
 
   Private Sub GrdVetri_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles grdVetri.CurrentCellDirtyStateChanged
@@ -176,27 +176,27 @@ Public Class FrmArchVetri
 
   Private Sub TxtSpess_TextChanged(sender As Object, e As EventArgs) Handles txtSpess.TextChanged
     ' Millimetres entered are stored as metres, e.g. 4 becomes 0.004.
-    vet.Spess = ZenvozoUtil.Val(txtSpess.Text) / 1000
+    vet.Spess = AnitUtil.Val(txtSpess.Text) / 1000
   End Sub
 
   Private Sub TxtLambda_TextChanged(sender As Object, e As EventArgs) Handles txtLambda.TextChanged
-    vet.Lambda = ZenvozoUtil.Val(txtLambda.Text)
+    vet.Lambda = AnitUtil.Val(txtLambda.Text)
   End Sub
 
   Private Sub TxtEpsInt_TextChanged(sender As Object, e As EventArgs) Handles txtEpsInt.TextChanged
-    vet.epsInt = ZenvozoUtil.Val(txtEpsInt.Text)
+    vet.epsInt = AnitUtil.Val(txtEpsInt.Text)
   End Sub
 
   Private Sub TxtEpsEst_TextChanged(sender As Object, e As EventArgs) Handles txtEpsEst.TextChanged
-    vet.epsEst = ZenvozoUtil.Val(txtEpsEst.Text)
+    vet.epsEst = AnitUtil.Val(txtEpsEst.Text)
   End Sub
 
   Private Sub TxtTau_TextChanged(sender As Object, e As EventArgs) Handles txtTau.TextChanged
-    vet.tau = ZenvozoUtil.Val(txtTau.Text)
+    vet.tau = AnitUtil.Val(txtTau.Text)
   End Sub
 
   Private Sub TxtRho_TextChanged(sender As Object, e As EventArgs) Handles txtRho.TextChanged
-    vet.rho = ZenvozoUtil.Val(txtRho.Text)
+    vet.rho = AnitUtil.Val(txtRho.Text)
   End Sub
 
 End Class

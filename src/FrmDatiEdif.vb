@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 Public Class FrmDatiEdif
 
     ' Costruttore
@@ -149,7 +149,7 @@ Public Class FrmDatiEdif
 
     Private Sub GrdUlimUte_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GrdUlimUte.CellEndEdit
         If e.RowIndex < 0 Then Exit Sub
-        Prog.Uute = ZenvozoUtil.Val(GrdUlimUte.Rows(0).Cells(0).Value.ToString)
+        Prog.Uute = AnitUtil.Val(GrdUlimUte.Rows(0).Cells(0).Value.ToString)
     End Sub
 
 End Class

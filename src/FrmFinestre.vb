@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Public Class FrmFinestre
     Public Sub New()
@@ -25,7 +25,7 @@ Public Class FrmFinestre
 
     Public Sub Aggiungi(fin As ClsFinestraApollo)
         '**Routine per l'aggiunta di un serramento
-        fin.Descr = ZenvozoStringhe.GetUniqueName(Prog.Finestre, fin.Descr)
+        fin.Descr = AnitStringhe.GetUniqueName(Prog.Finestre, fin.Descr)
         Prog.Finestre.Add(fin)
 
         Try
@@ -104,8 +104,8 @@ Public Class FrmFinestre
 
     Public Sub Salva(ID As Integer)
         '**Salvataggio involucro in archivio
-        Dim ris As ZenvozoIO.Salva = 0
-        Prog.Finestre(ID).Salva(ZenvozoIO.connUte, ris)
+        Dim ris As AnitIO.Salva = 0
+        Prog.Finestre(ID).Salva(AnitIO.connUte, ris)
         ' ris stays 0 unless the save sets a positive result, so no message appears otherwise.
         If ris > 0 Then MessageBox.Show("Salvataggio completato")
     End Sub

@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Public Class FrmGeom
     Public finestra As New ClsFinestraApollo(Prog.Clima)
@@ -34,7 +34,7 @@ Public Class FrmGeom
                     With t
                         .ReadOnly = True
                         .BorderStyle = BorderStyle.FixedSingle
-                        .BackColor = ZenvozoGraf.colApollo
+                        .BackColor = AnitGraf.colApollo
                     End With
                 Next
                 Select Case finestra.BOpa
@@ -140,35 +140,35 @@ Public Class FrmGeom
             txtHg2.BackColor = Color.White
         End If
         ' A zero frame area means the glass or panel fills the whole opening.
-        lblAf.BackColor = If(finestra.Telaio.Area = 0, Color.Red, ZenvozoGraf.colApollo)
+        lblAf.BackColor = If(finestra.Telaio.Area = 0, Color.Red, AnitGraf.colApollo)
     End Sub
 
     Private Sub TxtLw_KeyUp(sender As Object, e As EventArgs) Handles txtLw.KeyUp
         ' Each key press stores the value at once, and the derived areas follow it.
-        finestra.Lw = ZenvozoUtil.Val(txtLw.Text)
+        finestra.Lw = AnitUtil.Val(txtLw.Text)
         ScriviA()
         Controllo()
     End Sub
 
     Private Sub TxtHw_KeyUp(sender As Object, e As EventArgs) Handles txtHw.KeyUp
-        finestra.Hw = ZenvozoUtil.Val(txtHw.Text)
+        finestra.Hw = AnitUtil.Val(txtHw.Text)
         ScriviA()
         Controllo()
     End Sub
 
     Private Sub TxtLg_KeyUp(sender As Object, e As EventArgs) Handles txtLg.KeyUp
-        finestra.Lg = ZenvozoUtil.Val(txtLg.Text)
+        finestra.Lg = AnitUtil.Val(txtLg.Text)
         ScriviA()
         Controllo()
     End Sub
     Private Sub TxtHg1_KeyUp(sender As Object, e As EventArgs) Handles txtHg1.KeyUp
-        finestra.Hg = ZenvozoUtil.Val(txtHg1.Text)
+        finestra.Hg = AnitUtil.Val(txtHg1.Text)
         ScriviA()
         Controllo()
     End Sub
 
     Private Sub TxtHg2_KeyUp(sender As Object, e As EventArgs) Handles txtHg2.KeyUp
-        finestra.Hg2 = ZenvozoUtil.Val(txtHg2.Text)
+        finestra.Hg2 = AnitUtil.Val(txtHg2.Text)
         ScriviA()
         Controllo()
     End Sub
@@ -176,7 +176,7 @@ Public Class FrmGeom
     Private Sub TxtAw_KeyUp(sender As Object, e As KeyEventArgs) Handles txtAw.KeyUp
         ' Setting the overall area changes the frame, glass and panel areas, but the joint lengths
         ' are not redrawn.
-        finestra.Area = ZenvozoUtil.Val(txtAw.Text)
+        finestra.Area = AnitUtil.Val(txtAw.Text)
         lblAf.Text = finestra.Telaio.Area.ToString("0.00")
         txtAg.Text = finestra.Trasp.Area.ToString("0.00")
         txtAp.Text = finestra.Pann.Area.ToString("0.00")
@@ -185,13 +185,13 @@ Public Class FrmGeom
 
     Private Sub TxtAg_KeyUp(sender As Object, e As KeyEventArgs) Handles txtAg.KeyUp
         ' Only the frame area depends on the glass area here.
-        finestra.Trasp.Area = ZenvozoUtil.Val(txtAg.Text)
+        finestra.Trasp.Area = AnitUtil.Val(txtAg.Text)
         lblAf.Text = finestra.Telaio.Area.ToString("0.00")
         Controllo()
     End Sub
 
     Private Sub TxtAp_KeyUp(sender As Object, e As KeyEventArgs) Handles txtAp.KeyUp
-        finestra.Pann.Area = ZenvozoUtil.Val(txtAp.Text)
+        finestra.Pann.Area = AnitUtil.Val(txtAp.Text)
         lblAf.Text = finestra.Telaio.Area.ToString("0.00")
         Controllo()
     End Sub
@@ -199,10 +199,10 @@ Public Class FrmGeom
     ''' Joint lengths feed no other field on this form, so nothing else is refreshed.
     ''' </summary>
     Private Sub TxtLunghG_KeyUp(sender As Object, e As KeyEventArgs) Handles txtLunghG.KeyUp
-        finestra.GiuntoTrasp.LunghTot = ZenvozoUtil.Val(txtLunghG.Text)
+        finestra.GiuntoTrasp.LunghTot = AnitUtil.Val(txtLunghG.Text)
     End Sub
     Private Sub TxtLunghP_KeyUp(sender As Object, e As KeyEventArgs) Handles txtLunghP.KeyUp
-        finestra.GiuntoPann.LunghTot = ZenvozoUtil.Val(txtLunghP.Text)
+        finestra.GiuntoPann.LunghTot = AnitUtil.Val(txtLunghP.Text)
     End Sub
 
     Private Sub TxtDescr_Validated(sender As Object, e As EventArgs) Handles txtDescr.Validated

@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Public Class FrmGiunti
 
@@ -39,15 +39,15 @@ Public Class FrmGiunti
     Public Sub New()
         InitializeComponent()
         Call modCom.Inizializza(Me)
-        pnlInfo.BackColor = ZenvozoGraf.colApollo
+        pnlInfo.BackColor = AnitGraf.colApollo
     End Sub
 
     Private Sub TxtPsiP_TextChanged(sender As Object, e As EventArgs) Handles txtPsiP.TextChanged
-        finestra.GiuntoPann.Psi = ZenvozoUtil.Val(txtPsiP.Text)
+        finestra.GiuntoPann.Psi = AnitUtil.Val(txtPsiP.Text)
     End Sub
 
     Private Sub TxtPsiG_TextChanged(sender As Object, e As EventArgs) Handles txtPsiG.TextChanged
-        finestra.GiuntoTrasp.Psi = ZenvozoUtil.Val(txtPsiG.Text)
+        finestra.GiuntoTrasp.Psi = AnitUtil.Val(txtPsiG.Text)
     End Sub
 
     Private Sub BtnCalcPsi_Click(sender As Object, e As EventArgs) Handles btnCalcPsi.Click

@@ -306,4 +306,43 @@ Public Class FrmMainApollo
 		sFile = DialogSalvPro.FileName
         Await SalvaProgApollo()
     End Sub
+
+    ''' <summary>
+    ''' Opens the child form of the selected node: the project's lists, or one part of the window
+    ''' under ndFinestre (level 2, or its children), given that window before it shows.
+    ''' </summary>
+    Private Sub TrvProg_AfterSelect(sender As Object, e As TreeViewEventArgs)
+        If e.Node Is Nothing Then Exit Sub
+        Dim frm As Form = Nothing
+        Select Case e.Node.Name
+            Case "ndClimaEst" : frm = FrmClima
+            Case "ndEdificio" : frm = FrmDatiEdif
+            Case "ndFinestre" : frm = FrmFinestre
+            Case "ndRelProg" : frm = FrmRel
+        End Select
+        If frm Is Nothing AndAlso e.Node.Level >= 2 Then
+            Dim fin As ClsFinestraApollo = Prog.Finestre(If(e.Node.Level = 2, e.Node, e.Node.Parent).Index)
+            Select Case If(e.Node.Level = 2, "Dati geometrici", e.Node.Text)
+                Case "Dati geometrici" : FrmGeom.finestra = fin : frm = FrmGeom
+                Case "Telaio" : FrmTelai.finestra = fin : frm = FrmTelai
+                Case "Superficie vetrata" : FrmVetri.finestra = fin : frm = FrmVetri
+                Case "Pannello opaco" : FrmPannello.finestra = fin : frm = FrmPannello
+                Case "Giunzioni" : FrmGiunti.finestra = fin : frm = FrmGiunti
+                Case "Chiusure oscuranti" : FrmOscur.finestra = fin : frm = FrmOscur
+                Case "Schermature mobili" : FrmScherm.finestra = fin : frm = FrmScherm
+                Case "Risultati" : FrmRisFin.finestra = fin : frm = FrmRisFin
+                Case "Relazione"
+                    Using rep As New FrmRtfRep(AnitGraf.colApollo)
+                        rep.Text = "Relazione - " & fin.Descr
+                        rep.doc = fin.CreaDoc
+                        rep.CallChiudi = Sub() TrvProg.SelectedNode = Nothing
+                        rep.ShowDialog()
+                    End Using
+            End Select
+        End If
+        If frm Is Nothing Then Exit Sub
+        frm.Show()
+        frm.BringToFront()
+        frm.Activate()
+    End Sub
 End Class

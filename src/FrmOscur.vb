@@ -1,5 +1,5 @@
-Imports it.zenvozo.base
-Imports it.zenvozo.base.ZenvozoUtil
+Imports it.anit.base
+Imports it.anit.base.AnitUtil
 
 Public Class FrmOscur
 	Public _
@@ -11,7 +11,7 @@ Public Class FrmOscur
 
         ' Aggiungere le eventuali istruzioni di inizializzazione dopo la chiamata a InitializeComponent().
         Inizializza(Me)
-        pnlInfo.BackColor = ZenvozoGraf.colApollo
+        pnlInfo.BackColor = AnitGraf.colApollo
     End Sub
 
 	Private Sub FrmOscur_Activated(sender As Object, e As EventArgs) Handles Me.Activated

@@ -27,7 +27,7 @@ Partial Class FrmRadI
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.Panel2 = New System.Windows.Forms.Panel()
         Me.TabControl1 = New System.Windows.Forms.TabControl()
-        Me.TabPage1 = New System.Windows.Forms.TabPage()
+        Me.tpAnno = New System.Windows.Forms.TabPage()
         Me.ChrCli = New System.Windows.Forms.DataVisualization.Charting.Chart()
         Me.RbtGrafIrrNord = New System.Windows.Forms.RadioButton()
         Me.RbtGrafIrrEO = New System.Windows.Forms.RadioButton()
@@ -73,7 +73,7 @@ Partial Class FrmRadI
         Me.Panel1.SuspendLayout()
         Me.Panel2.SuspendLayout()
         Me.TabControl1.SuspendLayout()
-        Me.TabPage1.SuspendLayout()
+        Me.tpAnno.SuspendLayout()
         CType(Me.ChrCli, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.TabPage2.SuspendLayout()
         Me.GroupBox1.SuspendLayout()
@@ -107,7 +107,7 @@ Partial Class FrmRadI
         '
         'TabControl1
         '
-        Me.TabControl1.Controls.Add(Me.TabPage1)
+        Me.TabControl1.Controls.Add(Me.tpAnno)
         Me.TabControl1.Controls.Add(Me.TabPage2)
         Me.TabControl1.Location = New System.Drawing.Point(7, 5)
         Me.TabControl1.Margin = New System.Windows.Forms.Padding(2)
@@ -116,24 +116,24 @@ Partial Class FrmRadI
         Me.TabControl1.Size = New System.Drawing.Size(791, 720)
         Me.TabControl1.TabIndex = 2
         '
-        'TabPage1
+        'tpAnno
         '
-        Me.TabPage1.Controls.Add(Me.ChrCli)
-        Me.TabPage1.Controls.Add(Me.RbtGrafIrrNord)
-        Me.TabPage1.Controls.Add(Me.RbtGrafIrrEO)
-        Me.TabPage1.Controls.Add(Me.RbtGrafIrrSud)
-        Me.TabPage1.Controls.Add(Me.RbtGrafIrrOrizz)
-        Me.TabPage1.Controls.Add(Me.RbtGrafUrel)
-        Me.TabPage1.Controls.Add(Me.RbtGrafPress)
-        Me.TabPage1.Controls.Add(Me.RbtGrafTemp)
-        Me.TabPage1.Location = New System.Drawing.Point(4, 22)
-        Me.TabPage1.Margin = New System.Windows.Forms.Padding(2)
-        Me.TabPage1.Name = "TabPage1"
-        Me.TabPage1.Padding = New System.Windows.Forms.Padding(2)
-        Me.TabPage1.Size = New System.Drawing.Size(783, 694)
-        Me.TabPage1.TabIndex = 0
-        Me.TabPage1.Text = "Dati mensili"
-        Me.TabPage1.UseVisualStyleBackColor = True
+        Me.tpAnno.Controls.Add(Me.ChrCli)
+        Me.tpAnno.Controls.Add(Me.RbtGrafIrrNord)
+        Me.tpAnno.Controls.Add(Me.RbtGrafIrrEO)
+        Me.tpAnno.Controls.Add(Me.RbtGrafIrrSud)
+        Me.tpAnno.Controls.Add(Me.RbtGrafIrrOrizz)
+        Me.tpAnno.Controls.Add(Me.RbtGrafUrel)
+        Me.tpAnno.Controls.Add(Me.RbtGrafPress)
+        Me.tpAnno.Controls.Add(Me.RbtGrafTemp)
+        Me.tpAnno.Location = New System.Drawing.Point(4, 22)
+        Me.tpAnno.Margin = New System.Windows.Forms.Padding(2)
+        Me.tpAnno.Name = "tpAnno"
+        Me.tpAnno.Padding = New System.Windows.Forms.Padding(2)
+        Me.tpAnno.Size = New System.Drawing.Size(783, 694)
+        Me.tpAnno.TabIndex = 0
+        Me.tpAnno.Text = "Dati mensili"
+        Me.tpAnno.UseVisualStyleBackColor = True
         '
         'ChrCli
         '
@@ -627,8 +627,8 @@ Partial Class FrmRadI
         Me.Panel1.ResumeLayout(False)
         Me.Panel2.ResumeLayout(False)
         Me.TabControl1.ResumeLayout(False)
-        Me.TabPage1.ResumeLayout(False)
-        Me.TabPage1.PerformLayout()
+        Me.tpAnno.ResumeLayout(False)
+        Me.tpAnno.PerformLayout()
         CType(Me.ChrCli, System.ComponentModel.ISupportInitialize).EndInit()
         Me.TabPage2.ResumeLayout(False)
         Me.GroupBox1.ResumeLayout(False)
@@ -650,7 +650,7 @@ Partial Class FrmRadI
     Friend WithEvents Panel1 As Panel
     Friend WithEvents Panel2 As Panel
     Friend WithEvents TabControl1 As TabControl
-    Friend WithEvents TabPage1 As TabPage
+    Friend WithEvents tpAnno As TabPage
     Friend WithEvents ChrCli As DataVisualization.Charting.Chart
     Friend WithEvents RbtGrafIrrNord As RadioButton
     Friend WithEvents RbtGrafIrrEO As RadioButton

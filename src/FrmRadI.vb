@@ -1,5 +1,5 @@
 Imports System.Windows.Forms.DataVisualization.Charting
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Partial Public Class FrmRadI
 
@@ -73,8 +73,8 @@ Partial Public Class FrmRadI
     Private Sub RbtRisc_CheckedChanged(sender As Object, e As EventArgs) Handles rbtRisc.CheckedChanged
         If rbtRisc.Checked Then
             ' The heating period follows the project's Zc.
-            DtpIni.Value = ZenvozoStringhe.periodiRiscaldamento(CType(Prog.ClimaOra, ClsClima).Zc).Ini
-            DtpFin.Value = ZenvozoStringhe.periodiRiscaldamento(CType(Prog.ClimaOra, ClsClima).Zc).Fin
+            DtpIni.Value = AnitStringhe.periodiRiscaldamento(CType(Prog.ClimaOra, ClsClima).Zc).Ini
+            DtpFin.Value = AnitStringhe.periodiRiscaldamento(CType(Prog.ClimaOra, ClsClima).Zc).Fin
         End If
     End Sub
 
@@ -96,17 +96,17 @@ Partial Public Class FrmRadI
         ' drawing then.
         If ChrTemp.ChartAreas.IndexOf("areaTemp") <> -1 Then
             ' Index 0 is skipped; hourly values sit at 1 to Nt.
-            ZenvozoGraf.DisegnaArea(ChrTemp.ChartAreas("areaTemp"),
+            AnitGraf.DisegnaArea(ChrTemp.ChartAreas("areaTemp"),
                 DtpIni.Value, DtpFin.Value, (From numb In Prog.ClimaOra.TeOra Skip 1 Take Nt).Min,
                 (From numb In Prog.ClimaOra.TeOra Skip 1 Take Nt).Max)
-            ZenvozoGraf.DisegnaVett(ChrTemp.Series("serieTemp"), DtpIni.Value, DtpFin.Value,
+            AnitGraf.DisegnaVett(ChrTemp.Series("serieTemp"), DtpIni.Value, DtpFin.Value,
                 Prog.ClimaOra.TeOra, 1)
             ' The averaging argument scales with the period. The full year gives (364 + 1) / 12 ≈
             ' 30.4, and 21 June to 20 September gives (91 + 1) / 12 ≈ 7.7.
-            ZenvozoGraf.DisegnaVett(ChrTemp.Series("serieTempAvg"), DtpIni.Value, DtpFin.Value,
-                (From i As Int32 In Enumerable.Range(0, Prog.ClimaOra.TeOra.Length) Select ZenvozoGraf.ValMediaGiorni(Prog.ClimaOra.TeOra, i, ((DtpFin.Value - DtpIni.Value).Days + 1) / 12)).ToArray,
+            AnitGraf.DisegnaVett(ChrTemp.Series("serieTempAvg"), DtpIni.Value, DtpFin.Value,
+                (From i As Int32 In Enumerable.Range(0, Prog.ClimaOra.TeOra.Length) Select AnitGraf.ValMediaGiorni(Prog.ClimaOra.TeOra, i, ((DtpFin.Value - DtpIni.Value).Days + 1) / 12)).ToArray,
                 1)
-            ZenvozoGraf.DisegnaVett(ChrTemp.Series("serieTempTerra"), DtpIni.Value, DtpFin.Value,
+            AnitGraf.DisegnaVett(ChrTemp.Series("serieTempTerra"), DtpIni.Value, DtpFin.Value,
                 Prog.ClimaOra.TeTerraOra, 1)
         End If
     End Sub
@@ -136,18 +136,18 @@ Partial Public Class FrmRadI
         If ChrRad.ChartAreas.IndexOf("areaRad") <> -1 Then
             ' The upper bound is taken from index 0 for hours 1 to Nt, whatever IDorient is. So
             ' the scale stays fixed when the orientation changes.
-            ZenvozoGraf.DisegnaArea(ChrRad.ChartAreas("areaRad"),
+            AnitGraf.DisegnaArea(ChrRad.ChartAreas("areaRad"),
                 DtpIni.Value, DtpFin.Value, 0, Enumerable.Range(1, Nt).Max(Function(i) Prog.ClimaOra.RadOraOrient(i, 0)))
             If ChkRadDiff.Checked Then
-                ZenvozoGraf.DisegnaVett(ChrRad.Series("serieRadDiff"), DtpIni.Value, DtpFin.Value, Prog.ClimaOra.RadDiffHora, 1)
+                AnitGraf.DisegnaVett(ChrRad.Series("serieRadDiff"), DtpIni.Value, DtpFin.Value, Prog.ClimaOra.RadDiffHora, 1)
             End If
             If ChkRadDir.Checked Then
-                ZenvozoGraf.DisegnaVett(ChrRad.Series("serieRadDir"), DtpIni.Value, DtpFin.Value, Prog.ClimaOra.RadDirHora, 1)
+                AnitGraf.DisegnaVett(ChrRad.Series("serieRadDir"), DtpIni.Value, DtpFin.Value, Prog.ClimaOra.RadDirHora, 1)
             End If
             If ChkRadTot.Checked Then
-                ZenvozoGraf.DisegnaVett(ChrRad.Series("serieRadOraTot"), DtpIni.Value, DtpFin.Value, Prog.ClimaOra.RadOraOrient(IDorient), 1)
-                ZenvozoGraf.DisegnaVett(ChrRad.Series("serieRadOraAvg"), DtpIni.Value, DtpFin.Value,
-                (From i As Int32 In Enumerable.Range(0, Prog.ClimaOra.RadOraOrient(IDorient).Length) Select ZenvozoGraf.ValMediaGiorni(Prog.ClimaOra.RadOraOrient(IDorient), i, ((DtpFin.Value - DtpIni.Value).Days + 1) / 12)).ToArray,
+                AnitGraf.DisegnaVett(ChrRad.Series("serieRadOraTot"), DtpIni.Value, DtpFin.Value, Prog.ClimaOra.RadOraOrient(IDorient), 1)
+                AnitGraf.DisegnaVett(ChrRad.Series("serieRadOraAvg"), DtpIni.Value, DtpFin.Value,
+                (From i As Int32 In Enumerable.Range(0, Prog.ClimaOra.RadOraOrient(IDorient).Length) Select AnitGraf.ValMediaGiorni(Prog.ClimaOra.RadOraOrient(IDorient), i, ((DtpFin.Value - DtpIni.Value).Days + 1) / 12)).ToArray,
                 1)
             End If
         End If
@@ -231,7 +231,7 @@ Partial Public Class FrmRadI
     ''' Runs every time the form is activated, rereading the project's climate data. The monthly
     ''' chart is redrawn only when one of the RbtGraf buttons changes.
     ''' </summary>
-    Private Sub FrmRadI_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Public Overridable Sub FrmClimaOra_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         For i As Integer = 1 To 12
             ' Months 1 to 12 go to slots 0 to 11.
             y_temp(i - 1) = CType(Prog.ClimaOra, ClsClima).Te(i)
@@ -266,7 +266,7 @@ Partial Public Class FrmRadI
             .LabelStyle.IsEndLabelVisible = True
             For i = 1 To 12
                 ' Each label spans i ± 0.5, so the month name centres under the column at x = i.
-                .CustomLabels.Add(i - 0.5, i + 0.5, ZenvozoUtil.Mese(i))
+                .CustomLabels.Add(i - 0.5, i + 0.5, AnitUtil.Mese(i))
             Next
         End With
 

@@ -31,7 +31,7 @@ Public Class FrmRel
     Private Sub BtnRel_Click(sender As Object, e As EventArgs) Handles btnRel.Click
         Cursor.Current = Cursors.WaitCursor
         Me.Close()
-        Using frm As New it.zenvozo.base.FrmRtfRep(it.zenvozo.base.ZenvozoGraf.colApollo)
+        Using frm As New it.anit.base.FrmRtfRep(it.anit.base.AnitGraf.colApollo)
             frm.Text = "Relazione di progetto"
             frm.doc = Prog.CreaDoc
             frm.CallChiudi = Sub() Apollo.FrmMainApollo.TrvProg.SelectedNode = Nothing
@@ -59,11 +59,11 @@ Public Class FrmRel
 
 
     Private Sub GrdFinestre_ColumnWidthChanged(sender As Object, e As DataGridViewColumnEventArgs) Handles grdFinestre.ColumnWidthChanged
-        Call it.zenvozo.base.ZenvozoForm.DisegnaChkSelInGrd(chkSel, grdFinestre, 0)
+        Call it.anit.base.AnitForm.DisegnaChkSelInGrd(chkSel, grdFinestre, 0)
     End Sub
 
     Private Sub FrmRel_Shown(sender As Object, e As EventArgs) Handles Me.Shown
         ' Placed again once the form is shown, when the grid has its final layout.
-        Call it.zenvozo.base.ZenvozoForm.DisegnaChkSelInGrd(chkSel, grdFinestre, 0)
+        Call it.anit.base.AnitForm.DisegnaChkSelInGrd(chkSel, grdFinestre, 0)
     End Sub
 End Class

@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 Public Class FrmRisFin
     Sub New()
@@ -8,12 +8,12 @@ Public Class FrmRisFin
         'Carica lo Stile preimpostato in base ai riferimenti normativi
         For Each Lbl As Label In grpLegenda.Controls.OfType(Of Label)().Union(pnlUlim.Controls.OfType(Of Label)()).Where(Function(x) x.Name.StartsWith("Lbl"))
             'Assegna icone e colori in ref al Tables Stile corrente
-            Lbl.Text = ZenvozoRif.SetComparisonResult(Convert.ToByte(Lbl.Name.Last.ToString())).Item1
-            Lbl.ForeColor = ZenvozoRif.SetComparisonResult(Convert.ToByte(Lbl.Name.Last.ToString())).Item2
-            Lbl.Font = ZenvozoRif.SetComparisonResult(Convert.ToByte(Lbl.Name.Last.ToString())).Item3
+            Lbl.Text = AnitRif.SetComparisonResult(Convert.ToByte(Lbl.Name.Last.ToString())).Item1
+            Lbl.ForeColor = AnitRif.SetComparisonResult(Convert.ToByte(Lbl.Name.Last.ToString())).Item2
+            Lbl.Font = AnitRif.SetComparisonResult(Convert.ToByte(Lbl.Name.Last.ToString())).Item3
         Next
 
-        lblGglShRif.Text = ZenvozoRif.GglShRif.ToString("0.000")
+        lblGglShRif.Text = AnitRif.GglShRif.ToString("0.000")
     End Sub
 
     ''' <summary>
@@ -47,8 +47,8 @@ Public Class FrmRisFin
             ' Intervention types below 3 only show the reference U and mark both checks as not
             ' required (code 2). Types 3 and 4 check against the minimum-requirement limits.
             If Prog.TipoInterv < 3 Then
-                ConfrGlim = ZenvozoRif.SetComparisonResult(2)
-                ConfrUlim = ZenvozoRif.SetComparisonResult(2)
+                ConfrGlim = AnitRif.SetComparisonResult(2)
+                ConfrUlim = AnitRif.SetComparisonResult(2)
                 lblUlim.Text = Prog.Urif(3).ToString("0.00")
                 lblUlimDescr.Text = "Trasmittanza U     di riferimento"
                 ' Moves the subscript "w" so it follows the "U" in whichever description text is
@@ -58,8 +58,8 @@ Public Class FrmRisFin
             Else
                 ' Convert.ToByte turns True into 1 and False into 0, so a passed check picks the
                 ' same style as LblVerif1 and a failed one that of LblNVerif0.
-                ConfrGlim = ZenvozoRif.SetComparisonResult(Convert.ToByte(finestra.GglSh <= ZenvozoRif.GglShRif))
-                ConfrUlim = ZenvozoRif.SetComparisonResult(Convert.ToByte(finestra.U <= Prog.Ulim(3)))
+                ConfrGlim = AnitRif.SetComparisonResult(Convert.ToByte(finestra.GglSh <= AnitRif.GglShRif))
+                ConfrUlim = AnitRif.SetComparisonResult(Convert.ToByte(finestra.U <= Prog.Ulim(3)))
                 lblUlim.Text = Prog.Ulim(3).ToString("0.00")
                 lblUlimDescr.Text = "Trasmittanza U     limite (requisiti minimi)"
                 lbl_w.Left = 174
@@ -77,7 +77,7 @@ Public Class FrmRisFin
     Private Sub CaricaDetr()
         pnlUdetr.Visible = True
         lblUdetr.Text = Prog.Udetr(3).ToString("0.00")
-        Dim ConfrUdetr As Tuple(Of Char, Color, Font) = ZenvozoRif.SetComparisonResult(Convert.ToByte(finestra.U <= Prog.Udetr(3)))
+        Dim ConfrUdetr As Tuple(Of Char, Color, Font) = AnitRif.SetComparisonResult(Convert.ToByte(finestra.U <= Prog.Udetr(3)))
         lblConfrUdetr.Text = ConfrUdetr.Item1
         lblConfrUdetr.ForeColor = ConfrUdetr.Item2
     End Sub

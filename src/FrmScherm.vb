@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 ''' <summary>
 ''' Every edit writes into finestra.Scherm first, then refreshes GglSh and Fshut from the model.
@@ -15,7 +15,7 @@ Public Class FrmScherm
         ' Inizializza una nuova finestra, che servirà ad effettuare i calcoli
         ' Aggiunge eventuali inizializzazioni dopo la chiamata a InitializeComponent().
         Inizializza(Me)
-        pnlInfo.BackColor = ZenvozoGraf.colApollo
+        pnlInfo.BackColor = AnitGraf.colApollo
 
     End Sub
 
@@ -150,7 +150,7 @@ Public Class FrmScherm
         With finestra
             ' KeyUp fires on every key, so the value typed here replaces Fshut while the user is
             ' still typing.
-            .Scherm.Fshut = ZenvozoUtil.Val(txtRid.Text)
+            .Scherm.Fshut = AnitUtil.Val(txtRid.Text)
             lblGglSh.Text = .GglSh.ToString("0.000")
         End With
     End Sub
@@ -168,7 +168,7 @@ Public Class FrmScherm
 
     Private Sub TxtTau_KeyUp(sender As Object, e As EventArgs) Handles txtTau.KeyUp
         With finestra
-            .Scherm.Tau = ZenvozoUtil.Val(txtTau.Text)
+            .Scherm.Tau = AnitUtil.Val(txtTau.Text)
             lblGglSh.Text = .GglSh.ToString("0.000")
             lblFshut.Text = .Scherm.Fshut.ToString("0.000")
         End With
@@ -176,7 +176,7 @@ Public Class FrmScherm
 
     Private Sub TxtRho_KeyUp(sender As Object, e As EventArgs) Handles txtRho.KeyUp
         With finestra
-            .Scherm.Rho = ZenvozoUtil.Val(txtRho.Text)
+            .Scherm.Rho = AnitUtil.Val(txtRho.Text)
             lblGglSh.Text = .GglSh.ToString("0.000")
             lblFshut.Text = .Scherm.Fshut.ToString("0.000")
         End With

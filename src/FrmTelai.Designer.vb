@@ -492,7 +492,7 @@ Partial Class FrmTelai
         '
         Me.Label26.AutoSize = True
         Me.Label26.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label26.Location = New System.Drawing.Point(152, 120)
+        Me.Label26.Location = New System.Drawing.Point(152, 93)
         Me.Label26.Name = "Label26"
         Me.Label26.Size = New System.Drawing.Size(21, 12)
         Me.Label26.TabIndex = 19
@@ -529,7 +529,7 @@ Partial Class FrmTelai
         '
         Me.Label24.AutoSize = True
         Me.Label24.Font = New System.Drawing.Font("Microsoft Sans Serif", 6.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
-        Me.Label24.Location = New System.Drawing.Point(152, 93)
+        Me.Label24.Location = New System.Drawing.Point(152, 120)
         Me.Label24.Name = "Label24"
         Me.Label24.Size = New System.Drawing.Size(10, 12)
         Me.Label24.TabIndex = 17

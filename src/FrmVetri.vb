@@ -1,4 +1,4 @@
-Imports it.zenvozo.base
+Imports it.anit.base
 
 
 Public Class FrmVetri
@@ -82,7 +82,7 @@ Public Class FrmVetri
         ' Only layer rows are checked, not the two surface rows. If any pane or gap still has zero
         ' thickness, the results are blanked instead of computed.
         For i = 1 To grdSerr.RowCount - 2
-            If ZenvozoUtil.Val(grdSerr.Rows(i).Cells(0).Value.ToString) = 0 Then bOK = False
+            If AnitUtil.Val(grdSerr.Rows(i).Cells(0).Value.ToString) = 0 Then bOK = False
         Next
 
         If bOK Then
@@ -119,14 +119,14 @@ Public Class FrmVetri
 
         ' An out-of-range tilt exits before Incl is written, so the model keeps the last valid
         ' value.
-        If ZenvozoUtil.Val(txtIncl.Text) > 90 Or ZenvozoUtil.Val(txtIncl.Text) < 0 Then
+        If AnitUtil.Val(txtIncl.Text) > 90 Or AnitUtil.Val(txtIncl.Text) < 0 Then
             errVetri.SetError(txtIncl, "Inserisci un valore compreso tra 0° e 90° (orizzontale=0°, verticale=90°)")
             Exit Sub
         Else
             errVetri.SetError(txtIncl, "")
         End If
 
-        finestra.Trasp.Incl = ZenvozoUtil.Val(txtIncl.Text)
+        finestra.Trasp.Incl = AnitUtil.Val(txtIncl.Text)
 
         If chkCalcU.Checked Then finestra.Trasp.BcalcU = True
 
@@ -250,7 +250,7 @@ Public Class FrmVetri
 
     Private Sub TxtResInterc_KeyUp(sender As Object, e As KeyEventArgs) Handles txtResInterc.KeyUp
 
-        finestra.Trasp.IntGas(indInterc).R = ZenvozoUtil.Val(txtResInterc.Text)
+        finestra.Trasp.IntGas(indInterc).R = AnitUtil.Val(txtResInterc.Text)
 
         grpGas.Visible = False
 
@@ -294,12 +294,12 @@ Public Class FrmVetri
         If provDati = "biblio" Then
             Dim cmd As New OleDb.OleDbCommand
             cmd.CommandText = sQ
-            cmd.Connection = ZenvozoIO.conn
+            cmd.Connection = AnitIO.conn
             rdr = cmd.ExecuteReader
         Else
             Dim cmd As New SQLite.SQLiteCommand
             cmd.CommandText = sQ
-            cmd.Connection = ZenvozoIO.connUte
+            cmd.Connection = AnitIO.connUte
             rdr = cmd.ExecuteReader
         End If
         rdr.Read()
@@ -311,7 +311,7 @@ Public Class FrmVetri
         ' inserisci lo spessore se non  a database
         If vet.Spess = 0 Then
             Dim sMsg As String = InputBox("Inserisci lo spessore del vetro in mm", "Spessore")
-            vet.Spess = ZenvozoUtil.Val(sMsg) / 1000
+            vet.Spess = AnitUtil.Val(sMsg) / 1000
             If vet.Spess = 0 Then Exit Sub
         End If
 
@@ -366,7 +366,7 @@ Public Class FrmVetri
 
         ' Thickness is typed in mm and stored in metres. With a gas chosen, the resistance is
         ' computed again from the new thickness.
-        finestra.Trasp.IntGas(indInterc).Spess = ZenvozoUtil.Val(txtSpessInterc.Text) / 1000
+        finestra.Trasp.IntGas(indInterc).Spess = AnitUtil.Val(txtSpessInterc.Text) / 1000
 
         If finestra.Trasp.IntGas(indInterc).IDgas > 0 Then
 
@@ -401,7 +401,7 @@ Public Class FrmVetri
             grpGas.Controls.OfType(Of RadioButton)().ToList().ForEach(Sub(x) x.Checked = False)
 
             finestra.Trasp.IntGas(indInterc).IDgas = 0
-            finestra.Trasp.IntGas(indInterc).R = ZenvozoUtil.Val(txtResInterc.Text)
+            finestra.Trasp.IntGas(indInterc).R = AnitUtil.Val(txtResInterc.Text)
 
         Else
             grpGas.Visible = True
@@ -461,11 +461,11 @@ Public Class FrmVetri
 
 
     Private Sub TxtUg_KeyUp(sender As Object, e As KeyEventArgs) Handles txtUg.KeyUp
-        finestra.Trasp.U = ZenvozoUtil.Val(txtUg.Text)
+        finestra.Trasp.U = AnitUtil.Val(txtUg.Text)
     End Sub
 
     Private Sub TxtG_KeyUp(sender As Object, e As KeyEventArgs) Handles txtG.KeyUp
-        finestra.Trasp.Ggln = ZenvozoUtil.Val(txtG.Text)
+        finestra.Trasp.Ggln = AnitUtil.Val(txtG.Text)
     End Sub
 
     Private Sub ChkCalcU_CheckedChanged(sender As Object, e As EventArgs) Handles chkCalcU.CheckedChanged
@@ -479,7 +479,7 @@ Public Class FrmVetri
         Else
             ' Turning automatic calculation off takes the value in the text box as a value entered
             ' by hand.
-            finestra.Trasp.U = ZenvozoUtil.Val(txtUg.Text)
+            finestra.Trasp.U = AnitUtil.Val(txtUg.Text)
             txtUg.ReadOnly = False
         End If
 
@@ -494,7 +494,7 @@ Public Class FrmVetri
         Else
             ' Turning automatic calculation off takes the value in the text box as a value entered
             ' by hand.
-            finestra.Trasp.Ggln = ZenvozoUtil.Val(txtG.Text)
+            finestra.Trasp.Ggln = AnitUtil.Val(txtG.Text)
             txtG.ReadOnly = False
         End If
 
@@ -508,7 +508,7 @@ Public Class FrmVetri
         If txt.ReadOnly Then
 
             txt.BorderStyle = BorderStyle.FixedSingle
-            txt.BackColor = ZenvozoGraf.colApollo
+            txt.BackColor = AnitGraf.colApollo
         Else
 
             txt.BorderStyle = BorderStyle.Fixed3D
@@ -548,8 +548,8 @@ Public Class FrmVetri
             If selection = DialogResult.Cancel Then
                 Exit Sub
             ElseIf selection = DialogResult.Yes Then
-                Dim salva As ZenvozoIO.Salva
-                finestra.Trasp.Salva(ZenvozoIO.connUte, salva)
+                Dim salva As AnitIO.Salva
+                finestra.Trasp.Salva(AnitIO.connUte, salva)
                 If salva > 0 Then MessageBox.Show("Salvataggio completato")
             End If
         End If
@@ -571,8 +571,8 @@ Public Class FrmVetri
             If selection = DialogResult.Cancel Then
                 Exit Sub
             ElseIf selection = DialogResult.Yes Then
-                Dim salva As ZenvozoIO.Salva
-                finestra.Trasp.Salva(ZenvozoIO.connUte, salva)
+                Dim salva As AnitIO.Salva
+                finestra.Trasp.Salva(AnitIO.connUte, salva)
                 If salva > 0 Then MessageBox.Show("Salvataggio completato")
             End If
         End If
@@ -587,8 +587,8 @@ Public Class FrmVetri
 
     Private Sub BtnSalva_Click(sender As Object, e As EventArgs) Handles BtnSalva.Click
 
-        Dim salva As ZenvozoIO.Salva
-        finestra.Trasp.Salva(ZenvozoIO.connUte, salva)
+        Dim salva As AnitIO.Salva
+        finestra.Trasp.Salva(AnitIO.connUte, salva)
         If salva > 0 Then MessageBox.Show("Salvataggio completato")
 
     End Sub

@@ -1,0 +1,186 @@
+Imports System.Reflection
+
+''' <summary>Windows: list, type chooser, tree navigation, geometry, U_w and results.</summary>
+Public Class FinestreTests
+
+    Private Shared Function Nuova(tipo As Byte, bOpa As Byte) As ClsFinestraApollo
+        Return New ClsFinestraApollo(New ClsClima) With {.Tipo = tipo, .BOpa = bOpa}
+    End Function
+
+    ''' <summary>The program's main window as its forms reach it (the My.Forms default instance).</summary>
+    Private Shared Function Principale() As FrmMainApollo
+        AnitIO.ApriConn()
+        Dim forms As Object = GetType(FrmMainApollo).Assembly.GetType("Apollo.My.MyProject").
+            GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
+        Dim frm As FrmMainApollo = CType(forms.GetType().GetProperty("FrmMainApollo").GetValue(forms), FrmMainApollo)
+        frm.Show()
+        Return frm
+    End Function
+
+    ''' <summary>A designer member (control, menu item) of a form.</summary>
+    Private Shared Function Ctl(Of T)(frm As Object, nome As String) As T
+        Return CType(frm.GetType().GetProperty(nome, BindingFlags.NonPublic Or BindingFlags.Public Or BindingFlags.Instance).GetValue(frm), T)
+    End Function
+
+    Private Shared Sub Chiama(obj As Object, metodo As String, ParamArray args() As Object)
+        obj.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(obj, args)
+    End Sub
+
+    ''' <summary>Runs azione, which opens a modal dialog; rispondi answers it as a user would.</summary>
+    Private Shared Sub ConDialogo(azione As Action, rispondi As Action(Of Form))
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                               If d IsNot Nothing Then t.Stop() : rispondi(d)
+                           End Sub
+        t.Start()
+        azione()
+        t.Stop()
+    End Sub
+
+    Private Shared Function Figlio(Of T As Form)(main As FrmMainApollo) As T
+        Return main.MdiChildren.OfType(Of T).Single()
+    End Function
+
+    <Fact>
+    Public Sub FinestraADueAnte_AreeGiuntiEUw()
+        Dim f = Nuova(2, 0)
+        f.Lw = 1.2 : f.Hw = 1.5 : f.Lg = 0.45 : f.Hg = 1.25
+        Assert.Equal(2, f.NrAnte)
+        Assert.Equal("1.80", f.Area.ToString("0.00"))
+        Assert.Equal("1.13", f.Trasp.Area.ToString("0.00"))
+        Assert.Equal("0.68", f.Telaio.Area.ToString("0.00"))
+        Assert.Equal("6.80", f.GiuntoTrasp.LunghTot.ToString("0.00"))
+        f.Trasp.BcalcU = False : f.Trasp.U = 1.1 : f.Telaio.U = 1.4 : f.GiuntoTrasp.Psi = 0.06
+        ' (1.125·1.1 + 0.675·1.4 + 6.8·0.06) / 1.8
+        Assert.Equal("1.439", f.U.ToString("0.000"))
+    End Sub
+
+    <Fact>
+    Public Sub PortaFinestraConPannello_AreeEGiunti()
+        ' Type 6 (2 sashes), BOpa 1: glass Lg × Hg and panel Lg × Hg2 on each sash.
+        Dim f = Nuova(6, 1)
+        f.Lw = 1.4 : f.Hw = 2.3 : f.Lg = 0.5 : f.Hg = 1.5 : f.Hg2 = 0.5
+        Assert.Equal(3.22, f.Area, 6)
+        Assert.Equal(1.5, f.Trasp.Area, 6)
+        Assert.Equal(0.5, f.Pann.Area, 6)
+        Assert.Equal(1.22, f.Telaio.Area, 6)
+        Assert.Equal(8.0, f.GiuntoTrasp.LunghTot, 6)
+        Assert.Equal(4.0, f.GiuntoPann.LunghTot, 6)
+    End Sub
+
+    <Fact>
+    Public Sub ChiusuraOpaca_SoloPannello()
+        Dim f = Nuova(1, 2)
+        f.Lw = 1.0 : f.Hw = 2.0 : f.Lg = 0.8 : f.Hg = 1.8
+        Assert.Equal(1.44, f.Pann.Area, 6)
+        Assert.Equal(0.56, f.Telaio.Area, 6)
+        Assert.Equal(5.2, f.GiuntoPann.LunghTot, 6)
+        Assert.Equal(0, f.Ggln)
+        f.Telaio.U = 2.0 : f.GiuntoPann.Psi = 0.1 : f.Trasp.U = 9 : f.GiuntoTrasp.Psi = 9
+        ' The glass terms do not count: (0.56·2 + 1.44·U_p + 5.2·0.1) / 2
+        Assert.Equal((0.56 * 2 + 1.44 * f.Pann.U + 0.52) / 2, f.U, 6)
+    End Sub
+
+    <Fact>
+    Public Sub Tipo9_AreeDigitate()
+        Dim f = Nuova(9, 0)
+        f.Lw = 3 : f.Hw = 3 : f.Lg = 1 : f.Hg = 1
+        Assert.Equal(0, f.Area)
+        f.Area = 2.5
+        f.Trasp.Area = 1.9
+        Assert.Equal(0.6, f.Telaio.Area, 6)
+        ' A glazing taken from the archive (no area) keeps the typed glass area.
+        f.Trasp = New ClsTrasp
+        Assert.Equal(1.9, f.Trasp.Area, 6)
+    End Sub
+
+    <Fact>
+    Public Sub NrAnteDalTipo()
+        Assert.Equal({1, 2, 3, 4, 1, 2, 3, 4, 1}, Enumerable.Range(1, 9).Select(Function(t) Nuova(CByte(t), 0).NrAnte).ToArray())
+    End Sub
+
+    <Fact>
+    Public Sub CopiaIndipendente()
+        Dim f = Nuova(2, 0)
+        f.Lw = 1.2 : f.Hw = 1.5 : f.Lg = 0.45 : f.Hg = 1.25 : f.Descr = "A"
+        Dim c = f.Clone()
+        c.Lg = 0.5
+        c.Telaio.U = 3
+        Assert.Equal(1.125, f.Trasp.Area, 6)
+        Assert.Equal(1.25, c.Trasp.Area, 6)
+        Assert.Equal(0.55, c.Telaio.Area, 6)
+        Assert.NotEqual(3.0, f.Telaio.U)
+        Assert.Equal("A", c.Descr)
+    End Sub
+
+    <Fact>
+    Public Sub ComeUnUtente_AggiungiGeometriaRisultatiDuplicaSpostaElimina()
+        Dim main = Principale()
+        AnitIO.Prog = New ClsProgApollo
+        Dim l = CType(AnitIO.Prog, ClsProgApollo).Finestre
+        Dim tree = Ctl(Of TreeView)(main, "TrvProg")
+        Dim ndFin = tree.Nodes(0).Nodes("ndFinestre")
+        ndFin.Nodes.Clear()
+        tree.SelectedNode = ndFin
+        Dim lista = Figlio(Of FrmFinestre)(main)
+
+        ' Add a 2-sash window through the type chooser.
+        ConDialogo(Sub() Ctl(Of Button)(lista, "btnAgg").PerformClick(),
+                   Sub(d) GetType(Control).GetMethod("OnClick", BindingFlags.NonPublic Or BindingFlags.Instance).
+                              Invoke(d.Controls.Find("lblFin2a", True)(0), {EventArgs.Empty}))
+        Dim fin = l.Single()
+        Assert.Equal({2, 0}, {CInt(fin.Tipo), CInt(fin.BOpa)})
+        Assert.Equal("Nuovo serramento", ndFin.Nodes(0).Text)
+
+        ' Geometry, typed in FrmGeom.
+        tree.SelectedNode = ndFin.Nodes(0)
+        Dim geom = Figlio(Of FrmGeom)(main)
+        Assert.Same(fin, geom.finestra)
+        For Each c In {("txtLw", "1.20"), ("txtHw", "1.50"), ("txtLg", "0.45"), ("txtHg1", "1.25")}
+            Dim txt = Ctl(Of TextBox)(geom, c.Item1)
+            txt.Text = c.Item2
+            Chiama(geom, "Txt" & c.Item1.Substring(3) & "_KeyUp", txt, New KeyEventArgs(Keys.D0))
+        Next
+        Assert.Equal({"1.80", "1.13", "0.68", "6.80"}, {"txtAw", "txtAg", "lblAf", "txtLunghG"}.Select(Function(n) Ctl(Of Control)(geom, n).Text).ToArray())
+
+        ' Results.
+        fin.Trasp.BcalcU = False : fin.Trasp.U = 1.1 : fin.Telaio.U = 1.4 : fin.GiuntoTrasp.Psi = 0.06
+        tree.SelectedNode = ndFin.Nodes(0).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = "Risultati")
+        Assert.Equal("1.439", Ctl(Of Label)(Figlio(Of FrmRisFin)(main), "lblU").Text)
+
+        ' Duplicate (grid), move the copy up, make an empty description unique, delete one (tree menu).
+        tree.SelectedNode = ndFin
+        Dim grd = Ctl(Of DataGridView)(lista, "grdFinestre")
+        Chiama(lista, "GrdFinestre_CellClick", grd, New DataGridViewCellEventArgs(7, 0))
+        Assert.Equal("Nuovo serramento (1)", l(1).Descr)
+        Assert.NotSame(fin.Trasp, l(1).Trasp)
+        Assert.Equal("1.439", l(1).U.ToString("0.000"))
+        grd.CurrentCell = grd.Rows(1).Cells(0)
+        Ctl(Of Button)(lista, "btnSu").PerformClick()
+        Assert.Same(fin, l(1))
+        Assert.Equal({"Nuovo serramento (1)", "Nuovo serramento"}, ndFin.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
+        Assert.Equal("Nuovo serramento (1)", grd.Rows(0).Cells(0).Value)
+        For i = 1 To 0 Step -1
+            tree.SelectedNode = ndFin.Nodes(i)
+            Ctl(Of TextBox)(geom, "txtDescr").Text = ""
+            Chiama(geom, "TxtDescr_Validated", Nothing, EventArgs.Empty)
+        Next
+        Assert.Equal({"(1)", ""}, l.Select(Function(f) f.Descr).ToArray())
+        Assert.Equal("(1)", ndFin.Nodes(0).Text)
+        tree.SelectedNode = ndFin.Nodes(0)
+        ConDialogo(Sub() Ctl(Of ToolStripMenuItem)(main, "EliminaToolStripMenuItem").PerformClick(),
+                   Sub(d) d.Controls.OfType(Of Button).First(Function(b) b.DialogResult = DialogResult.Yes).PerformClick())
+        Assert.Same(fin, l.Single())
+        Assert.Equal(1, ndFin.Nodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub NomeUnico()
+        Dim l As New List(Of ClsFinestraApollo) From {New ClsFinestraApollo(New ClsClima) With {.Descr = "A"},
+                                                      New ClsFinestraApollo(New ClsClima) With {.Descr = "A (1)"}}
+        Assert.Equal("A (2)", AnitStringhe.GetUniqueName(l, "A"))
+        Assert.Equal("B", AnitStringhe.GetUniqueName(l, "B"))
+    End Sub
+
+End Class

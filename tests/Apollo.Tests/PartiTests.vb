@@ -1,0 +1,223 @@
+Imports System.Reflection
+
+''' <summary>Frame, joints, shutters and shading of a window: the four forms and the rules behind them.</summary>
+Public Class PartiTests
+
+    Public Sub New()
+        If AnitIO.Prog Is Nothing Then AnitIO.Prog = New ClsProgApollo
+    End Sub
+
+    ''' <summary>Runs a private event handler of a form as the control would.</summary>
+    Private Shared Sub Evento(frm As Form, nome As String, sender As Object, e As EventArgs)
+        frm.GetType().GetMethod(nome, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {sender, e})
+    End Sub
+
+    Private Shared Function Fin(Optional lowE As Boolean = False) As ClsFinestraApollo
+        Dim f As New ClsFinestraApollo(AnitIO.Prog.Clima)
+        f.Trasp.BcalcU = False
+        f.Trasp.BcalcG = False
+        f.Trasp.NrVetri = 2
+        If lowE Then f.Trasp.Vetro(2).epsEst = 0.04
+        Return f
+    End Function
+
+    <Fact>
+    Public Sub TelaioPvcPoiMetalloConTaglioTermicoEAreaSbagliata()
+        Using frm As New FrmTelai
+            frm.finestra = Fin()
+            frm.finestra.Telaio.Area = 0.5
+            frm.chkCalcU.Checked = True
+            frm.rbtNorma11300.Checked = True
+            frm.cboTelaio.SelectedIndex = 1
+            frm.cboTipoTelPvc.SelectedIndex = 1
+            Assert.Equal(2.0.ToString("0.000"), frm.txtUf.Text)
+            frm.rbtNorma10077.Checked = True
+            frm.rbtMetCon.Checked = True
+            frm.txtDmet.Text = "16"
+            Evento(frm, "TxtDmet_KeyUp", frm.txtDmet, EventArgs.Empty)
+            Assert.Equal(3.2.ToString("0.000"), frm.txtUf.Text)
+            ' Developed and internal areas first, then a projected external area larger than the frame.
+            For Each txt In {frm.txtAfde, frm.txtAfi, frm.txtAfdi, frm.txtAfe}
+                txt.Text = If(txt Is frm.txtAfe, "0.6", If(txt Is frm.txtAfi, "0.3", "0.7"))
+                Evento(frm, "TxtA_KeyUp", txt, New KeyEventArgs(Keys.None))
+            Next
+            Assert.Contains("area del telaio", frm.errArea.GetError(frm.txtAfe))
+            Assert.Equal("", frm.txtUf.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GiuntiDistanziatoriMigliorati()
+        Using frm As New FrmGiunti
+            frm.finestra = Fin()
+            frm.txtPsiG.Text = frm.finestra.GiuntoTrasp.Psi.ToString("0.000")
+            Assert.Equal(0.06, frm.finestra.GiuntoTrasp.Psi, 3)
+            frm.chkMiglio.Checked = True
+            Assert.Equal(0.05.ToString("0.000"), frm.txtPsiG.Text)
+            frm.txtPsiP.Text = "0.1"
+            Assert.Equal(0.1, frm.finestra.GiuntoPann.Psi)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OscuranteAvvolgibileInAlluminio()
+        Using frm As New FrmOscur
+            frm.finestra = Fin()
+            frm.finestra.U = 1.4
+            frm.cboChius.SelectedIndex = 1
+            frm.cboPerm.SelectedIndex = 2
+            Assert.Equal(0.15.ToString("0.00"), frm.txtDeltaR.Text)
+            Assert.Equal(1.157.ToString("0.000"), frm.lblUshut.Text)
+            Assert.Equal(1.254.ToString("0.000"), frm.lblUcorr.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub VenezianeBiancheEsterne()
+        Using frm As New FrmScherm
+            frm.finestra = Fin()
+            frm.finestra.Trasp.Ggln = 0.6
+            frm.rbtTipoCalc1.Checked = True
+            frm.cboTenda.SelectedIndex = 1
+            frm.rbtTendaEst.Checked = True
+            Assert.Equal(0.1.ToString("0.000"), frm.lblFshut.Text)
+            Assert.Equal(0.054.ToString("0.000"), frm.lblGglSh.Text)
+        End Using
+    End Sub
+
+    <Theory>
+    <InlineData(1, 1, 0, 0, 2.8)>
+    <InlineData(1, 2, 4, 0, 1.4)>
+    <InlineData(1, 4, 3, 0, 2.0)>
+    <InlineData(1, 5, 4, 0, 1.5)>
+    <InlineData(1, 6, 0, 0, 5.9)>
+    <InlineData(1, 7, 2, 0, 2.8)>
+    <InlineData(1, 2, 0, 0, 0)>
+    <InlineData(2, 2, 0, 0, 2.2)>
+    <InlineData(2, 3, 0, 0, 2.0)>
+    <InlineData(2, 4, 0, 0.055, 2.2)>
+    <InlineData(2, 5, 0, 0.068, 1.72)>
+    <InlineData(2, 6, 0, 0, 5.9)>
+    <InlineData(2, 7, 0, 0.016, 3.2)>
+    Public Sub TelaioPerNormaEMateriale(tipoDato As Byte, indMat As Byte, tipoMat As Byte, spess As Double, uf As Double)
+        Dim t As New ClsTelaio With {.BcalcU = True, .TipoDato = tipoDato, .IndMat = indMat, .TipoMat = tipoMat, .Spess = spess}
+        Assert.Equal(uf, t.U, 3)
+        t.BcalcU = False
+        t.U = 1.3
+        Assert.Equal(1.3, t.U)
+    End Sub
+
+    <Fact>
+    Public Sub TaglioTermicoConAreeSviluppate()
+        ' 1 / (0.13·0.1/0.2 + (1/3.2 − 0.17) + 0.04·0.1/0.15)
+        Dim t As New ClsTelaio With {.BcalcU = True, .TipoDato = 2, .IndMat = 7, .Spess = 0.016,
+                                    .Afe = 0.1, .Afde = 0.15, .Afi = 0.1, .Afdi = 0.2}
+        Assert.Equal(4.2705, t.U, 4)
+    End Sub
+
+    <Theory>
+    <InlineData(2, False, 0, 0.06)>
+    <InlineData(2, False, 1, 0.05)>
+    <InlineData(7, True, 0, 0.11)>
+    <InlineData(7, True, 1, 0.08)>
+    <InlineData(6, False, 1, 0.01)>
+    Public Sub PsiPerTelaioVetroEDistanziatore(indMat As Byte, lowE As Boolean, miglio As Byte, psi As Double)
+        Dim f = Fin(lowE)
+        f.Telaio.IndMat = indMat
+        f.GiuntoTrasp.BMiglio = miglio
+        Assert.Equal(psi, f.GiuntoTrasp.Psi, 3)
+        f.Trasp.NrVetri = 1
+        Assert.Equal(0, f.GiuntoTrasp.Psi)
+        f.GiuntoTrasp.Psi = 0.07
+        Assert.Equal(0.07, f.GiuntoTrasp.Psi)
+    End Sub
+
+    <Theory>
+    <InlineData(1, 1, 0.09)>
+    <InlineData(2, 2, 0.16)>
+    <InlineData(3, 3, 0.26)>
+    <InlineData(4, 3, 0.3)>
+    <InlineData(0, 2, 0)>
+    Public Sub DeltaRPerTipoEPermeabilita(tipo As Integer, perm As Integer, dR As Double)
+        Dim o As New ClsOscur With {.TipoTapp = tipo, .Perm = perm}
+        Assert.Equal(dR, o.DeltaR)
+        o.DeltaR = 0.2
+        o.TipoTapp = tipo
+        Assert.Equal(0.2, o.DeltaR)
+    End Sub
+
+    <Fact>
+    Public Sub UshutEUcorr()
+        Dim f = Fin()
+        f.U = 1.4
+        Assert.Equal(1.4, f.Ushut, 6)
+        f.Oscur.DeltaR = 0.15
+        Assert.Equal(1 / (1 / 1.4 + 0.15), f.Ushut, 6)
+        Assert.Equal(0.6 * f.Ushut + 0.4 * 1.4, f.Ucorr, 6)
+    End Sub
+
+    <Theory>
+    <InlineData(0, 0, 0, 1.0)>
+    <InlineData(1, 1, 1, 0.1)>
+    <InlineData(1, 3, 0, 0.42)>
+    <InlineData(2, 0, 1, 0.045948)>
+    <InlineData(2, 0, 0, 0.611389)>
+    <InlineData(2, 0, 2, 0.166878)>
+    Public Sub FshutEGtotPerMetodo(calc As Integer, tipo As Integer, est As Integer, fShut As Double)
+        Dim f = Fin()
+        f.Trasp.Ggln = 0.6
+        f.Trasp.U = 1.1
+        f.Scherm.TipoCalc = calc
+        f.Scherm.Tipo = tipo
+        f.Scherm.Besterna = est
+        Assert.Equal(fShut, f.Scherm.Fshut, 5)
+        Assert.Equal(0.54 * fShut, f.GglSh, 5)
+    End Sub
+
+    <Fact>
+    Public Sub SenzaSchermaturaGtotUgualeGgl()
+        Dim f = Fin()
+        f.Trasp.Ggln = 0.7
+        f.Scherm.TipoCalc = 1
+        f.Scherm.Tipo = 1
+        f.Scherm.TipoCalc = 0
+        Assert.Equal(0.63, f.GglSh, 6)
+    End Sub
+
+    <Fact>
+    Public Sub SalvaEApriSulFileDiProgetto()
+        Dim file As String = Path.GetTempFileName()
+        Dim dir As String = AppDomain.CurrentDomain.BaseDirectory
+        Do Until IO.File.Exists(Path.Combine(dir, "src/Data/schema/parti.sql"))
+            dir = Path.GetDirectoryName(dir)
+        Loop
+        ' The program's OLE DB stand-in (the framework's type of the same name makes it ambiguous here).
+        Dim tipo As Type = GetType(ClsTelaio).Assembly.GetType("System.Data.OleDb.OleDbConnection")
+        Using cnn = CType(Activator.CreateInstance(tipo, AnitIO.StringaConn(TipoConn.MDB, file, "")), IDbConnection)
+            cnn.Open()
+            Using c = cnn.CreateCommand()
+                c.CommandText = IO.File.ReadAllText(Path.Combine(dir, "src/Data/schema/parti.sql"))
+                c.ExecuteNonQuery()
+            End Using
+            Dim f = Fin()
+            f.Telaio = New ClsTelaio With {.Descr = "PVC", .TipoDato = 2, .IndMat = 3, .U = 1.2}
+            f.GiuntoTrasp.Psi = 0.07
+            f.Oscur.TipoTapp = 3
+            f.Scherm.TipoCalc = 2
+            f.Scherm.Rho = 0.55
+            f.Telaio.Salva(cnn, 4) : f.GiuntoTrasp.Salva(cnn, 4, 1, "finGiunti", 0) : f.Oscur.Salva(cnn, 4) : f.Scherm.Salva(cnn, 4)
+            f.Telaio.Salva(cnn, 4)
+            Dim g = Fin()
+            g.Telaio.ApriDb(cnn, 4) : g.GiuntoTrasp.ApriDb(cnn, 4, 1) : g.Oscur.ApriDb(cnn, 4) : g.Scherm.ApriDb(cnn, 4)
+            Assert.Equal("PVC", g.Telaio.Descr)
+            Assert.Equal(3, g.Telaio.IndMat)
+            Assert.Equal(1.2, g.Telaio.U)
+            Assert.Equal(0.07, g.GiuntoTrasp.Psi)
+            Assert.Equal(0.13, g.Oscur.DeltaR)
+            Assert.Equal(2, g.Scherm.TipoCalc)
+            Assert.Equal(0.55, g.Scherm.Rho)
+        End Using
+        IO.File.Delete(file)
+    End Sub
+
+End Class
