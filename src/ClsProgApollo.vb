@@ -81,9 +81,9 @@ Public Class ClsProgApollo
             p.AddText(" [W/m²K]")
             row(1).AddParagraph(Uute.ToString("0.00"))
         Else
-            ' TipoInterv below 2 shows the reference value, and any other value shows the
+            ' TipoInterv 0 to 2 (Tag "Urif") shows the reference value, and any other value shows the
             ' minimum-requirement limit. Urif, Ulim and Udetr are all read at index 3.
-            If TipoInterv < 2 Then
+            If TipoInterv < 3 Then
                 Dim p As Paragraph = row(0).AddParagraph
                 p.AddText("Trasmittanza dell'edificio di riferimento U")
                 p.AddFormattedText("w,rif", "ped")

@@ -86,7 +86,7 @@ Public Class FrmMainApollo
 		old_percorsoDb = percorsoDb
 		' Only the folder is kept. It is saved to percorsoDb.txt, and the previous path stays in
 		' old_percorsoDb.
-		percorsoDb = diag.FileName.Replace("\anitU.db", "")
+		percorsoDb = IO.Path.GetDirectoryName(diag.FileName)
         IO.File.WriteAllText(percorsoUte & "\percorsoDb.txt", percorsoDb)
         MessageBox.Show($"Selezionato il percorso '{percorsoDb}'", "Modifica percorso archivio", MessageBoxButtons.OK, MessageBoxIcon.Warning)
 		' The user archive connection is reopened on the new folder before activation runs again.
@@ -314,6 +314,7 @@ Public Class FrmMainApollo
     Private Sub TrvProg_AfterSelect(sender As Object, e As TreeViewEventArgs)
         If e.Node Is Nothing Then Exit Sub
         Dim frm As Form = Nothing
+        Dim fin As ClsFinestraApollo = Nothing
         Select Case e.Node.Name
             Case "ndClimaEst" : frm = FrmClima
             Case "ndEdificio" : frm = FrmDatiEdif
@@ -321,16 +322,18 @@ Public Class FrmMainApollo
             Case "ndRelProg" : frm = FrmRel
         End Select
         If frm Is Nothing AndAlso e.Node.Level >= 2 Then
-            Dim fin As ClsFinestraApollo = Prog.Finestre(If(e.Node.Level = 2, e.Node, e.Node.Parent).Index)
+            ' None while the tree drops the nodes of a replaced list (new or opened project): nothing to show.
+            fin = Prog.Finestre.ElementAtOrDefault(If(e.Node.Level = 2, e.Node, e.Node.Parent).Index)
+            If fin Is Nothing Then Exit Sub
             Select Case If(e.Node.Level = 2, "Dati geometrici", e.Node.Text)
-                Case "Dati geometrici" : FrmGeom.finestra = fin : frm = FrmGeom
-                Case "Telaio" : FrmTelai.finestra = fin : frm = FrmTelai
-                Case "Superficie vetrata" : FrmVetri.finestra = fin : frm = FrmVetri
-                Case "Pannello opaco" : FrmPannello.finestra = fin : frm = FrmPannello
-                Case "Giunzioni" : FrmGiunti.finestra = fin : frm = FrmGiunti
-                Case "Chiusure oscuranti" : FrmOscur.finestra = fin : frm = FrmOscur
-                Case "Schermature mobili" : FrmScherm.finestra = fin : frm = FrmScherm
-                Case "Risultati" : FrmRisFin.finestra = fin : frm = FrmRisFin
+                Case "Dati geometrici" : frm = FrmGeom
+                Case "Telaio" : frm = FrmTelai
+                Case "Superficie vetrata" : frm = FrmVetri
+                Case "Pannello opaco" : frm = FrmPannello
+                Case "Giunzioni" : frm = FrmGiunti
+                Case "Chiusure oscuranti" : frm = FrmOscur
+                Case "Schermature mobili" : frm = FrmScherm
+                Case "Risultati" : frm = FrmRisFin
                 Case "Relazione"
                     Using rep As New FrmRtfRep(AnitGraf.colApollo)
                         rep.Text = "Relazione - " & fin.Descr
@@ -341,6 +344,11 @@ Public Class FrmMainApollo
             End Select
         End If
         If frm Is Nothing Then Exit Sub
+        ' The active child gets no new Activated event, which loads its data: closed first (with the window it
+        ' still holds), it comes back new.
+        If ActiveMdiChild Is frm Then frm.Close() : TrvProg_AfterSelect(sender, e) : Exit Sub
+        ' Every window form has a field finestra.
+        If fin IsNot Nothing Then CObj(frm).finestra = fin
         frm.Show()
         frm.BringToFront()
         frm.Activate()

@@ -54,7 +54,7 @@ Namespace Global.it.anit.base
                         Dim r As DataGridViewRow = grd.Rows(grd.Rows.Add(m.cat, m.Descr, If(m.Spess > 0, m.Spess.ToString("0.000"), ""),
                             m.Rho.ToString("0"), m.Lambda.ToString("0.000"), m.MassaSup.ToString("0.0"), m.Res.ToString("0.000"),
                             (m.C / 4186.8).ToString("0.00"), If(m.Mu = -1, "var", m.Mu.ToString("0")), ""))
-                        r.HeaderCell.Value = m.ID
+                        r.HeaderCell.Value = m.ID.ToString
                     End If
                     n += 1
                 Loop

@@ -1,6 +1,4 @@
 ' Stand-in for the maker's shared library it.anit.base (not available here): the window, its geometry and U_w.
-Imports System.Data.OleDb
-Imports System.Data.SQLite
 
 Namespace Global.it.anit.base
 

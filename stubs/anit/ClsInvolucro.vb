@@ -1,5 +1,4 @@
 ' Stand-in for the maker's shared library it.anit.base (not available here): base of the building elements saved in the user archive.
-Imports System.Data.SQLite
 Imports System.Reflection
 
 Namespace Global.it.anit.base

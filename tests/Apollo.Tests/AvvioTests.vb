@@ -23,7 +23,7 @@ Public Class AvvioTests
 
     <Fact>
     Public Sub LaFinestraPrincipaleMostraIlProgetto()
-        AnitIO.ApriConn()
+        Ambiente.Apri()
         Using frm As New FrmMainApollo
             Dim nodo As TreeNode = frm.TrvProg.Nodes(0)
             Assert.Equal("Dati di progetto", nodo.Text)

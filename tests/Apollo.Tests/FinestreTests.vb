@@ -9,10 +9,12 @@ Public Class FinestreTests
 
     ''' <summary>The program's main window as its forms reach it (the My.Forms default instance).</summary>
     Private Shared Function Principale() As FrmMainApollo
-        AnitIO.ApriConn()
+        Ambiente.Apri()
         Dim forms As Object = GetType(FrmMainApollo).Assembly.GetType("Apollo.My.MyProject").
             GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim frm As FrmMainApollo = CType(forms.GetType().GetProperty("FrmMainApollo").GetValue(forms), FrmMainApollo)
+        ' Its Load would open the test host's command line as a project file.
+        RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "FrmMainPan_Load"), EventHandler)
         frm.Show()
         Return frm
     End Function
@@ -163,6 +165,9 @@ Public Class FinestreTests
         Assert.Equal("Nuovo serramento (1)", grd.Rows(0).Cells(0).Value)
         For i = 1 To 0 Step -1
             tree.SelectedNode = ndFin.Nodes(i)
+            ' Selected again, the open form comes back with the window of the node.
+            geom = Figlio(Of FrmGeom)(main)
+            Assert.Same(l(i), geom.finestra)
             Ctl(Of TextBox)(geom, "txtDescr").Text = ""
             Chiama(geom, "TxtDescr_Validated", Nothing, EventArgs.Empty)
         Next
@@ -170,7 +175,7 @@ Public Class FinestreTests
         Assert.Equal("(1)", ndFin.Nodes(0).Text)
         tree.SelectedNode = ndFin.Nodes(0)
         ConDialogo(Sub() Ctl(Of ToolStripMenuItem)(main, "EliminaToolStripMenuItem").PerformClick(),
-                   Sub(d) d.Controls.OfType(Of Button).First(Function(b) b.DialogResult = DialogResult.Yes).PerformClick())
+                   Sub(d) d.DialogResult = DialogResult.Yes)
         Assert.Same(fin, l.Single())
         Assert.Equal(1, ndFin.Nodes.Count)
     End Sub

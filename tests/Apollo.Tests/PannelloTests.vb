@@ -137,10 +137,9 @@ Public Class PannelloTests
     Public Sub SpostaSostituisciESpessoreMancanteNelModulo()
         Using frm As New FrmPannello
             frm.finestra.Pann.materiali.AddRange({Strato("INT", 0.015, 0.8), Strato("MUR", 0.25, 0.72), Strato("ISO", 0.08, 0.034)})
-            frm.Show()
             Chiama(frm, "AggiornaDati")
             frm.UpdNr.Value = 3
-            frm.btnSu.PerformClick()
+            Chiama(frm, "BtnSu_Click", frm.btnSu, EventArgs.Empty)
             Assert.Equal({"INT0.015", "ISO0.08", "MUR0.25"}, Mostrati(frm))
             Assert.Equal(frm.finestra.Pann.materiali.Select(Function(m) m.Descr), Mostrati(frm))
             ' Replace layer 1 with the library's EPS (UNI 10351) 50 mm.
@@ -151,7 +150,7 @@ Public Class PannelloTests
             frm.txtSpess.Text = "0,05"
             frm.GrdStrati.ClearSelection()
             frm.UpdNr.Value = 1
-            frm.btnSostituisci.PerformClick()
+            Chiama(frm, "SostituisciMateriali", frm.btnSostituisci, EventArgs.Empty)
             Assert.Equal({"Polistirene espanso sinterizzato 20 kg/m3", "ISO0.08", "MUR0.25"}, Mostrati(frm))
             Assert.Equal(0.05, frm.finestra.Pann.materiali(0).Spess, 9)
             ' No thickness: the message, and nothing inserted.
@@ -165,7 +164,7 @@ Public Class PannelloTests
                                    Next
                                End Sub
             t.Start()
-            frm.btnInserisci.PerformClick()
+            Chiama(frm, "InserisciMateriali", frm.btnInserisci, EventArgs.Empty)
             t.Stop()
             Assert.Equal("Inserire spessore", msg)
             Assert.Equal(3, frm.finestra.Pann.materiali.Count)

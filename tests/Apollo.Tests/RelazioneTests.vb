@@ -7,7 +7,7 @@ Public Class RelazioneTests
 
     ''' <summary>A project of windows (all ticked), made current after the main window (whose constructor replaces Prog).</summary>
     Private Shared Function Progetto(tipo As ClsProg.TipoIntervento, ParamArray nomi() As String) As ClsProgApollo
-        AnitIO.ApriConn()
+        Ambiente.Apri()
         Dim forms As Object = GetType(FrmMainApollo).Assembly.GetType("Apollo.My.MyProject").
             GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         forms.GetType().GetProperty("FrmMainApollo").GetValue(forms)

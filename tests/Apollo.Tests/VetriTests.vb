@@ -95,6 +95,7 @@ Public Class VetriTests
     <Fact>
     Public Sub AggiungeUnVetroUtenteEleggeLaVecchiaColonnaEps()
         AnitIO.ApriConn()
+        If AnitIO.Prog Is Nothing Then AnitIO.Prog = New ClsProgApollo
         Dim nome = "Vetro di prova " & Guid.NewGuid().ToString("N")
         Dim v As New ClsVetro With {.Descr = nome, .Spess = 0.006, .tau = 0.8, .rho = 0.1, .epsInt = 0.1}
         v.Salva(AnitIO.connUte)

@@ -1,0 +1,185 @@
+''' <summary>Climate (UNI 10349 data, GG and zone, hourly series, user locations) and building data (limits).</summary>
+Public Class ClimaTests
+
+    ''' <summary>A climate of the standard (IndNorma 0) for the town ID of the shipped climate database.</summary>
+    Private Shared Function Comune(sigla As String, id As Integer) As ClsClima
+        Return New ClsClima With {.IndNorma = 0, .Sigla = sigla, .ID = id}
+    End Function
+
+    Private Shared Function Progetto(sigla As String, id As Integer) As ClsProgApollo
+        Dim p As New ClsProgApollo
+        p.Clima = Comune(sigla, id)
+        AnitIO.Prog = p
+        Return p
+    End Function
+
+    <Fact>
+    Public Sub UnComuneHaAltitudineCoordinateGGEZona()
+        Dim c As ClsClima = Comune("MI", 6)
+        Assert.Equal("Milano", c.Comune)
+        Assert.Equal("MILANO", c.Prov)
+        Assert.Equal(122, c.Alt)
+        Assert.Equal({45, 27, 51}, {c.LatGr, c.LatMin, c.LatSec})
+        Assert.Equal(2404, c.GG)
+        Assert.Equal("E", c.ZC)
+        Assert.Equal(183, c.Drisc)
+        Assert.Equal(1.7, c.Te(1), 6)
+        Assert.Equal(-5, c.Tprog, 6)
+        Assert.InRange(c.Ims, 250, 290)
+        Assert.InRange(c.RhoA, 1.2, 1.25)
+    End Sub
+
+    <Theory>
+    <InlineData(0, "")>
+    <InlineData(600, "A")>
+    <InlineData(601, "B")>
+    <InlineData(900, "B")>
+    <InlineData(1400, "C")>
+    <InlineData(1401, "D")>
+    <InlineData(2100, "D")>
+    <InlineData(3000, "E")>
+    <InlineData(3001, "F")>
+    Public Sub LaZonaSegueIGradiGiorno(gg As Double, zona As String)
+        Assert.Equal(zona, ClsClima.ZonaDaGG(gg))
+    End Sub
+
+    <Fact>
+    Public Sub LaTemperaturaSiCorreggeConLaQuota()
+        ' Gradient 1/178 K/m in northern Italy, 1/200 K/m elsewhere; the vapour pressure stays that of the province.
+        Dim mi As ClsClima = Comune("MI", 6), rm As ClsClima = Comune("RM", 9)
+        Dim te1 As Double = mi.Te(7), pv As Double = mi.Press(7), tr As Double = rm.Te(7)
+        mi.Alt += 178
+        rm.Alt += 200
+        Assert.Equal(te1 - 1, mi.Te(7), 6)
+        Assert.Equal(tr - 1, rm.Te(7), 6)
+        Assert.Equal(pv, mi.Press(7), 6)
+        Assert.Equal(-6, mi.Tprog, 6)
+        Assert.True(mi.Urel(7) > 0 AndAlso mi.Urel(7) <= 1)
+    End Sub
+
+    <Fact>
+    Public Sub IGradiGiornoDellaNormaSoloConLEdizione2016()
+        Dim c As ClsClima = Comune("TO", 10)
+        c.IndGG = 1
+        Assert.Equal(2617, c.GG)
+        c.IndNorma = 1
+        Assert.NotEqual(2617, c.GG)
+        Assert.InRange(c.GG, 2400, 2900)
+        Assert.Equal("E", c.ZC)
+        c.IndGG = 0
+        Assert.Equal(2617, c.GG)
+    End Sub
+
+    <Fact>
+    Public Sub LaSerieOrariaRiproduceIMesi()
+        Dim p As ClsProgApollo = Progetto("PA", 8)
+        Dim o As ClsClimaOra = p.ClimaOra
+        Assert.Equal(Nt + 1, o.TeOra.Length)
+        Dim h As Integer = 0
+        For m As Integer = 1 To 12
+            Dim ore = Enumerable.Range(h + 1, ClsClima.GiorniMese(m) * 24).ToList
+            Assert.Equal(p.Clima.Te(m), ore.Average(Function(i) o.TeOra(i)), 6)
+            For j As Integer = 0 To 8
+                Dim jj As Integer = j
+                Assert.Equal(p.Clima.Irr(m, j), ore.Sum(Function(i) o.RadOraOrient(i, jj)) / 1000, 6)
+            Next
+            h += ore.Count
+        Next
+        ' Night without sun, south brighter than north in winter, direct plus diffuse make the horizontal.
+        Assert.Equal(0, o.RadOraOrient(1, 0))
+        Assert.True(p.Clima.Irr(1, 1) > 2 * p.Clima.Irr(1, 5))
+        Assert.Equal(o.RadOraOrient(4000, 0), o.RadDirHora(4000) + o.RadDiffHora(4000), 6)
+        ' A new town makes the hourly copy again.
+        p.Clima.IndNorma = 0
+        Assert.NotSame(o, p.ClimaOra)
+    End Sub
+
+    <Theory>
+    <InlineData("AG", 2, 3.2, 3.0, 3.2, 3.0, 2.6)>
+    <InlineData("PA", 8, 3.2, 3.0, 3.2, 3.0, 2.6)>
+    <InlineData("NA", 7, 2.4, 2.2, 2.4, 2.0, 1.75)>
+    <InlineData("RM", 9, 2.0, 1.8, 2.1, 1.8, 1.67)>
+    <InlineData("MI", 6, 1.8, 1.4, 1.9, 1.4, 1.3)>
+    <InlineData("BL", 3, 1.5, 1.1, 1.7, 1.0, 1.0)>
+    Public Sub ILimitiSeguonoZonaEPeriodo(sigla As String, id As Integer, rif15 As Double, rif21 As Double, lim15 As Double, lim21 As Double, detr As Double)
+        Dim p As ClsProgApollo = Progetto(sigla, id)
+        Assert.Equal({rif15, lim15}, {p.Urif(3), p.Ulim(3)})
+        p.AnnoLim = 1
+        Assert.Equal({rif21, lim21, detr}, {p.Urif(3), p.Ulim(3), p.Udetr(3)})
+    End Sub
+
+    <Fact>
+    Public Sub IDatiDellEdificioMostranoILimiti()
+        Ambiente.Apri()
+        Apollo.My.MySettings.Default.BShow = False
+        Dim p As ClsProgApollo = Progetto("MI", 6)
+        Apollo.My.MyProject.Forms.FrmMainApollo.Show()
+        Using frm As New FrmDatiEdif
+            frm.Show()
+            Assert.Equal("E", frm.lblZona.Text)
+            frm.RbtTipoProg3.Checked = True
+            frm.RbtDestPriv.Checked = True
+            Assert.Equal({"Dal 1° ottobre 2015 al 31 dicembre 2020", "Dal 1° gennaio 2021"}, frm.cboPeriodo.Items.Cast(Of String).ToArray)
+            frm.cboPeriodo.SelectedIndex = 1
+            Assert.False(frm.GrdUlim.Rows(0).Visible)
+            Assert.Equal(1.4, CDbl(frm.GrdUlim.Rows(1).Cells(0).Value))
+            ' Private use and an existing building enable the deduction box, which shows U_w,bonus.
+            Assert.True(frm.ChkDetr.Visible)
+            frm.ChkDetr.Checked = True
+            Assert.True(frm.GrdUlim.Rows(2).Visible)
+            Assert.Equal(1.3, CDbl(frm.GrdUlim.Rows(2).Cells(0).Value))
+            frm.RbtDestPubb.Checked = True
+            Assert.False(frm.ChkDetr.Visible)
+            Assert.False(p.Bdetr)
+            frm.RbtDestPriv.Checked = True
+            frm.RbtTipoProg0.Checked = True
+            Assert.False(frm.ChkDetr.Visible)
+            Assert.True(frm.GrdUlim.Rows(0).Visible)
+            Assert.Equal(1.4, CDbl(frm.GrdUlim.Rows(0).Cells(0).Value))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub IGraficiMostranoMesiEOre()
+        Ambiente.Apri()
+        Progetto("RM", 9)
+        Using frm As New FrmRadI
+            frm.Show()
+            frm.FrmClimaOra_Activated(frm, EventArgs.Empty)
+            frm.RbtGrafIrrSud.Checked = True
+            Assert.Equal(12, frm.ChrCli.Series(0).Points.Count)
+            Assert.Equal(Nt, frm.ChrTemp.Series("serieTemp").Points.Count)
+            Assert.Equal(Nt, frm.ChrRad.Series("serieRadOraTot").Points.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub UnaLocalitaUtenteSiSalvaESiRiapre()
+        Dim csv As String = Path.GetTempFileName()
+        Dim righe As New List(Of String) From {"nome;alt;lat;lon", "Rifugio;1500;46,25;11,5", "mese;Te;Pv;H0;H1;H2;H3;H4;H5;H6;H7;H8"}
+        For m As Integer = 1 To 12
+            righe.Add($"{m};{m - 3};{400 + 10 * m};{10 * m};{12 * m};9;8;7;6;7;8;9")
+        Next
+        File.WriteAllLines(csv, righe)
+        Dim c As New ClsClima
+        c.LeggiCsv(csv)
+        Assert.Equal(-1, c.IndNorma)
+        Assert.Equal("F", c.ZC)
+        Dim db As String = Path.GetTempFileName()
+        File.Copy(Path.Combine(AnitIO.percorsoAppl, "PROG", "progApollo.mdb"), db, True)
+        Using cnn As New SQLite.SQLiteConnection(AnitIO.StringaConn(TipoConn.SQLite, db, ""))
+            cnn.Open()
+            c.SalvaDb(cnn, 7)
+            Dim r As New ClsClima
+            r.ApriDb(cnn, 7)
+            Assert.Equal({"Rifugio", "1500", "46", "15"}, {r.Comune, r.Alt.ToString, r.LatGr.ToString, r.LatMin.ToString})
+            For m As Integer = 1 To 12
+                Assert.Equal(c.Te(m), r.Te(m), 6)
+                Assert.Equal(c.Press(m), r.Press(m), 6)
+                Assert.Equal(12 * m, r.Irr(m, 1), 6)
+            Next
+            Assert.Equal(c.GG, r.GG, 6)
+        End Using
+    End Sub
+
+End Class
