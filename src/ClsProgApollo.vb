@@ -350,6 +350,8 @@ Public Class ClsProgApollo
                                ' is built with Clima. Only the first row of prog is used.
                                Apri(dr)
                                dr.Close()
+                               ' The user climate saved with the project (as the OLE DB branch does).
+                               If Clima.IndNorma < 0 Then Clima.ApriDb(cnn, Clima.ID)
                                'carica gli infissi
                                cmd.CommandText = "SELECT * FROM finestre ORDER BY ID"
                                Dim fin As ClsFinestraApollo

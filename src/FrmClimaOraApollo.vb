@@ -6,6 +6,8 @@ Public Class FrmClimaOraApollo
 
         ' Runs after the base handler on every activation, hiding the yearly tab.
         Me.TabControl1.TabPages.Remove(tpAnno)
+        ' Mono leaves the page that takes the removed one's place hidden.
+        Me.TabControl1.SelectedTab?.Show()
     End Sub
 
 End Class

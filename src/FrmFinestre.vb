@@ -64,6 +64,15 @@ Public Class FrmFinestre
 
     End Sub
 
+    Private Sub GrdFinestre_RowsAdded(sender As Object, e As DataGridViewRowsAddedEventArgs) Handles grdFinestre.RowsAdded
+        ' Mono draws no NullValue in button cells: the new rows get the button texts as values.
+        For r As Integer = e.RowIndex To e.RowIndex + e.RowCount - 1
+            For c As Integer = 6 To 9
+                grdFinestre.Rows(r).Cells(c).Value = grdFinestre.Columns(c).DefaultCellStyle.NullValue
+            Next
+        Next
+    End Sub
+
     Private Sub GrdFinestre_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles grdFinestre.CellClick
         '**Gestione eventi click sulle celle della tabella
         If e.RowIndex >= 0 AndAlso e.ColumnIndex >= 6 Then

@@ -206,6 +206,8 @@ Public Class FrmGeom
     End Sub
 
     Private Sub TxtDescr_Validated(sender As Object, e As EventArgs) Handles txtDescr.Validated
+        ' A window deleted from the list (or of a replaced project) has no name or node to update.
+        If Not Prog.Finestre.Contains(finestra) Then Exit Sub
         ' This element is left out of the comparison so that keeping its current name does not
         ' count as a duplicate.
         Dim S As String = GetUniqueName(Prog.Finestre.Except(New ClsFinestraApollo() {finestra}), txtDescr.Text)

@@ -67,8 +67,10 @@ Public Class FrmRisFin
 
             lblConfrGglsh.Text = ConfrGlim.Item1
             lblConfrGglsh.ForeColor = ConfrGlim.Item2
+            lblConfrGglsh.Font = ConfrGlim.Item3
             lblConfrUlim.Text = ConfrUlim.Item1
             lblConfrUlim.ForeColor = ConfrUlim.Item2
+            lblConfrUlim.Font = ConfrUlim.Item3
 
             If Prog.Bdetr Then CaricaDetr()
         End If
@@ -80,6 +82,7 @@ Public Class FrmRisFin
         Dim ConfrUdetr As Tuple(Of Char, Color, Font) = AnitRif.SetComparisonResult(Convert.ToByte(finestra.U <= Prog.Udetr(3)))
         lblConfrUdetr.Text = ConfrUdetr.Item1
         lblConfrUdetr.ForeColor = ConfrUdetr.Item2
+        lblConfrUdetr.Font = ConfrUdetr.Item3
     End Sub
 
     Private Sub BtnInfo_Click(sender As Object, e As EventArgs) Handles BtnInfo.Click

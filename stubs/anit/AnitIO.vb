@@ -70,7 +70,7 @@ Namespace Global.it.anit.base
         Public Sub ChiudiConnServer()
         End Sub
 
-        ''' <summary>Lists the windows of the user archive whose description contains filtro; HeaderCell.Value = ID.</summary>
+        ''' <summary>Lists the windows of the user archive whose description contains filtro; HeaderCell.Value = ID (as text: Mono's row header keeps strings).</summary>
         Public Sub CaricaFinestre(grd As DataGridView, filtro As String)
             grd.Rows.Clear()
             Using cmd As New SQLiteCommand("SELECT F.ID, F.descr, F.U, F.area, CASE WHEN F.opa = 2 THEN 0 ELSE IFNULL(T.g, 0) END AS g " &
@@ -78,7 +78,7 @@ Namespace Global.it.anit.base
                 cmd.Parameters.AddWithValue("@filtro", If(filtro, ""))
                 Using dr As SQLiteDataReader = cmd.ExecuteReader()
                     Do While dr.Read()
-                        grd.Rows(grd.Rows.Add(dr("descr").ToString, CDbl(dr("U")), CDbl(dr("area")), CDbl(dr("g")), False)).HeaderCell.Value = CInt(dr("ID"))
+                        grd.Rows(grd.Rows.Add(dr("descr").ToString, CDbl(dr("U")), CDbl(dr("area")), CDbl(dr("g")), False)).HeaderCell.Value = dr("ID").ToString
                     Loop
                 End Using
             End Using

@@ -444,11 +444,11 @@ Namespace Global.it.anit.base
             If Not ute Then
                 For m As Integer = 1 To 12
                     With mMesi(m)
-                        ' Altitude correction (UNI 10349): Te = Te,rif - (h - h,rif) * gradient; the vapour pressure is the
-                        ' reference one, within saturation.
+                        ' Altitude correction (UNI 10349): Te = Te,rif - (h - h,rif) * gradient; the relative humidity is
+                        ' that of the reference province.
                         .Te = If(mHaDati, mRifTe(m) - (mAlt - mAltRif) * mDelta, 0)
-                        .Press = Math.Min(mRifPv(m), Psat(.Te))
-                        .Urel = If(mHaDati, .Press / Psat(.Te), 0)
+                        .Urel = If(mHaDati, mRifPv(m) / Psat(mRifTe(m)), 0)
+                        .Press = .Urel * Psat(.Te)
                     End With
                 Next
             End If

@@ -8,7 +8,7 @@ Namespace Global.it.anit.base
     Partial Public Class ClsFinestra
         ''' <summary>The window's rows in the archive. Its panel has tables of its own (the panel archive is pannelli); its
         ''' glazing goes in finTrasp with the glazing archive, so every archived window writes one and takes a key free there too.</summary>
-        Private Shared ReadOnly TabelleArch As String() = {"finestre", "finTelaio", "finGiunti", "finTrasp", "finTraspVetri",
+        Private Shared ReadOnly TabelleArch As String() = {"finestre", "finTelaio", "finGiunti", "finTrasp", "finTraspCalc", "finTraspVetri",
             "finTraspGas", "finPannelli", "finPannelliMat", "finOscur", "finScherm"}
 
         Protected Overrides ReadOnly Property TabellaArch As String

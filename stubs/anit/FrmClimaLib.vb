@@ -15,11 +15,12 @@ Namespace Global.it.anit.base
         Public Sub New()
             Size = New Size(760, 320)
             grdIrr.ColumnHeadersDefaultCellStyle.WrapMode = DataGridViewTriState.True
-            grdIrr.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.AutoSize
+            grdIrr.ColumnHeadersHeightSizeMode = DataGridViewColumnHeadersHeightSizeMode.DisableResizing
+            grdIrr.ColumnHeadersHeight = 40
             Dim nomi() As String = {"Te [°C]", "Pv [Pa]", "UR [%]"}
             For i As Integer = 0 To 11
                 Dim c As New DataGridViewTextBoxColumn With {.ValueType = GetType(Double), .SortMode = DataGridViewColumnSortMode.NotSortable,
-                    .HeaderText = If(i < 3, nomi(i), "H " & Sorient(i - 3, 1) & " [kWh/m²]")}
+                    .HeaderText = If(i < 3, nomi(i), "H " & Sorient(i - 3, 1) & vbLf & "[kWh/m²]")}
                 c.DefaultCellStyle.Format = If(i = 0 OrElse i > 2, "0.0", "0")
                 c.DefaultCellStyle.Alignment = DataGridViewContentAlignment.MiddleRight
                 grdIrr.Columns.Add(c)
@@ -72,13 +73,14 @@ Namespace Global.it.anit.base
         Friend grd As New DataGridView With {.Dock = DockStyle.Fill, .ReadOnly = True, .AllowUserToAddRows = False,
             .SelectionMode = DataGridViewSelectionMode.FullRowSelect, .AutoSizeColumnsMode = DataGridViewAutoSizeColumnsMode.Fill,
             .RowHeadersVisible = False, .BackgroundColor = Color.White}
-        Private WithEvents btnElimina As New Button With {.Text = "Elimina", .Size = New Size(90, 28), .Anchor = AnchorStyles.Right Or AnchorStyles.Bottom}
-        Private WithEvents btnChiudi As New Button With {.Text = "Chiudi", .Size = New Size(90, 28), .Anchor = AnchorStyles.Right Or AnchorStyles.Bottom}
+        Private WithEvents btnElimina As New Button With {.Text = "Elimina", .Size = New Size(90, 28)}
+        Private WithEvents btnChiudi As New Button With {.Text = "Chiudi", .Size = New Size(90, 28)}
         Private ReadOnly cnn As IDbConnection = Prog.Clima.ConnCliUte
 
         Public Sub New()
             Text = "Archivio località utente"
             StartPosition = FormStartPosition.CenterParent
+            FormBorderStyle = FormBorderStyle.FixedDialog
             ClientSize = New Size(620, 360)
             Dim pnl As New Panel With {.Dock = DockStyle.Bottom, .Height = 40}
             btnElimina.Location = New Point(420, 6) : btnChiudi.Location = New Point(520, 6)
@@ -91,7 +93,7 @@ Namespace Global.it.anit.base
 
         Friend Sub Carica()
             grd.DataSource = ClsClima.Leggi(cnn, "SELECT L.IDloc AS ID, L.nome AS Località, L.alt AS [Altitudine m], L.lat AS Latitudine, L.lon AS Longitudine, " &
-                "(SELECT COUNT(*) FROM datiOrari WHERE IDloc=L.IDloc) > 0 AS [Dati orari] FROM localita L ORDER BY L.nome")
+                "CASE WHEN (SELECT COUNT(*) FROM datiOrari WHERE IDloc=L.IDloc) > 0 THEN 'Sì' ELSE 'No' END AS [Dati orari] FROM localita L ORDER BY L.nome")
         End Sub
 
         ''' <summary>Deletes the selected locations with their monthly and hourly data.</summary>

@@ -7,7 +7,7 @@ Namespace Global.it.anit.base
     Public Class FrmSalvaProgToArch
         Inherits Form
 
-        Public lblSalva As New Label With {.AutoSize = True, .MaximumSize = New Size(340, 0), .Location = New Point(16, 16)}
+        Public lblSalva As New Label With {.Size = New Size(340, 48), .Location = New Point(16, 16)}
         Public DR As AnitIO.Salva = AnitIO.Salva.No
         Private WithEvents btnSi As New Button With {.Text = "Sì", .Size = New Size(80, 28), .Location = New Point(186, 72)}
         Private WithEvents btnNo As New Button With {.Text = "No", .Size = New Size(80, 28), .Location = New Point(276, 72)}

@@ -43,8 +43,13 @@ Public Class ArchivioTests
 
     Private Shared Function Principale() As FrmMainApollo
         Ambiente.Apri()
+        ' As on the program's UI thread, awaits resume on this thread (My.Forms is one per thread).
+        If Not TypeOf SynchronizationContext.Current Is WindowsFormsSynchronizationContext Then
+            SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
+        End If
+        ' Its handle only: shown, it would stay among the open forms of the later tests.
         Dim frm = Apollo.My.MyProject.Forms.FrmMainApollo
-        frm.Show()
+        Dim h As IntPtr = frm.Handle
         Return frm
     End Function
 
@@ -69,7 +74,7 @@ Public Class ArchivioTests
         p.Pann.Descr = "Sandwich"
         p.Pann.materiali.AddRange({New ClsMateriale With {.cat = "MET", .Descr = "Alluminio", .Spess = 0.002, .Lambda = 160, .Rho = 2700},
                                    New ClsMateriale With {.cat = "ISO", .Descr = "EPS", .Spess = 0.03, .Lambda = 0.035, .Rho = 20}})
-        p.Pann.CalcTot()
+        p.Pann.CalcF()
         p.GiuntoPann.Psi = 0.08
         Return {f, p}
     End Function
@@ -97,6 +102,7 @@ Public Class ArchivioTests
         Dim frm = Principale()
         Dim prog As New ClsProgApollo With {.Descr = "Villetta", .TipoInterv = ClsProg.TipoIntervento.Riqualificazione, .Bdetr = True,
             .AnnoLim = 1, .DestUsoIsPriv = 1, .Uute = 1.3}
+        prog.Clima.ID = 3
         prog.Finestre.AddRange(DueSerramenti(prog.Clima))
         AnitIO.Prog = prog
         modIO.sFile = Path.Combine(Path.GetTempPath(), $"prova{Guid.NewGuid():N}.apollo")
@@ -110,8 +116,9 @@ Public Class ArchivioTests
         AnitIO.Prog = New ClsProgApollo
         Attendi(modIO.ApriProgApollo())
         Dim aperto = CType(AnitIO.Prog, ClsProgApollo)
-        Assert.Equal({"Villetta", "Riqualificazione", "True", "1", "1", "1.3"},
-                     {aperto.Descr, aperto.TipoInterv.ToString, aperto.Bdetr.ToString, aperto.AnnoLim.ToString, aperto.DestUsoIsPriv.ToString, aperto.Uute.ToString})
+        Assert.Equal({"Villetta", "Riqualificazione", "True", "1", "1", "1.3", "Belluno 383 3043"},
+                     {aperto.Descr, aperto.TipoInterv.ToString, aperto.Bdetr.ToString, aperto.AnnoLim.ToString, aperto.DestUsoIsPriv.ToString,
+                      aperto.Uute.ToString, $"{aperto.Clima.Comune} {aperto.Clima.Alt} {aperto.Clima.GG}"})
         Assert.Equal(prog.Finestre.Select(AddressOf Cifre), aperto.Finestre.Select(AddressOf Cifre))
         GetType(FrmMainApollo).GetMethod("CaricaProg", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, Nothing)
         Assert.Equal({"Finestra due ante", "Portafinestra con pannello"},

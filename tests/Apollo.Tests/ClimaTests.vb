@@ -13,6 +13,18 @@ Public Class ClimaTests
         Return p
     End Function
 
+    ''' <summary>Shows the main window (the MDI parent of the forms); a message it opens at the start (the test host's
+    ''' command line taken for a project file) is closed as a user would.</summary>
+    Private Shared Sub Principale()
+        Ambiente.Apri()
+        Apollo.My.MySettings.Default.BShow = False
+        Dim t As New Timer With {.Interval = 200}
+        AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
+        t.Start()
+        Apollo.My.MyProject.Forms.FrmMainApollo.Show()
+        t.Stop()
+    End Sub
+
     <Fact>
     Public Sub UnComuneHaAltitudineCoordinateGGEZona()
         Dim c As ClsClima = Comune("MI", 6)
@@ -45,16 +57,16 @@ Public Class ClimaTests
 
     <Fact>
     Public Sub LaTemperaturaSiCorreggeConLaQuota()
-        ' Gradient 1/178 K/m in northern Italy, 1/200 K/m elsewhere; the vapour pressure stays that of the province.
+        ' Gradient 1/178 K/m in northern Italy, 1/200 K/m elsewhere; the relative humidity stays that of the province.
         Dim mi As ClsClima = Comune("MI", 6), rm As ClsClima = Comune("RM", 9)
-        Dim te1 As Double = mi.Te(7), pv As Double = mi.Press(7), tr As Double = rm.Te(7)
+        Dim te1 As Double = mi.Te(7), ur As Double = mi.Urel(7), tr As Double = rm.Te(7)
         mi.Alt += 178
         rm.Alt += 200
         Assert.Equal(te1 - 1, mi.Te(7), 6)
         Assert.Equal(tr - 1, rm.Te(7), 6)
-        Assert.Equal(pv, mi.Press(7), 6)
+        Assert.Equal(ur, mi.Urel(7), 6)
+        Assert.Equal(ur * ClsClima.Psat(te1 - 1), mi.Press(7), 6)
         Assert.Equal(-6, mi.Tprog, 6)
-        Assert.True(mi.Urel(7) > 0 AndAlso mi.Urel(7) <= 1)
     End Sub
 
     <Fact>
@@ -110,10 +122,8 @@ Public Class ClimaTests
 
     <Fact>
     Public Sub IDatiDellEdificioMostranoILimiti()
-        Ambiente.Apri()
-        Apollo.My.MySettings.Default.BShow = False
         Dim p As ClsProgApollo = Progetto("MI", 6)
-        Apollo.My.MyProject.Forms.FrmMainApollo.Show()
+        Principale()
         Using frm As New FrmDatiEdif
             frm.Show()
             Assert.Equal("E", frm.lblZona.Text)
@@ -141,8 +151,8 @@ Public Class ClimaTests
 
     <Fact>
     Public Sub IGraficiMostranoMesiEOre()
-        Ambiente.Apri()
         Progetto("RM", 9)
+        Principale()
         Using frm As New FrmRadI
             frm.Show()
             frm.FrmClimaOra_Activated(frm, EventArgs.Empty)
@@ -167,11 +177,14 @@ Public Class ClimaTests
         Assert.Equal("F", c.ZC)
         Dim db As String = Path.GetTempFileName()
         File.Copy(Path.Combine(AnitIO.percorsoAppl, "PROG", "progApollo.mdb"), db, True)
-        Using cnn As New SQLite.SQLiteConnection(AnitIO.StringaConn(TipoConn.SQLite, db, ""))
-            cnn.Open()
-            c.SalvaDb(cnn, 7)
+        ' Into a copy of the project template, through the program's OLE DB connection as ClsProgApollo.Salva/Apri do.
+        Dim cnn = c.ConnCliUte
+        cnn.ConnectionString = AnitIO.StringaConn(TipoConn.MDB, db, "")
+        cnn.Open()
+        Try
+            c.SalvaUte(cnn)
             Dim r As New ClsClima
-            r.ApriDb(cnn, 7)
+            r.ApriUte(cnn, c.ID)
             Assert.Equal({"Rifugio", "1500", "46", "15"}, {r.Comune, r.Alt.ToString, r.LatGr.ToString, r.LatMin.ToString})
             For m As Integer = 1 To 12
                 Assert.Equal(c.Te(m), r.Te(m), 6)
@@ -179,7 +192,9 @@ Public Class ClimaTests
                 Assert.Equal(12 * m, r.Irr(m, 1), 6)
             Next
             Assert.Equal(c.GG, r.GG, 6)
-        End Using
+        Finally
+            cnn.Close()
+        End Try
     End Sub
 
 End Class

@@ -7,7 +7,7 @@ Public Class DatiTests
         modApollo.Prog = New ClsProgApollo
         Using frm As New FrmClima
             Dim prov = CType(frm.cboProv.DataSource, DataTable).Rows.Cast(Of DataRow).ToList()
-            Assert.Contains(prov, Function(r) CStr(r("testo")) = "PA - Palermo")
+            Assert.Contains(prov, Function(r) CStr(r("testo")) = "PA - PALERMO")
             Assert.Equal(prov.Select(Function(r) CStr(r("prov"))).OrderBy(Function(p) p).ToList(), prov.Select(Function(r) CStr(r("prov"))).ToList())
         End Using
     End Sub

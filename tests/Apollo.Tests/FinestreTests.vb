@@ -13,6 +13,10 @@ Public Class FinestreTests
         Dim forms As Object = GetType(FrmMainApollo).Assembly.GetType("Apollo.My.MyProject").
             GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
         Dim frm As FrmMainApollo = CType(forms.GetType().GetProperty("FrmMainApollo").GetValue(forms), FrmMainApollo)
+        ' Child forms left by other tests may belong to an earlier main window: new ones are made.
+        For Each f In {"FrmFinestre", "FrmGeom", "FrmRisFin"}
+            forms.GetType().GetProperty(f).SetValue(forms, Nothing)
+        Next
         ' Its Load would open the test host's command line as a project file.
         RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "FrmMainPan_Load"), EventHandler)
         frm.Show()
@@ -86,15 +90,16 @@ Public Class FinestreTests
 
     <Fact>
     Public Sub Tipo9_AreeDigitate()
-        Dim f = Nuova(9, 0)
+        Dim f = Nuova(9, 1)
         f.Lw = 3 : f.Hw = 3 : f.Lg = 1 : f.Hg = 1
         Assert.Equal(0, f.Area)
         f.Area = 2.5
-        f.Trasp.Area = 1.9
+        f.Trasp.Area = 1.2
+        f.Pann.Area = 0.7
         Assert.Equal(0.6, f.Telaio.Area, 6)
         ' A glazing taken from the archive (no area) keeps the typed glass area.
         f.Trasp = New ClsTrasp
-        Assert.Equal(1.9, f.Trasp.Area, 6)
+        Assert.Equal(1.2, f.Trasp.Area, 6)
     End Sub
 
     <Fact>
@@ -123,8 +128,10 @@ Public Class FinestreTests
         Dim l = CType(AnitIO.Prog, ClsProgApollo).Finestre
         Dim tree = Ctl(Of TreeView)(main, "TrvProg")
         Dim ndFin = tree.Nodes(0).Nodes("ndFinestre")
+        tree.SelectedNode = Nothing
         ndFin.Nodes.Clear()
         tree.SelectedNode = ndFin
+        If Not main.MdiChildren.OfType(Of FrmFinestre).Any() Then Throw New Exception($"DBG sel={tree.SelectedNode?.Name} vis={main.Visible} disp={main.IsDisposed} kids={String.Join(",", main.MdiChildren.Select(Function(x) x.Name & x.Visible))} open={String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.Name & "/" & x.Modal & "/" & (x.MdiParent Is main)))}")
         Dim lista = Figlio(Of FrmFinestre)(main)
 
         ' Add a 2-sash window through the type chooser.
@@ -178,6 +185,37 @@ Public Class FinestreTests
                    Sub(d) d.DialogResult = DialogResult.Yes)
         Assert.Same(fin, l.Single())
         Assert.Equal(1, ndFin.Nodes.Count)
+    End Sub
+
+    <Fact>
+    Public Sub Risultati_VerificheDeiLimiti()
+        Principale()
+        AnitIO.Prog = New ClsProgApollo
+        Dim f = Nuova(1, 0)
+        f.Lw = 1 : f.Hw = 1 : f.Lg = 0.8 : f.Hg = 0.8
+        f.Telaio.U = 20 : f.Trasp.BcalcG = False : f.Trasp.Ggln = 0.8
+        Dim si = AnitRif.SetComparisonResult(1), no = AnitRif.SetComparisonResult(0), nr = AnitRif.SetComparisonResult(2)
+        Assert.Equal(3, {si.Item1, no.Item1, nr.Item1}.Distinct().Count())
+        Using frm As New FrmRisFin With {.finestra = f}
+            Dim verdetti = Function(t As Integer) As Char()
+                               AnitIO.Prog.TipoInterv = CType(t, ClsProg.TipoIntervento)
+                               Chiama(frm, "FrmUlim_Activated", Nothing, EventArgs.Empty)
+                               Return {Ctl(Of Label)(frm, "lblConfrUlim").Text(0), Ctl(Of Label)(frm, "lblConfrGglsh").Text(0)}
+                           End Function
+            ' Minimum requirements (types 3, 4): U_w above any limit and g_tot = 0.9 · 0.8 > 0.35 both fail.
+            Assert.Equal({no.Item1, no.Item1}, verdetti(4))
+            f.Trasp.Ggln = 0.3
+            Assert.Equal({no.Item1, si.Item1}, verdetti(3))
+            Assert.Equal(no.Item2, Ctl(Of Label)(frm, "lblConfrUlim").ForeColor)
+            ' Reference building (types 0..2): the reference U is shown, nothing is judged.
+            Assert.Equal({nr.Item1, nr.Item1}, verdetti(1))
+            Assert.Equal(AnitIO.Prog.Urif(3).ToString("0.00"), Ctl(Of Label)(frm, "lblUlim").Text)
+            frm.Show()
+            verdetti(4)
+            Assert.True(Ctl(Of Panel)(frm, "pnlUlim").Visible)
+            verdetti(5)
+            Assert.False(Ctl(Of Panel)(frm, "pnlUlim").Visible)
+        End Using
     End Sub
 
     <Fact>
