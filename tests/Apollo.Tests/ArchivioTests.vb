@@ -48,7 +48,7 @@ Public Class ArchivioTests
             SynchronizationContext.SetSynchronizationContext(New WindowsFormsSynchronizationContext)
         End If
         ' Its handle only: shown, it would stay among the open forms of the later tests.
-        Dim frm = Apollo.My.MyProject.Forms.FrmMainApollo
+        Dim frm = Ambiente.Principale()
         Dim h As IntPtr = frm.Handle
         Return frm
     End Function

@@ -21,7 +21,7 @@ Public Class ClimaTests
         Dim t As New Timer With {.Interval = 200}
         AddHandler t.Tick, Sub() Application.OpenForms.Cast(Of Form).Where(Function(f) f.Modal).ToList.ForEach(Sub(f) f.Close())
         t.Start()
-        Apollo.My.MyProject.Forms.FrmMainApollo.Show()
+        Ambiente.Principale().Show()
         t.Stop()
     End Sub
 

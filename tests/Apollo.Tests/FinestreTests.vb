@@ -12,13 +12,11 @@ Public Class FinestreTests
         Ambiente.Apri()
         Dim forms As Object = GetType(FrmMainApollo).Assembly.GetType("Apollo.My.MyProject").
             GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        Dim frm As FrmMainApollo = CType(forms.GetType().GetProperty("FrmMainApollo").GetValue(forms), FrmMainApollo)
+        Dim frm As FrmMainApollo = Ambiente.Principale()
         ' Child forms left by other tests may belong to an earlier main window: new ones are made.
         For Each f In {"FrmFinestre", "FrmGeom", "FrmRisFin"}
             forms.GetType().GetProperty(f).SetValue(forms, Nothing)
         Next
-        ' Its Load would open the test host's command line as a project file.
-        RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "FrmMainPan_Load"), EventHandler)
         frm.Show()
         Return frm
     End Function
@@ -36,7 +34,7 @@ Public Class FinestreTests
     Private Shared Sub ConDialogo(azione As Action, rispondi As Action(Of Form))
         Dim t As New Timer With {.Interval = 300}
         AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.Modal)
+                               Dim d = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
                                If d IsNot Nothing Then t.Stop() : rispondi(d)
                            End Sub
         t.Start()
@@ -131,7 +129,6 @@ Public Class FinestreTests
         tree.SelectedNode = Nothing
         ndFin.Nodes.Clear()
         tree.SelectedNode = ndFin
-        If Not main.MdiChildren.OfType(Of FrmFinestre).Any() Then Throw New Exception($"DBG sel={tree.SelectedNode?.Name} vis={main.Visible} disp={main.IsDisposed} kids={String.Join(",", main.MdiChildren.Select(Function(x) x.Name & x.Visible))} open={String.Join(",", Application.OpenForms.Cast(Of Form).Select(Function(x) x.Name & "/" & x.Modal & "/" & (x.MdiParent Is main)))}")
         Dim lista = Figlio(Of FrmFinestre)(main)
 
         ' Add a 2-sash window through the type chooser.

@@ -8,9 +8,7 @@ Public Class RelazioneTests
     ''' <summary>A project of windows (all ticked), made current after the main window (whose constructor replaces Prog).</summary>
     Private Shared Function Progetto(tipo As ClsProg.TipoIntervento, ParamArray nomi() As String) As ClsProgApollo
         Ambiente.Apri()
-        Dim forms As Object = GetType(FrmMainApollo).Assembly.GetType("Apollo.My.MyProject").
-            GetProperty("Forms", BindingFlags.NonPublic Or BindingFlags.Static).GetValue(Nothing)
-        forms.GetType().GetProperty("FrmMainApollo").GetValue(forms)
+        Ambiente.Principale()
         Dim pr As New ClsProgApollo With {.Descr = "Prova", .TipoInterv = tipo}
         For i = 0 To nomi.Length - 1
             Dim f As New ClsFinestraApollo(pr.Clima) With {.Tipo = 1, .BOpa = 0, .Descr = nomi(i), .bRel = True}
