@@ -17,6 +17,8 @@ Public Class AvvioTests
         t.Start()
         AnitAttiv.AvviaSoftware(AnitAttiv.VerifAttiv(True), Sub() avviato = True)
         t.Stop()
+        ' The refusal ends the program's message loop: the quit it posts is taken here, not by the next test's dialogs.
+        Application.DoEvents()
         Assert.False(avviato)
         Assert.Equal("Attivazione", messaggio)
     End Sub
