@@ -9,9 +9,7 @@ Imports System.Drawing.Drawing2D
 Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Enum SeriesChartType
-        Point = 0
         Line = 3
-        FastLine = 6
         Column = 10
     End Enum
 
@@ -26,12 +24,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
     Public Enum ChartValueType
         Auto
-        [Double]
-        [Int32]
-        [String]
         DateTime
-        [Date]
-        Time
     End Enum
 
     Public Enum Docking
@@ -67,14 +60,12 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
     End Class
 
     ''' <summary>List of named elements, reached by index or by name; changes repaint the owner chart.</summary>
-    Public Class ChartNamedElementCollection(Of T As {ChartNamedElement, New})
+    Public Class ChartNamedElementCollection(Of T As ChartNamedElement)
         Inherits Collection(Of T)
         Private ReadOnly owner As Chart
-        Private ReadOnly prefisso As String
 
-        Friend Sub New(ch As Chart, pref As String)
+        Friend Sub New(ch As Chart)
             owner = ch
-            prefisso = pref
         End Sub
 
         Default Public Overloads ReadOnly Property Item(name As String) As T
@@ -92,21 +83,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
             Return -1
         End Function
 
-        Public Overloads Function Add(name As String) As T
-            Dim el As New T With {.Name = name}
-            Add(el)
-            Return el
-        End Function
-
         Protected Overrides Sub InsertItem(index As Integer, item As T)
-            ' Unnamed elements get the framework's default names (ChartArea1, Series1 …).
-            If String.IsNullOrEmpty(item.Name) Then
-                Dim n As Integer = Count + 1
-                While IndexOf(prefisso & n) >= 0
-                    n += 1
-                End While
-                item.Name = prefisso & n
-            End If
             If TypeOf item Is Series Then CType(CObj(item), Series).Points.owner = owner
             MyBase.InsertItem(index, item)
             owner.Invalidate()
@@ -257,7 +234,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
 
         Friend ReadOnly Property IsDate As Boolean
             Get
-                Return XValueType = ChartValueType.DateTime OrElse XValueType = ChartValueType.Date OrElse XValueType = ChartValueType.Time
+                Return XValueType = ChartValueType.DateTime
             End Get
         End Property
     End Class
@@ -277,9 +254,9 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
         Public ReadOnly Property Legends As ChartNamedElementCollection(Of Legend)
 
         Public Sub New()
-            ChartAreas = New ChartNamedElementCollection(Of ChartArea)(Me, "ChartArea")
-            Series = New ChartNamedElementCollection(Of Charting.Series)(Me, "Series")
-            Legends = New ChartNamedElementCollection(Of Legend)(Me, "Legend")
+            ChartAreas = New ChartNamedElementCollection(Of ChartArea)(Me)
+            Series = New ChartNamedElementCollection(Of Charting.Series)(Me)
+            Legends = New ChartNamedElementCollection(Of Legend)(Me)
             BackColor = Color.White
             SetStyle(ControlStyles.AllPaintingInWmPaint Or ControlStyles.OptimizedDoubleBuffer Or
                      ControlStyles.UserPaint Or ControlStyles.ResizeRedraw, True)
@@ -552,7 +529,7 @@ Namespace Global.System.Windows.Forms.DataVisualization.Charting
                         If ok Then
                             tratto.Add(New PointF(ca.PxX(s.Points(i).XValue), ca.PxY(s.Points(i).YValues(0))))
                         ElseIf tratto.Count > 0 Then
-                            If s.ChartType = SeriesChartType.Point OrElse tratto.Count = 1 Then
+                            If tratto.Count = 1 Then
                                 Using b As New SolidBrush(s.Color)
                                     tratto.ForEach(Sub(q) g.FillEllipse(b, q.X - 3, q.Y - 3, 6, 6))
                                 End Using

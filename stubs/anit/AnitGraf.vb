@@ -6,11 +6,10 @@ Namespace Global.it.anit.base
 
     ''' <summary>Colour scheme of the application.</summary>
     Public Class ClsColori
-        Public Property ColSfondo As Color
         Public Property ColTesti As Color = Color.Black
 
         Public Shared Widening Operator CType(c As Color) As ClsColori
-            Return New ClsColori With {.ColSfondo = c}
+            Return New ClsColori
         End Operator
     End Class
 

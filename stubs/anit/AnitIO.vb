@@ -75,7 +75,7 @@ Namespace Global.it.anit.base
             grd.Rows.Clear()
             Using cmd As New SQLiteCommand("SELECT F.ID, F.descr, F.U, F.area, CASE WHEN F.opa = 2 THEN 0 ELSE IFNULL(T.g, 0) END AS g " &
                     "FROM finestre F LEFT JOIN finTrasp T ON T.ID = F.ID WHERE F.descr LIKE '%' || @filtro || '%' ORDER BY F.descr", connUte)
-                cmd.Parameters.AddWithValue("@filtro", If(filtro, ""))
+                cmd.Parameters.AddWithValue("@filtro", filtro)
                 Using dr As SQLiteDataReader = cmd.ExecuteReader()
                     Do While dr.Read()
                         grd.Rows(grd.Rows.Add(dr("descr").ToString, CDbl(dr("U")), CDbl(dr("area")), CDbl(dr("g")), False)).HeaderCell.Value = dr("ID").ToString

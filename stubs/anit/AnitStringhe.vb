@@ -9,7 +9,6 @@ Namespace Global.it.anit.base
     Public Module AnitStringhe
         ''' <summary>Returns nome, or nome with the first free " (n)" suffix (just "(n)" for an empty name), so that no element of elenco has it.</summary>
         Public Function GetUniqueName(elenco As IEnumerable(Of ClsInvolucro), nome As String) As String
-            nome = If(nome, "")
             Dim nomi = elenco.Select(Function(x) x.Descr).ToList()
             Dim s As String = nome
             Dim n As Integer = 0

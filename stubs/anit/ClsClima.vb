@@ -49,8 +49,6 @@ Namespace Global.it.anit.base
         Private mRifTe(12), mRifPv(12), mRifH(12) As Double
         Private mAltRif, mDelta, mVento, mTprogRif As Double, mEscurs As Double = 10, mGGdpr As Double
         Private mHaDati As Boolean
-        ''' <summary>The monthly values are the user's own (IndNorma &lt; 0): no reference data, no correction.</summary>
-        Friend mDatiUte As Boolean
         ''' <summary>The hourly series were read (datiOrari or an annual import) and the monthly values follow them.</summary>
         Friend mOreDati As Boolean
         ' Hourly series, index 1..Nt: air and ground temperature [°C], RH (0..1), wind [m/s], horizontal global,
@@ -147,7 +145,6 @@ Namespace Global.it.anit.base
             End Get
             Set(value As Integer)
                 mIndNorma = value
-                mDatiUte = value < 0
                 If value >= 0 Then
                     mOreDati = False
                     CaricaRif()
@@ -271,7 +268,6 @@ Namespace Global.it.anit.base
         ''' <summary>Reads the project's prog row: location, altitude, standard and degree-day source.</summary>
         Public Sub Apri(dr As IDataReader)
             mIndNorma = CInt(dr("indNorma"))
-            mDatiUte = mIndNorma < 0
             mIndGG = CByte(dr("indGG"))
             Sigla = dr("sigla").ToString
             mSiglaRif = dr("siglaRif").ToString
@@ -414,7 +410,6 @@ Namespace Global.it.anit.base
         ''' <summary>The data become the user's own: no reference province (default daily range 10 K, no wind).</summary>
         Private Sub InizioUte(ore As Boolean)
             mIndNorma = -1
-            mDatiUte = True
             mOreDati = ore
             mHaDati = False
             mEscurs = 10
@@ -440,7 +435,8 @@ Namespace Global.it.anit.base
 
         ''' <summary>Recomputes the monthly table, the hourly series and the season figures.</summary>
         Friend Sub Ricalcola()
-            Dim ute As Boolean = mDatiUte
+            ' The monthly values of a user location (IndNorma < 0) are its own: no reference data, no correction.
+            Dim ute As Boolean = mIndNorma < 0
             If Not ute Then
                 For m As Integer = 1 To 12
                     With mMesi(m)
@@ -569,7 +565,7 @@ Namespace Global.it.anit.base
             Dim rt(24), rd(24) As Double
             Dim n As Integer = 0
             For m As Integer = 1 To 12
-                Dim hGiorno As Double = If(mDatiUte, mMesi(m).Irr(0) * 1000 / GiorniMese(m), mRifH(m) / 0.0036)
+                Dim hGiorno As Double = If(mIndNorma < 0, mMesi(m).Irr(0) * 1000 / GiorniMese(m), mRifH(m) / 0.0036)
                 For g As Integer = 1 To GiorniMese(m)
                     n += 1
                     Dim decl, teq As Double
@@ -651,9 +647,7 @@ Namespace Global.it.anit.base
             Dim chiudi As Boolean = cnn.State <> ConnectionState.Open
             If chiudi Then cnn.Open()
             Try
-                Using cmd As IDbCommand = cnn.CreateCommand
-                    cmd.CommandText = sql
-                    Parametri(cmd, par)
+                Using cmd As IDbCommand = DbParti.Comando(cnn, sql, par)
                     Using rd As IDataReader = cmd.ExecuteReader
                         dt.Load(rd)
                     End Using
@@ -664,24 +658,9 @@ Namespace Global.it.anit.base
             Return dt
         End Function
 
-        ''' <summary>Adds the values as parameters in order (the OLE DB stand-in takes them only through AddWithValue).</summary>
-        Private Shared Sub Parametri(cmd As IDbCommand, par() As Object)
-            For Each v In par
-                If TypeOf cmd Is OleDbCommand Then
-                    CType(cmd, OleDbCommand).Parameters.AddWithValue("?", v)
-                Else
-                    Dim p As IDbDataParameter = cmd.CreateParameter
-                    p.Value = v
-                    cmd.Parameters.Add(p)
-                End If
-            Next
-        End Sub
-
         Friend Shared Sub Esegui(cnn As IDbConnection, tr As IDbTransaction, sql As String, ParamArray par() As Object)
-            Using cmd As IDbCommand = cnn.CreateCommand
-                cmd.CommandText = sql
+            Using cmd As IDbCommand = DbParti.Comando(cnn, sql, par)
                 cmd.Transaction = tr
-                Parametri(cmd, par)
                 cmd.ExecuteNonQuery()
             End Using
         End Sub

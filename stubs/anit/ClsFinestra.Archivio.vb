@@ -23,11 +23,21 @@ Namespace Global.it.anit.base
             End Using
         End Function
 
+        ''' <summary>The finestre row and every part, whatever the kind.</summary>
         Protected Overrides Sub ScriviArch(cnn As SQLiteConnection, ID As Integer)
             For Each tab As String In TabelleArch
                 CreaTabella(cnn, tab)
             Next
-            SalvaDb(cnn, ID, True, "finPannelli")
+            DbParti.Esegui(cnn, "INSERT INTO finestre (ID, descr, area, U, tipo, opa, Lw, Hw, Lg, Hg, Hg2) " &
+                           "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10)",
+                           ID, Descr, Area, U, CInt(Tipo), CInt(BOpa), Lw, Hw, Lg, Hg, Hg2)
+            Telaio.SalvaDb(cnn, ID)
+            Trasp.SalvaDb(cnn, ID)
+            GiuntoTrasp.SalvaDb(cnn, ID, 1)
+            Pann.SalvaDb(cnn, ID, "finPannelli", "finPannelliMat")
+            GiuntoPann.SalvaDb(cnn, ID, 2)
+            Oscur.SalvaDb(cnn, ID)
+            Scherm.SalvaDb(cnn, ID)
         End Sub
 
         ''' <summary>Deletes the archived window ID with all its parts.</summary>
@@ -37,42 +47,11 @@ Namespace Global.it.anit.base
             Next
         End Sub
 
-        ''' <summary>Writes the window into a project file: the finestre row, then the parts its kind uses (the frame and the
-        ''' shutter always, glazing and its joint unless opaque, panel and its joint when it has one, shading when calculated).</summary>
+        ' The window into a project file, and the finestre row it is read from: the program's window class writes them.
         Public Overridable Overloads Sub Salva(cnn As OleDbConnection, ID As Integer)
-            SalvaDb(cnn, ID, False, "pannelli")
         End Sub
 
-        ''' <summary>bTutte writes every part whatever the kind (the archive).</summary>
-        Private Sub SalvaDb(cnn As IDbConnection, ID As Integer, bTutte As Boolean, tabPann As String)
-            DbParti.Esegui(cnn, "INSERT INTO finestre (ID, descr, area, U, tipo, opa, Lw, Hw, Lg, Hg, Hg2) " &
-                           "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10)",
-                           ID, If(Descr, ""), Area, U, CInt(Tipo), CInt(BOpa), Lw, Hw, Lg, Hg, Hg2)
-            Telaio.SalvaDb(cnn, ID)
-            If bTutte OrElse BOpa < 2 Then
-                Trasp.SalvaDb(cnn, ID)
-                GiuntoTrasp.SalvaDb(cnn, ID, 1)
-            End If
-            If bTutte OrElse BOpa > 0 Then
-                Pann.SalvaDb(cnn, ID, tabPann, tabPann & "Mat")
-                GiuntoPann.SalvaDb(cnn, ID, 2)
-            End If
-            Oscur.SalvaDb(cnn, ID)
-            If bTutte OrElse Scherm.TipoCalc > 0 Then Scherm.SalvaDb(cnn, ID)
-        End Sub
-
-        ''' <summary>Reads the finestre row: description, kind, sizes, A_w and U_w.</summary>
         Public Overridable Overloads Sub Apri(DR As IDataReader)
-            Descr = DR("descr").ToString
-            Tipo = CByte(DR("tipo"))
-            BOpa = CByte(DR("opa"))
-            Lw = CDbl(DR("Lw"))
-            Hw = CDbl(DR("Hw"))
-            Lg = CDbl(DR("Lg"))
-            Hg = CDbl(DR("Hg"))
-            Hg2 = CDbl(DR("Hg2"))
-            Area = CDbl(DR("area"))
-            U = CDbl(DR("U"))
         End Sub
 
         ''' <summary>Opens window ID of a project file or, on AnitIO.connUte, of the user archive.</summary>

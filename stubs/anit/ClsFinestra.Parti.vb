@@ -33,15 +33,13 @@ Namespace Global.it.anit.base
         ' Joints and shading need their window's frame and glazing: every window is listed here (weakly), so a part
         ' finds the window that holds it now, whatever replaced it (CreaCopia, opening).
         Private Shared ReadOnly elenco As New List(Of WeakReference)
-        Private ReadOnly bElenco As Boolean = Elenca()
 
-        Private Function Elenca() As Boolean
+        Private Sub Elenca()
             SyncLock elenco
                 elenco.RemoveAll(Function(w) Not w.IsAlive)
                 elenco.Add(New WeakReference(Me))
             End SyncLock
-            Return True
-        End Function
+        End Sub
 
         ''' <summary>The window whose glass joint or shading is the given part (Nothing if none).</summary>
         Friend Shared Function Di(parte As Object) As ClsFinestra

@@ -18,13 +18,10 @@ Namespace Global.it.anit.base
         Private mLw, mHw, mLg, mHg, mHg2, mArea, mU As Double
         Private mInAgg As Boolean
 
-        Public Sub New()
-            Pann = New ClsPareteTermica
-        End Sub
-
         Public Sub New(cli As ClsClima)
-            Me.New()
+            Pann = New ClsPareteTermica
             Ombre.Clima = cli
+            Elenca()
         End Sub
 
         Public Property Tipo As Byte
@@ -162,7 +159,6 @@ Namespace Global.it.anit.base
 
         ''' <summary>Sizes changed: A_w (types 1..8), the areas, then the joint lengths.</summary>
         Private Sub Aggiorna()
-            If mPann Is Nothing Then Return
             If Tipo < 9 Then mArea = Lw * Hw
             AggiornaAree()
             GiuntoTraspLunghTot()
@@ -172,7 +168,7 @@ Namespace Global.it.anit.base
         ''' <summary>Glass and panel areas first, the frame (the remainder) after them. The flag stops the
         ''' notifications the parts send back while this runs.</summary>
         Private Sub AggiornaAree()
-            If mInAgg OrElse mPann Is Nothing Then Return
+            If mInAgg Then Return
             mInAgg = True
             Try
                 TraspArea()
@@ -193,57 +189,22 @@ Namespace Global.it.anit.base
             End Try
         End Sub
 
-        Private Sub mPann_GetArea() Handles mPann.GetArea
-            PannArea()
-        End Sub
-
-        ''' <summary>A_f = A_w − A_g − A_p.</summary>
+        ' A_f, A_g, A_p and l_g from the sizes, and the row of the window list: the program's window class writes them.
         Public Overridable Sub TelaioArea()
-            Telaio.Area = Area - If(BOpa < 2, Trasp.Area, 0) - If(BOpa > 0, Pann.Area, 0)
         End Sub
-        ''' <summary>A_g: Lg × glass heights × sashes (Hg2 is the second glass height of a glazed French window).</summary>
         Public Overridable Sub TraspArea()
-            If Tipo < 9 Then Trasp.Area = If(BOpa = 2, 0, Lg * (Hg + If(BOpa = 0 AndAlso Tipo > 4, Hg2, 0)) * NrAnte)
         End Sub
-        ''' <summary>A_p: Lg × panel height × sashes (Hg2 under the glass of a French window, Hg for a closure).</summary>
         Public Overridable Sub PannArea()
-            If Tipo < 9 Then Pann.Area = If(BOpa = 0, 0, Lg * If(BOpa = 1, Hg2, Hg) * NrAnte)
         End Sub
-        ''' <summary>l_g: the perimeters of the glass panes.</summary>
         Public Overridable Sub GiuntoTraspLunghTot()
-            If Tipo < 9 Then GiuntoTrasp.LunghTot = If(BOpa = 2, 0, 2 * (Lg + Hg + If(BOpa = 0 AndAlso Tipo > 4, Lg + Hg2, 0)) * NrAnte)
         End Sub
         ''' <summary>l_p: the perimeters of the opaque panels.</summary>
-        Protected Overridable Sub GiuntoPannLunghTot()
+        Private Sub GiuntoPannLunghTot()
             If Tipo < 9 Then GiuntoPann.LunghTot = If(BOpa = 0, 0, 2 * (Lg + If(BOpa = 1 AndAlso Tipo > 4, Hg2, Hg)) * NrAnte)
         End Sub
 
-        ''' <summary>One row of the window list (FrmFinestre's grid).</summary>
         Public Overridable Sub ScriviRiga(grd As DataGridView, index As Integer)
-            With grd.Rows(index)
-                .HeaderCell.Value = (index + 1).ToString
-                .Cells(0).Value = Descr
-                .Cells(1).Value = Tipo
-                .Cells(2).Value = U
-                .Cells(3).Value = Area
-                .Cells(4).Value = Ggln
-                .Cells(5).Value = GglSh
-            End With
         End Sub
-
-        ''' <summary>Deep copy: the parts are cloned, so the copy is independent of the original.</summary>
-        Protected Overrides Function CreaCopia() As ClsInvolucro
-            Dim c As ClsFinestra = CType(MyBase.CreaCopia(), ClsFinestra)
-            c.Telaio = Telaio.Clone()
-            c.GiuntoTrasp = GiuntoTrasp.Clone()
-            c.GiuntoPann = GiuntoPann.Clone()
-            c.Oscur = Oscur.Clone()
-            c.Scherm = Scherm.Clone()
-            c.Ombre = New ClsOmbre With {.Clima = Ombre.Clima}
-            c.mTrasp = Trasp.Clone()
-            c.mPann = CType(Pann.Clone(), ClsPareteTermica)
-            Return c
-        End Function
 
         Public Overridable Function CreaDoc() As MigraDocCore.DocumentObjectModel.Document
             Return New MigraDocCore.DocumentObjectModel.Document

@@ -7,7 +7,7 @@ Imports System.Text.RegularExpressions
 Namespace Global.it.anit.base
 
     Partial Public Class ClsInvolucro
-        ''' <summary>Table of the user archive holding this kind of element (key ID, column descr); "" for none.</summary>
+        ''' <summary>Table of the user archive holding this kind of element (key ID, column descr).</summary>
         Protected Overridable ReadOnly Property TabellaArch As String
             Get
                 Return ""
@@ -30,7 +30,6 @@ Namespace Global.it.anit.base
         ''' Ignora, else the FrmSalvaProgToArch dialog, whose answer goes back in bSalva (&lt; 0 declined, nothing changes).
         ''' A new description takes the next ID. bSalva &gt; 0 after a save.</summary>
         Public Overridable Sub Salva(cnn As SQLiteConnection, ByRef bSalva As AnitIO.Salva)
-            If TabellaArch = "" Then Exit Sub
             If String.IsNullOrEmpty(Descr) Then
                 MessageBox.Show("Inserisci la descrizione dell'elemento da salvare", "!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
                 Exit Sub
@@ -63,9 +62,9 @@ Namespace Global.it.anit.base
             ScriviArch(cnn, ID)
         End Sub
 
-        ''' <summary>Deletes the archived element ID from tabella (default: its archive table) by key sPrimaryKey (default ID).</summary>
+        ''' <summary>Deletes the archived element ID from tabella (default: its archive table).</summary>
         Public Overridable Sub Elimina(cnn As SQLiteConnection, ID As Integer, Optional tabella As String = "", Optional sPrimaryKey As String = "")
-            DbParti.Esegui(cnn, $"DELETE FROM {If(tabella = "", TabellaArch, tabella)} WHERE {If(sPrimaryKey = "", "ID", sPrimaryKey)}=@p0", ID)
+            DbParti.Esegui(cnn, $"DELETE FROM {If(tabella = "", TabellaArch, tabella)} WHERE ID=@p0", ID)
         End Sub
 
         ''' <summary>Creates tabella in the archive when missing, with its CREATE statement in the shipped schema DB\anitU.sql.</summary>

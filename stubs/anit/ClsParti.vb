@@ -5,7 +5,7 @@ Imports System.Data.OleDb
 
 Namespace Global.it.anit.base
 
-    ''' <summary>Commands with values as parameters (@p0, @p1... in order) on either connection kind.</summary>
+    ''' <summary>Commands with values as parameters (@p0, @p1... or ?, bound in order) on either connection kind.</summary>
     Friend Module DbParti
         Friend Function Comando(cnn As IDbConnection, sql As String, ParamArray v() As Object) As IDbCommand
             ' The OLE DB stand-in takes its parameters only through its own collection.
@@ -131,7 +131,7 @@ Namespace Global.it.anit.base
             Esegui(cnn, "DELETE FROM finTelaio WHERE ID = @p0", ID)
             Esegui(cnn, "INSERT INTO finTelaio (ID, descr, bCalcU, tipoDato, indMat, tipoMat, spess, Afe, Afde, Afi, Afdi, area, U) " &
                    "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12)",
-                   ID, If(Descr, ""), If(BcalcU, 1, 0), TipoDato, IndMat, TipoMat, Spess, Afe, Afde, Afi, Afdi, Area, mU)
+                   ID, Descr, If(BcalcU, 1, 0), TipoDato, IndMat, TipoMat, Spess, Afe, Afde, Afi, Afdi, Area, mU)
         End Sub
 
         Public Sub ApriDb(cnn As IDbConnection, ID As Integer)

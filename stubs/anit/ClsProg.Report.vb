@@ -79,8 +79,8 @@ Namespace Global.it.anit.base
                     .ParagraphFormat.Alignment = If(i = 1, ParagraphAlignment.Center, ParagraphAlignment.Left)
                 End With
             Next
-            If doc.Styles("ped") Is Nothing Then doc.Styles.AddStyle("ped", StyleNames.DefaultParagraphFont).Font.Subscript = True
-            If doc.Styles("sym") Is Nothing Then doc.Styles.AddStyle("sym", StyleNames.DefaultParagraphFont).Font.Name = AnitRtfRep.FontRel
+            doc.Styles.AddStyle("ped", StyleNames.DefaultParagraphFont).Font.Subscript = True
+            doc.Styles.AddStyle("sym", StyleNames.DefaultParagraphFont).Font.Name = AnitRtfRep.FontRel
         End Sub
 
         ''' <summary>Footer of every page: project, date and "Pagina n di N".</summary>

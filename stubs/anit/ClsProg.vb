@@ -1,11 +1,9 @@
 ' Stand-in for the maker's shared library it.anit.base (not available here): the project, its building data and limits.
-Imports System.Data.OleDb
-Imports System.Data.SQLite
 Imports MigraDocCore.DocumentObjectModel
 
 Namespace Global.it.anit.base
 
-    Partial Public Class ClsProg
+    Partial Public MustInherit Class ClsProg
         Public Enum TipoIntervento As Byte
             NuovaCostruzione = 0
             Ampliamento = 1
@@ -116,12 +114,8 @@ Namespace Global.it.anit.base
             Clima = If(bOra, New ClsClimaOra(Clima), New ClsClima(Clima))
         End Sub
 
-        Public Overridable Sub ColForm(ByRef frm As Form)
-        End Sub
-
-        Public Overridable Function CreaDoc() As Document
-            Return New Document
-        End Function
+        Public MustOverride Sub ColForm(ByRef frm As Form)
+        Public MustOverride Function CreaDoc() As Document
     End Class
 
 End Namespace

@@ -89,7 +89,7 @@ Namespace Global.it.anit.base
         ''' <summary>m²K/W: computed for a gas (with the faces and tilt of the owner glazing), else the typed value.</summary>
         Public Property R As Double
             Get
-                If mIDgas > 0 Then Return Rcalc(If(Owner Is Nothing, 15, Owner.DeltaT(Nr)))
+                If mIDgas > 0 Then Return Rcalc(Owner.DeltaT(Nr))
                 Return mR
             End Get
             Set(value As Double)
@@ -102,12 +102,7 @@ Namespace Global.it.anit.base
             If Spess <= 0 Then Return 0
             Const Tm As Double = 283
             Dim g = Gas(mIDgas - 1)
-            Dim incl As Double = 90, e1 As Double = 0.837, e2 As Double = 0.837
-            If Owner IsNot Nothing Then
-                incl = Owner.Incl
-                e1 = Owner.Vetro(Nr).epsInt
-                e2 = Owner.Vetro(Nr + 1).epsEst
-            End If
+            Dim incl As Double = Owner.Incl, e1 As Double = Owner.Vetro(Nr).epsInt, e2 As Double = Owner.Vetro(Nr + 1).epsEst
             ' Nu = A (Gr Pr)^n: vertical A 0.035 n 0.38, 45° A 0.10 n 0.31, horizontal A 0.16 n 0.28 (heat flow up),
             ' linear in the tilt between them.
             Dim A, n As Double
@@ -150,7 +145,7 @@ Namespace Global.it.anit.base
             End Get
             Set(value As Byte)
                 mNr = value
-                While mVetri.Count < Math.Max(1, CInt(value))
+                While mVetri.Count < value
                     mVetri.Add(New ClsVetro)
                 End While
                 While mGas.Count < value - 1
@@ -362,17 +357,17 @@ Namespace Global.it.anit.base
             For Each tabella In {"finTrasp", "finTraspCalc", "finTraspVetri", "finTraspGas"}
                 Esegui(cnn, $"DELETE FROM {tabella} WHERE ID=?", ID)
             Next
-            Esegui(cnn, "INSERT INTO finTrasp (ID, descr, nrVetri, Ug, g) VALUES (?,?,?,?,?)", ID, If(Descr, ""), CInt(mNr), U, Ggln)
+            Esegui(cnn, "INSERT INTO finTrasp (ID, descr, nrVetri, Ug, g) VALUES (?,?,?,?,?)", ID, Descr, CInt(mNr), U, Ggln)
             Esegui(cnn, "INSERT INTO finTraspCalc (ID, bCalcU, bCalcG, incl, area) VALUES (?,?,?,?,?)", ID, BcalcU, BcalcG, Incl, mArea)
             For i = 1 To mNr
                 With Vetro(i)
                     Esegui(cnn, "INSERT INTO finTraspVetri (ID, nr, descr, spess, lambda, tau, rho, epsInt, epsEst) VALUES (?,?,?,?,?,?,?,?,?)",
-                           ID, i, If(.Descr, ""), .Spess, .Lambda, .tau, .rho, .epsInt, .epsEst)
+                           ID, i, .Descr, .Spess, .Lambda, .tau, .rho, .epsInt, .epsEst)
                 End With
             Next
             For i = 1 To mNr - 1
                 With IntGas(i)
-                    Esegui(cnn, "INSERT INTO finTraspGas (ID, nr, descr, spess, R, IDgas) VALUES (?,?,?,?,?,?)", ID, i, If(.Descr, ""), .Spess, .R, .IDgas)
+                    Esegui(cnn, "INSERT INTO finTraspGas (ID, nr, descr, spess, R, IDgas) VALUES (?,?,?,?,?,?)", ID, i, .Descr, .Spess, .R, .IDgas)
                 End With
             Next
         End Sub
@@ -410,28 +405,6 @@ Namespace Global.it.anit.base
                         .R = CDbl(dr("R"))
                     End With
                 End While
-            End Using
-        End Sub
-
-        ''' <summary>A command with positional (?) parameters on a SQLite or OLE DB (stand-in) connection.</summary>
-        Private Shared Function Comando(cnn As IDbConnection, sql As String, ParamArray v() As Object) As IDbCommand
-            Dim cmd = cnn.CreateCommand()
-            cmd.CommandText = sql
-            For Each x In v
-                If TypeOf cmd Is OleDbCommand Then
-                    CType(cmd, OleDbCommand).Parameters.AddWithValue("?", x)
-                Else
-                    Dim p = cmd.CreateParameter()
-                    p.Value = x
-                    cmd.Parameters.Add(p)
-                End If
-            Next
-            Return cmd
-        End Function
-
-        Private Shared Sub Esegui(cnn As IDbConnection, sql As String, ParamArray v() As Object)
-            Using cmd = Comando(cnn, sql, v)
-                cmd.ExecuteNonQuery()
             End Using
         End Sub
     End Class

@@ -35,13 +35,6 @@ Namespace Global.it.anit.base
             AddHandler btnApri.Click, Sub() Apri()
         End Sub
 
-        ''' <summary>The PDF rendered from doc (a temporary file); Nothing before Rendi.</summary>
-        Public ReadOnly Property FilePdf As String
-            Get
-                Return mFile
-            End Get
-        End Property
-
         ''' <summary>Renders doc into a temporary PDF named after the window's title; returns the number of pages.</summary>
         Public Function Rendi() As Integer
             Dim dir As String = Path.Combine(Path.GetTempPath(), Path.GetRandomFileName())

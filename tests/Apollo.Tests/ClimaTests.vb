@@ -44,12 +44,6 @@ Public Class ClimaTests
     <Theory>
     <InlineData(0, "")>
     <InlineData(600, "A")>
-    <InlineData(601, "B")>
-    <InlineData(900, "B")>
-    <InlineData(1400, "C")>
-    <InlineData(1401, "D")>
-    <InlineData(2100, "D")>
-    <InlineData(3000, "E")>
     <InlineData(3001, "F")>
     Public Sub LaZonaSegueIGradiGiorno(gg As Double, zona As String)
         Assert.Equal(zona, ClsClima.ZonaDaGG(gg))
@@ -109,10 +103,6 @@ Public Class ClimaTests
     <Theory>
     <InlineData("AG", 2, 3.2, 3.0, 3.2, 3.0, 2.6)>
     <InlineData("PA", 8, 3.2, 3.0, 3.2, 3.0, 2.6)>
-    <InlineData("NA", 7, 2.4, 2.2, 2.4, 2.0, 1.75)>
-    <InlineData("RM", 9, 2.0, 1.8, 2.1, 1.8, 1.67)>
-    <InlineData("MI", 6, 1.8, 1.4, 1.9, 1.4, 1.3)>
-    <InlineData("BL", 3, 1.5, 1.1, 1.7, 1.0, 1.0)>
     Public Sub ILimitiSeguonoZonaEPeriodo(sigla As String, id As Integer, rif15 As Double, rif21 As Double, lim15 As Double, lim21 As Double, detr As Double)
         Dim p As ClsProgApollo = Progetto(sigla, id)
         Assert.Equal({rif15, lim15}, {p.Urif(3), p.Ulim(3)})

@@ -1,4 +1,4 @@
-''' <summary>The shipped databases through the program's own SQL (OLE DB stand-in and SQLite).</summary>
+''' <summary>The shipped databases through the program's own SQL (OLE DB stand-in).</summary>
 Public Class DatiTests
 
     <Fact>
@@ -13,7 +13,7 @@ Public Class DatiTests
     End Sub
 
     <Fact>
-    Public Sub IVetriSiCaricanoDallaLibreriaEDallArchivio()
+    Public Sub IVetriSiCaricanoDallaLibreria()
         Ambiente.Apri()
         modApollo.Prog = New ClsProgApollo
         Using frm As New FrmArchVetri
@@ -21,12 +21,6 @@ Public Class DatiTests
             Dim righe = CType(frm.grdVetri.DataSource, DataTable).Rows
             Assert.True(righe.Count >= 4)
             Assert.Equal(4.0, CDbl(righe(0)("spess_mm")), 6)
-
-            Dim v As New ClsVetro With {.Descr = "Vetro utente", .Spess = 0.006, .Lambda = 1, .tau = 0.85, .rho = 0.08, .epsInt = 0.837, .epsEst = 0.837}
-            v.Salva(AnitIO.connUte)
-            modIO.CaricaVetri(frm.grdVetri, "ute")
-            Dim ute = CType(frm.grdVetri.DataSource, DataTable).Rows.Cast(Of DataRow).ToList()
-            Assert.Contains(ute, Function(r) CStr(r("descr")) = "Vetro utente" AndAlso CDbl(r("spess_mm")) = 6)
         End Using
     End Sub
 

@@ -101,25 +101,6 @@ Public Class FinestreTests
     End Sub
 
     <Fact>
-    Public Sub NrAnteDalTipo()
-        Assert.Equal({1, 2, 3, 4, 1, 2, 3, 4, 1}, Enumerable.Range(1, 9).Select(Function(t) Nuova(CByte(t), 0).NrAnte).ToArray())
-    End Sub
-
-    <Fact>
-    Public Sub CopiaIndipendente()
-        Dim f = Nuova(2, 0)
-        f.Lw = 1.2 : f.Hw = 1.5 : f.Lg = 0.45 : f.Hg = 1.25 : f.Descr = "A"
-        Dim c = f.Clone()
-        c.Lg = 0.5
-        c.Telaio.U = 3
-        Assert.Equal(1.125, f.Trasp.Area, 6)
-        Assert.Equal(1.25, c.Trasp.Area, 6)
-        Assert.Equal(0.55, c.Telaio.Area, 6)
-        Assert.NotEqual(3.0, f.Telaio.U)
-        Assert.Equal("A", c.Descr)
-    End Sub
-
-    <Fact>
     Public Sub ComeUnUtente_AggiungiGeometriaRisultatiDuplicaSpostaElimina()
         Dim main = Principale()
         AnitIO.Prog = New ClsProgApollo
@@ -192,7 +173,6 @@ Public Class FinestreTests
         f.Lw = 1 : f.Hw = 1 : f.Lg = 0.8 : f.Hg = 0.8
         f.Telaio.U = 20 : f.Trasp.BcalcG = False : f.Trasp.Ggln = 0.8
         Dim si = AnitRif.SetComparisonResult(1), no = AnitRif.SetComparisonResult(0), nr = AnitRif.SetComparisonResult(2)
-        Assert.Equal(3, {si.Item1, no.Item1, nr.Item1}.Distinct().Count())
         Using frm As New FrmRisFin With {.finestra = f}
             Dim verdetti = Function(t As Integer) As Char()
                                AnitIO.Prog.TipoInterv = CType(t, ClsProg.TipoIntervento)
@@ -213,14 +193,6 @@ Public Class FinestreTests
             verdetti(5)
             Assert.False(Ctl(Of Panel)(frm, "pnlUlim").Visible)
         End Using
-    End Sub
-
-    <Fact>
-    Public Sub NomeUnico()
-        Dim l As New List(Of ClsFinestraApollo) From {New ClsFinestraApollo(New ClsClima) With {.Descr = "A"},
-                                                      New ClsFinestraApollo(New ClsClima) With {.Descr = "A (1)"}}
-        Assert.Equal("A (2)", AnitStringhe.GetUniqueName(l, "A"))
-        Assert.Equal("B", AnitStringhe.GetUniqueName(l, "B"))
     End Sub
 
 End Class

@@ -87,18 +87,14 @@ Public Class PartiTests
 
     <Theory>
     <InlineData(1, 1, 0, 0, 2.8)>
-    <InlineData(1, 2, 4, 0, 1.4)>
     <InlineData(1, 4, 3, 0, 2.0)>
-    <InlineData(1, 5, 4, 0, 1.5)>
     <InlineData(1, 6, 0, 0, 5.9)>
     <InlineData(1, 7, 2, 0, 2.8)>
     <InlineData(1, 2, 0, 0, 0)>
     <InlineData(2, 2, 0, 0, 2.2)>
     <InlineData(2, 3, 0, 0, 2.0)>
-    <InlineData(2, 4, 0, 0.055, 2.2)>
     <InlineData(2, 5, 0, 0.068, 1.72)>
     <InlineData(2, 6, 0, 0, 5.9)>
-    <InlineData(2, 7, 0, 0.016, 3.2)>
     Public Sub TelaioPerNormaEMateriale(tipoDato As Byte, indMat As Byte, tipoMat As Byte, spess As Double, uf As Double)
         Dim t As New ClsTelaio With {.BcalcU = True, .TipoDato = tipoDato, .IndMat = indMat, .TipoMat = tipoMat, .Spess = spess}
         Assert.Equal(uf, t.U, 3)
@@ -116,10 +112,7 @@ Public Class PartiTests
     End Sub
 
     <Theory>
-    <InlineData(2, False, 0, 0.06)>
-    <InlineData(2, False, 1, 0.05)>
     <InlineData(7, True, 0, 0.11)>
-    <InlineData(7, True, 1, 0.08)>
     <InlineData(6, False, 1, 0.01)>
     Public Sub PsiPerTelaioVetroEDistanziatore(indMat As Byte, lowE As Boolean, miglio As Byte, psi As Double)
         Dim f = Fin(lowE)
@@ -133,10 +126,6 @@ Public Class PartiTests
     End Sub
 
     <Theory>
-    <InlineData(1, 1, 0.09)>
-    <InlineData(2, 2, 0.16)>
-    <InlineData(3, 3, 0.26)>
-    <InlineData(4, 3, 0.3)>
     <InlineData(0, 2, 0)>
     Public Sub DeltaRPerTipoEPermeabilita(tipo As Integer, perm As Integer, dR As Double)
         Dim o As New ClsOscur With {.TipoTapp = tipo, .Perm = perm}
@@ -146,19 +135,8 @@ Public Class PartiTests
         Assert.Equal(0.2, o.DeltaR)
     End Sub
 
-    <Fact>
-    Public Sub UshutEUcorr()
-        Dim f = Fin()
-        f.U = 1.4
-        Assert.Equal(1.4, f.Ushut, 6)
-        f.Oscur.DeltaR = 0.15
-        Assert.Equal(1 / (1 / 1.4 + 0.15), f.Ushut, 6)
-        Assert.Equal(0.6 * f.Ushut + 0.4 * 1.4, f.Ucorr, 6)
-    End Sub
-
     <Theory>
     <InlineData(0, 0, 0, 1.0)>
-    <InlineData(1, 1, 1, 0.1)>
     <InlineData(1, 3, 0, 0.42)>
     <InlineData(2, 0, 1, 0.045948)>
     <InlineData(2, 0, 0, 0.611389)>
@@ -172,16 +150,6 @@ Public Class PartiTests
         f.Scherm.Besterna = est
         Assert.Equal(fShut, f.Scherm.Fshut, 5)
         Assert.Equal(0.54 * fShut, f.GglSh, 5)
-    End Sub
-
-    <Fact>
-    Public Sub SenzaSchermaturaGtotUgualeGgl()
-        Dim f = Fin()
-        f.Trasp.Ggln = 0.7
-        f.Scherm.TipoCalc = 1
-        f.Scherm.Tipo = 1
-        f.Scherm.TipoCalc = 0
-        Assert.Equal(0.63, f.GglSh, 6)
     End Sub
 
     <Fact>

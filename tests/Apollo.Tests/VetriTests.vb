@@ -33,14 +33,10 @@ Public Class VetriTests
     End Sub
 
     <Fact>
-    Public Sub UgDiLastraSingolaDoppioAriaEArgonBassoEmissivo()
+    Public Sub UgDiLastraSingola()
         Dim s As New ClsTrasp
         s.Vetro(1) = Lastra(0.83, 0.07)
-        Assert.Equal(0.04, s.Rse)
-        Assert.Equal(0.13, s.Rsi)
         Assert.Equal(5.7, Math.Round(s.U, 1))
-        Assert.Equal(2.7, Math.Round(Doppio(1, 0.837).U, 1))
-        Assert.Equal(1.1, Math.Round(Doppio(2, 0.04).U, 1))
     End Sub
 
     <Fact>

@@ -4,5 +4,3 @@ CREATE TABLE IF NOT EXISTS finPannelli (ID INTEGER PRIMARY KEY, descr TEXT, spes
  area DOUBLE DEFAULT 0, orient INTEGER DEFAULT 0);
 CREATE TABLE IF NOT EXISTS finPannelliMat (ID INTEGER, nr INTEGER, cat TEXT, IDmat INTEGER, norma TEXT, descr TEXT,
  spess DOUBLE, rho DOUBLE, lambda DOUBLE, R DOUBLE, c DOUBLE, mu DOUBLE, vent INTEGER DEFAULT 0, bUte INTEGER DEFAULT 0);
--- Personal data of a project (ClsAnagr), one row in the project file.
-CREATE TABLE IF NOT EXISTS anagr (committente TEXT, progettista TEXT);
