@@ -59,6 +59,8 @@ Namespace Global.it.anit.base
                     n += 1
                 Loop
             End Using
+            ' Mono draws nothing in a label lower than one line of its font.
+            lblNr.Height = Math.Max(lblNr.Height, lblNr.PreferredHeight)
             lblNr.Text = If(grd.Rows.Count = 0, "0 elementi caricati", $"{iIni + 1}-{iIni + grd.Rows.Count} di {n} elementi")
             btnSucc.Enabled = iIni + nRec < n
         End Sub

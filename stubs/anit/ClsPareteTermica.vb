@@ -271,49 +271,32 @@ Namespace Global.it.anit.base
             Return c
         End Function
 
-        ''' <summary>Command with the values bound in order (@p0, @p1...: by name in SQLite, by position in the OleDb stand-in).</summary>
-        Private Shared Function Comando(cnn As IDbConnection, sql As String, ParamArray v() As Object) As IDbCommand
-            Dim cmd As IDbCommand = cnn.CreateCommand()
-            cmd.CommandText = sql
-            For i = 0 To v.Length - 1
-                If TypeOf cmd Is OleDbCommand Then
-                    CType(cmd, OleDbCommand).Parameters.AddWithValue("@p" & i, v(i))
-                Else
-                    Dim p As IDbDataParameter = cmd.CreateParameter()
-                    p.ParameterName = "@p" & i
-                    p.Value = v(i)
-                    cmd.Parameters.Add(p)
-                End If
-            Next
-            Return cmd
-        End Function
-
         ''' <summary>Writes the panel under key ID into tabella and its layers (nr 1.. from outside) into tabellaMat,
         ''' replacing what that key held. The caller keeps the connection open.</summary>
         Public Sub SalvaDb(cnn As IDbConnection, ID As Integer, Optional tabella As String = "pannelli", Optional tabellaMat As String = "pannelliMat")
             CalcF()
-            Comando(cnn, $"DELETE FROM {tabella} WHERE ID=@p0", ID).ExecuteNonQuery()
-            Comando(cnn, $"DELETE FROM {tabellaMat} WHERE ID=@p0", ID).ExecuteNonQuery()
-            Comando(cnn, $"INSERT INTO {tabella} (ID, descr, spess, massaSup, U, area, orient) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)",
-                    ID, If(Descr, ""), Spess, MassaSup, U, Area, Orient).ExecuteNonQuery()
+            DbParti.Esegui(cnn, $"DELETE FROM {tabella} WHERE ID=@p0", ID)
+            DbParti.Esegui(cnn, $"DELETE FROM {tabellaMat} WHERE ID=@p0", ID)
+            DbParti.Esegui(cnn, $"INSERT INTO {tabella} (ID, descr, spess, massaSup, U, area, orient) VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6)",
+                           ID, If(Descr, ""), Spess, MassaSup, U, Area, Orient)
             For i = 0 To materiali.Count - 1
                 Dim m As ClsMateriale = materiali(i)
-                Comando(cnn, $"INSERT INTO {tabellaMat} (ID, nr, cat, IDmat, norma, descr, spess, rho, lambda, R, c, mu, vent, bUte) " &
-                        "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13)",
-                        ID, i + 1, m.cat, m.ID, m.Norma, m.Descr, m.Spess, m.Rho, m.Lambda, m.R, m.C, m.Mu, m.Vent, CInt(m.bUte)).ExecuteNonQuery()
+                DbParti.Esegui(cnn, $"INSERT INTO {tabellaMat} (ID, nr, cat, IDmat, norma, descr, spess, rho, lambda, R, c, mu, vent, bUte) " &
+                               "VALUES (@p0, @p1, @p2, @p3, @p4, @p5, @p6, @p7, @p8, @p9, @p10, @p11, @p12, @p13)",
+                               ID, i + 1, m.cat, m.ID, m.Norma, m.Descr, m.Spess, m.Rho, m.Lambda, m.R, m.C, m.Mu, m.Vent, CInt(m.bUte))
             Next
         End Sub
 
         ''' <summary>Reads the panel with key ID and its layers; nothing changes when the key is missing.</summary>
         Public Sub ApriDb(cnn As IDbConnection, ID As Integer, Optional tabella As String = "pannelli", Optional tabellaMat As String = "pannelliMat")
-            Using dr As IDataReader = Comando(cnn, $"SELECT * FROM {tabella} WHERE ID=@p0", ID).ExecuteReader()
+            Using cmd As IDbCommand = DbParti.Comando(cnn, $"SELECT * FROM {tabella} WHERE ID=@p0", ID), dr As IDataReader = cmd.ExecuteReader()
                 If Not dr.Read() Then Return
                 Descr = Convert.ToString(ClsMateriale.Campo(dr, "descr"))
                 mArea = Convert.ToDouble(If(ClsMateriale.Campo(dr, "area"), 0))
                 Orient = Convert.ToInt32(If(ClsMateriale.Campo(dr, "orient"), 0))
             End Using
             materiali.Clear()
-            Using dr As IDataReader = Comando(cnn, $"SELECT * FROM {tabellaMat} WHERE ID=@p0 ORDER BY nr", ID).ExecuteReader()
+            Using cmd As IDbCommand = DbParti.Comando(cnn, $"SELECT * FROM {tabellaMat} WHERE ID=@p0 ORDER BY nr", ID), dr As IDataReader = cmd.ExecuteReader()
                 Do While dr.Read()
                     Dim m As New ClsMateriale
                     m.Apri(dr)
@@ -338,8 +321,8 @@ Namespace Global.it.anit.base
         ''' <summary>Deletes an archived panel and its layers.</summary>
         Public Overrides Sub Elimina(cnn As SQLiteConnection, ID As Integer, Optional tabella As String = "", Optional sPrimaryKey As String = "")
             Dim t As String = If(tabella = "", "pannelli", tabella)
-            Comando(cnn, $"DELETE FROM {t} WHERE ID=@p0", ID).ExecuteNonQuery()
-            Comando(cnn, $"DELETE FROM {t}Mat WHERE ID=@p0", ID).ExecuteNonQuery()
+            DbParti.Esegui(cnn, $"DELETE FROM {t} WHERE ID=@p0", ID)
+            DbParti.Esegui(cnn, $"DELETE FROM {t}Mat WHERE ID=@p0", ID)
         End Sub
     End Class
 
