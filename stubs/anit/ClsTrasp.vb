@@ -306,39 +306,14 @@ Namespace Global.it.anit.base
             Return CType(CreaCopia(), ClsTrasp)
         End Function
 
-        ''' <summary>Saves the glazing in the user archive by Descr, asking before overwriting (as the panels do).</summary>
-        Public Overrides Sub Salva(cnn As SQLiteConnection, ByRef bSalva As AnitIO.Salva)
-            If String.IsNullOrEmpty(Descr) Then
-                MessageBox.Show("Inserisci la descrizione dell'elemento da salvare", "!", MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Exit Sub
-            End If
-            Dim ID As Integer = 1
-            Try
-                Using cmd As New SQLiteCommand("SELECT ID FROM finTrasp WHERE descr=@descr ORDER BY ID", cnn)
-                    cmd.Parameters.AddWithValue("@descr", Descr)
-                    Dim trovato = cmd.ExecuteScalar()
-                    If trovato IsNot Nothing Then
-                        If bSalva = AnitIO.Salva.Sovrascrivi OrElse bSalva = AnitIO.Salva.Chiedi Then
-                            Using f As New FrmSalvaProgToArch
-                                f.lblSalva.Text = $"Elemento '{Descr}' già presente, sovrascrivere?"
-                                f.ShowDialog()
-                                bSalva = f.DR
-                            End Using
-                            If bSalva < 0 Then Exit Sub
-                        ElseIf bSalva = AnitIO.Salva.Ignora Then
-                            If MessageBox.Show($"Elemento '{Descr}' già presente, sovrascrivere?", "Salva", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then Exit Sub
-                            bSalva = AnitIO.Salva.Sovrascrivi
-                        End If
-                        ID = CInt(trovato)
-                    Else
-                        cmd.CommandText = "SELECT IFNULL(MAX(ID), 0) + 1 FROM finTrasp"
-                        ID = CInt(cmd.ExecuteScalar())
-                        If bSalva <= 0 Then bSalva = AnitIO.Salva.Sovrascrivi
-                    End If
-                End Using
-            Catch ex As Exception
-                If ex.Message Like "*no such table*" Then CreaTabella(cnn, "finTrasp")
-            End Try
+        ''' <summary>The glazing archive: finTrasp (saving by description is the element's, ClsInvolucro.Archivio.vb).</summary>
+        Protected Overrides ReadOnly Property TabellaArch As String
+            Get
+                Return "finTrasp"
+            End Get
+        End Property
+
+        Protected Overrides Sub ScriviArch(cnn As SQLiteConnection, ID As Integer)
             SalvaDb(cnn, ID)
         End Sub
 

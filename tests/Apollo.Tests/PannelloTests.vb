@@ -4,7 +4,7 @@ Imports System.Reflection
 Public Class PannelloTests
 
     Public Sub New()
-        If AnitIO.conn.State <> ConnectionState.Open Then AnitIO.ApriConn()
+        Ambiente.Apri()
         If AnitIO.Prog Is Nothing Then AnitIO.Prog = New ClsProgApollo
     End Sub
 

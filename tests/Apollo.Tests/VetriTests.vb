@@ -90,7 +90,7 @@ Public Class VetriTests
 
     <Fact>
     Public Sub AggiungeUnVetroUtenteEleggeLaVecchiaColonnaEps()
-        AnitIO.ApriConn()
+        Ambiente.Apri()
         If AnitIO.Prog Is Nothing Then AnitIO.Prog = New ClsProgApollo
         Dim nome = "Vetro di prova " & Guid.NewGuid().ToString("N")
         Dim v As New ClsVetro With {.Descr = nome, .Spess = 0.006, .tau = 0.8, .rho = 0.1, .epsInt = 0.1}
@@ -129,7 +129,7 @@ Public Class VetriTests
 
     <Fact>
     Public Sub SalvaERiapreUnaSuperficieVetrata()
-        AnitIO.ApriConn()
+        Ambiente.Apri()
         Dim t = Doppio(2, 0.04)
         t.Descr = "Vetrata di prova " & Guid.NewGuid().ToString("N")
         t.Incl = 60
@@ -137,9 +137,14 @@ Public Class VetriTests
         Dim esito As AnitIO.Salva = AnitIO.Salva.Locale
         t.Salva(AnitIO.connUte, esito)
         Assert.Equal(AnitIO.Salva.Sovrascrivi, esito)
-        ' Saving again under the same name rewrites the same entry.
+        ' Saving again under the same name asks first; "Sì" rewrites the same entry.
+        Dim si As New Timer With {.Interval = 200}
+        AddHandler si.Tick, Sub() Application.OpenForms.OfType(Of FrmSalvaProgToArch).ToList().ForEach(Sub(d) d.AcceptButton.PerformClick())
+        si.Start()
         esito = AnitIO.Salva.Locale
         t.Salva(AnitIO.connUte, esito)
+        si.Stop()
+        Assert.Equal(AnitIO.Salva.Sovrascrivi, esito)
         Dim id As Integer
         Using cmd As New SQLiteCommand("SELECT ID FROM finTrasp WHERE descr=@d", AnitIO.connUte)
             cmd.Parameters.AddWithValue("@d", t.Descr)
