@@ -260,7 +260,7 @@ Partial Public Class ClsFinestraApollo
         tab.Rows.VerticalAlignment = MigraDocCore.DocumentObjectModel.Tables.VerticalAlignment.Center
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
         tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
-        If Not String.IsNullOrEmpty(Telaio.Descr) Then
+        If Not String.IsNullOrEmpty(Trasp.Descr) Then
             With tab.AddRow
                 .Cells(0).AddParagraph("Nome")
                 .Cells(1).AddParagraph(Trasp.Descr)
@@ -293,7 +293,7 @@ Partial Public Class ClsFinestraApollo
         tab.AddColumn("7cm").Shading.Color = AnitRtfRep.lightGray
         tab.AddColumn("10cm").Format.Alignment = MigraDocCore.DocumentObjectModel.ParagraphAlignment.Center
 
-        If Not String.IsNullOrEmpty(Telaio.Descr) Then
+        If Not String.IsNullOrEmpty(Pann.Descr) Then
             With tab.AddRow
                 .Cells(0).AddParagraph("Nome")
                 .Cells(1).AddParagraph(Pann.Descr)

@@ -71,11 +71,11 @@ Public Class FrmApriFin
         DisegnaChkSelInGrd(ChkSel, grd, colApollo, 0)
     End Sub
 
-    Private Sub GrdFin_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles grdFin.CurrentCellDirtyStateChanged
+    Private Sub GrdFin_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles grdFin.CurrentCellDirtyStateChanged, grdFin.CellContentClick
         ' Commits the checkbox edit at once, because a DataGridView keeps the new tick value
         ' pending until the cell is left, and the button checks below would otherwise read the old
-        ' value.
-        If grdFin.CurrentCell.RowIndex >= 0 AndAlso grdFin.CurrentCell.ColumnIndex >= grdFin.Columns.IndexOf(grdFin.Columns("colChk")) AndAlso grdFin.IsCurrentCellDirty Then
+        ' value. Mono raises no dirty-state change for a checkbox click: its content click commits too.
+        If grdFin.CurrentCell.RowIndex >= 0 AndAlso grdFin.CurrentCell.ColumnIndex >= grdFin.Columns.IndexOf(grdFin.Columns("colChk")) AndAlso (grdFin.IsCurrentCellDirty OrElse TypeOf e Is DataGridViewCellEventArgs) Then
             If grdFin.CurrentCell.ColumnIndex = grdFin.Columns.IndexOf(grdFin.Columns("colChk")) Then
                 grdFin.CommitEdit(DataGridViewDataErrorContexts.Commit)
                 btnApriMany.Enabled = grdFin.Rows.Cast(Of DataGridViewRow)().Any(Function(x) Convert.ToBoolean(x.Cells("colChk").Value))

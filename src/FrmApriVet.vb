@@ -20,7 +20,7 @@ Public Class FrmApriVet
     ''' Activated fires each time the form regains focus, so the list is reloaded and selection
     ''' cleared every time.
     ''' </summary>
-    Private Sub FrmApriVet_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmApriVet_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
 
         Dim ChId = "ID" 'nome chiave
         ' One row per distinct non-empty descr, the one with the lowest ID, so duplicates by name

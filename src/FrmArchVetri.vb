@@ -147,13 +147,13 @@ Public Class FrmArchVetri
     AnitForm.DisegnaChkSelInGrd(chkSel, grdVetri, 0)
   End Sub
 
-  Private Sub GrdVetri_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles grdVetri.CurrentCellDirtyStateChanged
+  Private Sub GrdVetri_CurrentCellDirtyStateChanged(sender As Object, e As EventArgs) Handles grdVetri.CurrentCellDirtyStateChanged, grdVetri.CellContentClick
     If grdVetri.CurrentCell.RowIndex < 0 OrElse
        grdVetri.CurrentCell.ColumnIndex < grdVetri.Columns.IndexOf(grdVetri.Columns("colChk")) OrElse
-       Not grdVetri.IsCurrentCellDirty OrElse
+       Not (grdVetri.IsCurrentCellDirty OrElse TypeOf e Is DataGridViewCellEventArgs) OrElse
        grdVetri.CurrentCell.ColumnIndex <> grdVetri.Columns.IndexOf(grdVetri.Columns("colChk")) Then Return
     ' A checkbox cell's new value is committed only when the cell is left, so it is committed here
-    ' to let the delete button see it right away.
+    ' to let the delete button see it right away (on a content click too: Mono raises no dirty-state change for it).
     grdVetri.CommitEdit(DataGridViewDataErrorContexts.Commit)
     btnElim.Enabled = grdVetri.Rows.Cast(Of DataGridViewRow).Any(Function(x) Convert.ToBoolean(x.Cells("colChk").Value))
   End Sub

@@ -119,7 +119,7 @@ Friend Class FrmClima
                 ' province.
                 cboProv.SelectedIndex = cboProv.FindString(.Sigla.Trim)
                 cboComune.SelectedValue = .ID
-                cboProv2.SelectedItem = cboProv2.FindString(.Sigla)
+                cboProv2.SelectedIndex = cboProv2.FindString(.Sigla)
             End If
 
 
@@ -163,6 +163,7 @@ Friend Class FrmClima
         cboComune.DisplayMember = "comune"
         cboComune.ValueMember = "ID"
         cboComune.DataSource = myTable
+        cboComune.SelectedIndex = -1
         ' The handler is reattached before the exact-match selection, so a found town refreshes
         ' coordinates and data. No match gives -1, which the handler ignores.
         AddHandler cboComune.SelectedIndexChanged, AddressOf CboComune_SelectedIndexChanged

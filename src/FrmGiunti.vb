@@ -51,6 +51,8 @@ Public Class FrmGiunti
     End Sub
 
     Private Sub BtnCalcPsi_Click(sender As Object, e As EventArgs) Handles btnCalcPsi.Click
+        ' No typed value (0): Psi gives the annex E value again.
+        finestra.GiuntoTrasp.Psi = 0
         txtPsiG.Text = finestra.GiuntoTrasp.Psi.ToString("0.000")
     End Sub
 End Class

@@ -344,9 +344,9 @@ Public Class FrmMainApollo
             End Select
         End If
         If frm Is Nothing Then Exit Sub
-        ' The active child gets no new Activated event, which loads its data: closed first (with the window it
-        ' still holds), it comes back new.
-        If ActiveMdiChild Is frm Then frm.Close() : TrvProg_AfterSelect(sender, e) : Exit Sub
+        ' A form already open gets no new Activated event (Mono raises none for a child brought back), which loads its
+        ' data: closed first (with the window it still holds), it comes back new.
+        If frm.Visible Then frm.Close() : TrvProg_AfterSelect(sender, e) : Exit Sub
         ' Every window form has a field finestra.
         If fin IsNot Nothing Then CObj(frm).finestra = fin
         frm.Show()

@@ -416,8 +416,10 @@ Public Class FrmVetri
 
         FrmArchVetri.ShowDialog()
 
-        ' The list is reloaded from the user source whatever source is currently selected.
-        CaricaVetri(grdVetri, "ute")
+        ' The list is reloaded from the user source whatever source is currently selected, and Aggiungi then reads
+        ' from that source.
+        provDati = "ute"
+        CaricaVetri(grdVetri, provDati)
 
     End Sub
 

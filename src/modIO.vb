@@ -92,7 +92,7 @@ Module modIO
             AnitForm.SendMessage(grd.Handle, 11, True, 0)
             grd.AutoSizeRowsMode = DataGridViewAutoSizeRowsMode.DisplayedCellsExceptHeaders
             grd.RowHeadersWidthSizeMode = DataGridViewRowHeadersWidthSizeMode.EnableResizing
-            grd.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
+            If grd.Rows.Count > 0 Then grd.AutoResizeRowHeadersWidth(DataGridViewRowHeadersWidthSizeMode.AutoSizeToAllHeaders)
             grd.Refresh()
             ' Leaves no cell selected after loading.
             grd.CurrentCell = Nothing

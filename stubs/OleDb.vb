@@ -235,14 +235,20 @@ Namespace Global.System.Data.OleDb
 
         Public Overrides Function ExecuteScalar() As Object
             Using cmd As SQLiteCommand = ToSQLite()
-                Return cmd.ExecuteScalar()
+                Return OleDbDataReader.Jet(cmd.ExecuteScalar())
             End Using
         End Function
     End Class
 
-    ''' <summary>Passes every call to the SQLite reader; closing it also frees its SQLite command.</summary>
+    ''' <summary>Passes every call to the SQLite reader; closing it also frees its SQLite command. Integers come back as
+    ''' Int32 where they fit, as Jet's Long columns did (SQLite gives Int64).</summary>
     Public Class OleDbDataReader
         Inherits DbDataReader
+
+        Friend Shared Function Jet(v As Object) As Object
+            If TypeOf v Is Long AndAlso CLng(v) >= Integer.MinValue AndAlso CLng(v) <= Integer.MaxValue Then Return CInt(v)
+            Return v
+        End Function
 
         Private ReadOnly r As SQLiteDataReader
         Private ReadOnly cmd As SQLiteCommand
@@ -258,13 +264,13 @@ Namespace Global.System.Data.OleDb
 
         Default Public Overrides ReadOnly Property Item(i As Integer) As Object
             Get
-                Return r(i)
+                Return Jet(r(i))
             End Get
         End Property
 
         Default Public Overrides ReadOnly Property Item(name As String) As Object
             Get
-                Return r(name)
+                Return Jet(r(name))
             End Get
         End Property
 
@@ -327,15 +333,20 @@ Namespace Global.System.Data.OleDb
         End Function
 
         Public Overrides Function GetFieldType(i As Integer) As Type
-            Return r.GetFieldType(i)
+            Dim t As Type = r.GetFieldType(i)
+            Return If(t Is GetType(Long), GetType(Integer), t)
         End Function
 
         Public Overrides Function GetValue(i As Integer) As Object
-            Return r.GetValue(i)
+            Return Jet(r.GetValue(i))
         End Function
 
         Public Overrides Function GetValues(values() As Object) As Integer
-            Return r.GetValues(values)
+            Dim n As Integer = r.GetValues(values)
+            For i As Integer = 0 To n - 1
+                values(i) = Jet(values(i))
+            Next
+            Return n
         End Function
 
         Public Overrides Function IsDBNull(i As Integer) As Boolean

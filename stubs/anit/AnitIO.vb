@@ -20,8 +20,17 @@ Namespace Global.it.anit.base
 
         ''' <summary>Program folder: holds DB\ (library and climate data), PROG\progApollo.mdb and MANUALE\.</summary>
         Public percorsoAppl As String = Path.GetDirectoryName(GetType(AnitIO).Assembly.Location)
-        ''' <summary>Per-user folder, where percorsoDb.txt is kept.</summary>
-        Public percorsoUte As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Apollo")
+        Private mPercorsoUte As String = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "Apollo")
+        ''' <summary>Per-user folder, where percorsoDb.txt is kept; made when missing, so the program can write there.</summary>
+        Public Property percorsoUte As String
+            Get
+                Directory.CreateDirectory(mPercorsoUte)
+                Return mPercorsoUte
+            End Get
+            Set(value As String)
+                mPercorsoUte = value
+            End Set
+        End Property
         ''' <summary>Folder of the user archive anitU.db.</summary>
         Public percorsoDb As String = LeggiPercorsoDb()
         Public old_percorsoDb As String = ""

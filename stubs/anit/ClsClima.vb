@@ -45,6 +45,8 @@ Namespace Global.it.anit.base
 
         Private mID As Integer, mSigla As String = "", mSiglaRif As String = "", mAlt As Double
         Private mIndNorma As Integer, mIndGG As Byte
+        ''' <summary>mID is a user location (localita.IDloc) already loaded, not a town.</summary>
+        Private mIDute As Boolean
         ' Reference data of the province (UNI 10349): station altitude, gradient [K/m], H daily [MJ/m²].
         Private mRifTe(12), mRifPv(12), mRifH(12) As Double
         Private mAltRif, mDelta, mVento, mTprogRif As Double, mEscurs As Double = 10, mGGdpr As Double
@@ -72,13 +74,16 @@ Namespace Global.it.anit.base
             Next
         End Sub
 
-        ''' <summary>Town (comuni.ID) or, with IndNorma &lt; 0, user location (localita.IDloc): setting it loads the location.</summary>
+        ''' <summary>Town (comuni.ID) or, with IndNorma &lt; 0, user location (localita.IDloc): setting it loads the location,
+        ''' unless it is the one already held (a typed altitude stays).</summary>
         Public Property ID As Integer
             Get
                 Return mID
             End Get
             Set(value As Integer)
+                If value = mID AndAlso mIDute = (mIndNorma < 0) Then Return
                 mID = value
+                mIDute = mIndNorma < 0
                 If mIndNorma < 0 Then
                     ApriDb(ConnCliUte, value)
                     Return
@@ -327,7 +332,7 @@ Namespace Global.it.anit.base
 
         ''' <summary>Loads user location ID from cnn: localita, then the hourly data (datiOrari) or the monthly ones.</summary>
         Public Sub ApriDb(cnn As IDbConnection, ID As Integer)
-            mID = ID
+            mID = ID : mIDute = True
             InizioUte(False)
             For Each r As DataRow In Leggi(cnn, "SELECT * FROM localita WHERE IDloc=?", ID).Rows
                 Comune = r("nome").ToString

@@ -12,7 +12,7 @@ Namespace Global.it.anit.base
         ' (41 and 46 blank separators; 45 is ΔR, its "R" is added by the report).
         Private Shared ReadOnly RigheLeg As String() = {
             "Temperatura media mensile dell'aria esterna|θ|e|°C", "Pressione parziale del vapore esterna|p|v,e|Pa",
-            "Umidità relativa media mensile esterna|UR||%", "Altitudine s.l.m.|z||m", "Latitudine|φ||°", "Longitudine|λ||°",
+            "Umidità relativa media mensile esterna|UR||-", "Altitudine s.l.m.|z||m", "Latitudine|φ||°", "Longitudine|λ||°",
             "Zona climatica|||", "Gradi giorno|GG||K·giorni", "Durata della stagione di riscaldamento|n|risc|giorni",
             "Temperatura esterna di progetto|θ|e,prog|°C", "Temperatura media della stagione di riscaldamento|θ|e,risc|°C",
             "Temperatura media annuale|θ|e,m|°C", "Irradianza media del mese di massima insolazione|I|m,s|W/m²",

@@ -22,4 +22,25 @@ Public Module Ambiente
         If senzaAvvio.Add(frm) Then RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "FrmMainPan_Load"), EventHandler)
         Return frm
     End Function
+
+    ''' <summary>Runs azione, which opens a modal dialog; rispondi answers it as a user would.</summary>
+    Public Sub ConDialogo(azione As Action, rispondi As Action(Of Form))
+        Dim t As New Timer With {.Interval = 300}
+        AddHandler t.Tick, Sub()
+                               Dim d = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
+                               If d IsNot Nothing Then t.Stop() : rispondi(d)
+                           End Sub
+        t.Start()
+        azione()
+        t.Stop()
+    End Sub
+
+    ''' <summary>A mouse click in the middle of a shown grid's cell, as the grid receives a user's.</summary>
+    Public Sub Clicca(grd As DataGridView, col As Integer, riga As Integer)
+        Dim r = grd.GetCellDisplayRectangle(col, riga, False)
+        Dim e As New MouseEventArgs(MouseButtons.Left, 1, r.X + r.Width \ 2, r.Y + r.Height \ 2, 0)
+        For Each m In {"OnMouseDown", "OnMouseClick", "OnMouseUp"}
+            GetType(DataGridView).GetMethod(m, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(grd, {e})
+        Next
+    End Sub
 End Module

@@ -10,11 +10,20 @@ Public Class ArchivioTests
         Implements IDisposable
         Public ReadOnly Testi As New List(Of String)
         Public Risposte As String() = {"Sì", "Yes", "OK"}
+        ''' <summary>The file a file dialog is answered with.</summary>
+        Public FileScelto As String
         Private ReadOnly fatte As New HashSet(Of Form)
         Private WithEvents tmr As New Windows.Forms.Timer With {.Interval = 100, .Enabled = True}
 
         Private Sub Tmr_Tick(sender As Object, e As EventArgs) Handles tmr.Tick
             For Each f As Form In Application.OpenForms.Cast(Of Form).Where(Function(x) x.Modal AndAlso fatte.Add(x)).ToList()
+                ' Mono's file dialog is a form of its own: the name is typed and Open pressed.
+                Dim fd = TryCast(f.GetType().GetField("owner", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f), FileDialog)
+                If fd IsNot Nothing Then
+                    CType(GetType(FileDialog).GetField("fileNameComboBox", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), ComboBox).Text = FileScelto
+                    CType(GetType(FileDialog).GetField("openSaveButton", BindingFlags.NonPublic Or BindingFlags.Instance).GetValue(fd), Button).PerformClick()
+                    Continue For
+                End If
                 Dim testo = f.GetType().GetField("msgbox_text", BindingFlags.NonPublic Or BindingFlags.Instance)?.GetValue(f)
                 Testi.Add(If(TypeOf f Is FrmSalvaProgToArch, CType(f, FrmSalvaProgToArch).lblSalva.Text, If(testo, f.Text).ToString))
                 Dim bottoni = f.Controls.OfType(Of Button)()
@@ -161,8 +170,8 @@ Public Class ArchivioTests
             frm.txtFiltro.Text = f.Descr.Substring(0, 20)
             Assert.Equal(1, frm.grdFin.Rows.Count)
             Assert.Equal(f.U.ToString("0.000"), CDbl(frm.grdFin.Rows(0).Cells(1).Value).ToString("0.000"))
-            frm.grdFin.Rows(0).Cells("colChk").Value = True
-            frm.btnApriMany.Enabled = True
+            ' One tick enables Apri.
+            Ambiente.Clicca(frm.grdFin, frm.grdFin.Columns("colChk").Index, 0)
             frm.btnApriMany.PerformClick()
         End Using
         Assert.Equal(Cifre(f), Cifre(aggiunte.Single()))
@@ -171,8 +180,7 @@ Public Class ArchivioTests
         Using frm As New FrmApriFin, u As New Utente
             frm.Show()
             frm.txtFiltro.Text = f.Descr
-            frm.grdFin.Rows(0).Cells("colChk").Value = True
-            frm.btnElim.Enabled = True
+            Ambiente.Clicca(frm.grdFin, frm.grdFin.Columns("colChk").Index, 0)
             frm.btnElim.PerformClick()
             Assert.Equal({"Eliminare gli elementi selezionati?"}, u.Testi)
             Assert.Equal(0, frm.grdFin.Rows.Count)
@@ -180,6 +188,27 @@ Public Class ArchivioTests
         For Each t In {"finestre", "finTelaio", "finGiunti", "finTrasp", "finPannelli", "finPannelliMat", "finOscur", "finScherm"}
             Assert.Equal(0, Conta($"SELECT COUNT(*) FROM {t} WHERE ID=@p0", id))
         Next
+    End Sub
+
+    <Fact>
+    Public Sub PercorsoArchivio_CambiatoDaUnNuovoUtente_PoiIlControlloDellaLicenza()
+        Dim frm = Principale()
+        AnitIO.Prog = New ClsProgApollo
+        Dim ute = AnitIO.percorsoUte
+        ' A new user: no per-user folder yet.
+        AnitIO.percorsoUte = Path.Combine(Path.GetTempPath(), $"utente{Guid.NewGuid():N}")
+        Try
+            Using u As New Utente With {.FileScelto = Path.Combine(AnitIO.percorsoDb, "anitU.db")}
+                GetType(FrmMainApollo).GetMethod("ImpostaPercorsoDatabaseToolStripMenuItem_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+                Assert.Equal({$"Selezionato il percorso '{AnitIO.percorsoDb}'", "Il software non è attivato. Il programma verrà chiuso."}, u.Testi)
+            End Using
+            ' The refusal ends the program's message loop: the quit it posts is taken here.
+            Application.DoEvents()
+            Assert.Equal(AnitIO.percorsoDb, File.ReadAllText(Path.Combine(AnitIO.percorsoUte, "percorsoDb.txt")))
+            Assert.Equal(ConnectionState.Open, AnitIO.connUte.State)
+        Finally
+            AnitIO.percorsoUte = ute
+        End Try
     End Sub
 
     <Fact>

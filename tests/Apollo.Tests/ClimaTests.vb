@@ -25,6 +25,47 @@ Public Class ClimaTests
         t.Stop()
     End Sub
 
+    ''' <summary>The form of a node of the tree, as the main window shows it.</summary>
+    Private Shared Function Nodo(Of T As Form)(nome As String) As T
+        Dim main = Ambiente.Principale()
+        main.TrvProg.SelectedNode = main.TrvProg.Nodes(0).Nodes(nome)
+        Return main.MdiChildren.OfType(Of T).Single()
+    End Function
+
+    ''' <summary>The user picks a province, then (if given) a town.</summary>
+    Private Shared Function Scegli(sigla As String, Optional comune As String = Nothing) As FrmClima
+        Dim frm = Nodo(Of FrmClima)("ndClimaEst")
+        frm.cboProv.Focus()
+        frm.cboProv.SelectedIndex = frm.cboProv.FindString(sigla)
+        If comune IsNot Nothing Then frm.cboComune.Focus() : frm.cboComune.SelectedIndex = frm.cboComune.FindStringExact(comune)
+        Return frm
+    End Function
+
+    <Fact>
+    Public Sub LaProvinciaCaricaIlSuoPrimoComune_EIDatiDellEdificioNeMostranoLaZona()
+        Principale()
+        AnitIO.Prog = New ClsProgApollo
+        For Each c In {("MI", "Milano", "122", "2404", "E"), ("NA", "Napoli", "17", "1034", "C")}
+            Dim frm = Scegli(c.Item1)
+            Assert.Equal({c.Item2, c.Item3, c.Item4, c.Item5}, {frm.cboComune.Text, frm.txtAlt.Text, frm.lblGG.Text, frm.lblZona.Text})
+            ' Dati dell'edificio, left open behind, shows the new zone.
+            Assert.Equal(c.Item5, Nodo(Of FrmDatiEdif)("ndEdificio").lblZona.Text)
+        Next
+    End Sub
+
+    <Fact>
+    Public Sub TornandoAiDatiClimaticiRestanoComuneQuotaEProvinciaDiRiferimento()
+        Principale()
+        AnitIO.Prog = New ClsProgApollo
+        Dim frm = Scegli("TO", "Sestriere")
+        frm.txtAlt.Text = "1500"
+        GetType(FrmClima).GetMethod("TxtAlt_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtAlt, EventArgs.Empty})
+        Nodo(Of FrmDatiEdif)("ndEdificio")
+        frm = Nodo(Of FrmClima)("ndClimaEst")
+        Assert.Equal({"Sestriere", "1500", "TO - TORINO"}, {frm.cboComune.Text, frm.txtAlt.Text, frm.cboProv2.Text})
+        Assert.Equal(1500, AnitIO.Prog.Clima.Alt)
+    End Sub
+
     <Fact>
     Public Sub UnComuneHaAltitudineCoordinateGGEZona()
         Dim c As ClsClima = Comune("MI", 6)

@@ -30,18 +30,6 @@ Public Class FinestreTests
         obj.GetType().GetMethod(metodo, BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(obj, args)
     End Sub
 
-    ''' <summary>Runs azione, which opens a modal dialog; rispondi answers it as a user would.</summary>
-    Private Shared Sub ConDialogo(azione As Action, rispondi As Action(Of Form))
-        Dim t As New Timer With {.Interval = 300}
-        AddHandler t.Tick, Sub()
-                               Dim d = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(f) f.Modal AndAlso f.Visible)
-                               If d IsNot Nothing Then t.Stop() : rispondi(d)
-                           End Sub
-        t.Start()
-        azione()
-        t.Stop()
-    End Sub
-
     Private Shared Function Figlio(Of T As Form)(main As FrmMainApollo) As T
         Return main.MdiChildren.OfType(Of T).Single()
     End Function
@@ -138,6 +126,7 @@ Public Class FinestreTests
 
         ' Duplicate (grid), move the copy up, make an empty description unique, delete one (tree menu).
         tree.SelectedNode = ndFin
+        lista = Figlio(Of FrmFinestre)(main)
         Dim grd = Ctl(Of DataGridView)(lista, "grdFinestre")
         Chiama(lista, "GrdFinestre_CellClick", grd, New DataGridViewCellEventArgs(7, 0))
         Assert.Equal("Nuovo serramento (1)", l(1).Descr)
@@ -148,6 +137,14 @@ Public Class FinestreTests
         Assert.Same(fin, l(1))
         Assert.Equal({"Nuovo serramento (1)", "Nuovo serramento"}, ndFin.Nodes.Cast(Of TreeNode).Select(Function(n) n.Text).ToArray())
         Assert.Equal("Nuovo serramento (1)", grd.Rows(0).Cells(0).Value)
+        ' A's Risultati, a form of B, then B's Risultati: B's own U_w.
+        l(0).Telaio.U = 2.0
+        Dim parte = Function(i As Integer, t As String) ndFin.Nodes(i).Nodes.Cast(Of TreeNode).Single(Function(n) n.Text = t)
+        For Each n In {parte(1, "Risultati"), parte(0, "Dati geometrici"), parte(0, "Risultati")}
+            tree.SelectedNode = n
+        Next
+        Assert.Equal(l(0).U.ToString("0.000"), Ctl(Of Label)(Figlio(Of FrmRisFin)(main), "lblU").Text)
+        Assert.NotEqual(l(1).U.ToString("0.000"), l(0).U.ToString("0.000"))
         For i = 1 To 0 Step -1
             tree.SelectedNode = ndFin.Nodes(i)
             ' Selected again, the open form comes back with the window of the node.

@@ -54,6 +54,11 @@ Public Class PartiTests
             Assert.Equal(0.06, frm.finestra.GiuntoTrasp.Psi, 3)
             frm.chkMiglio.Checked = True
             Assert.Equal(0.05.ToString("0.000"), frm.txtPsiG.Text)
+            ' A typed psi, then the button: the annex E value again, and used.
+            frm.txtPsiG.Text = "0.090"
+            GetType(Button).GetMethod("OnClick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm.btnCalcPsi, {EventArgs.Empty})
+            Assert.Equal(0.05.ToString("0.000"), frm.txtPsiG.Text)
+            Assert.Equal(0.05, frm.finestra.GiuntoTrasp.Psi, 3)
             frm.txtPsiP.Text = "0.1"
             Assert.Equal(0.1, frm.finestra.GiuntoPann.Psi)
         End Using

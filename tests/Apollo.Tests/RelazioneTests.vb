@@ -48,7 +48,11 @@ Public Class RelazioneTests
     Public Sub RelazioneDelSerramento_IntestazioneValoriEVerifiche()
         Dim pr = Progetto(ClsProg.TipoIntervento.Riqualificazione, "Finestra bagno")
         Dim fin = pr.Finestre(0)
+        ' Unnamed frame: the glazing and the panel keep their own names.
+        fin.BOpa = 1 : fin.Trasp.Descr = "4 BE - 16 Ar - 4" : fin.Pann.Descr = "Sandwich"
         Dim s = Pdf(fin.CreaDoc)
+        Assert.Matches("Nome\s+4 BE - 16 Ar - 4", s)
+        Assert.Matches("Nome\s+Sandwich", s)
         Assert.Contains("RELAZIONE - ANALISI SINGOLO SERRAMENTO", s)
         Assert.Contains("Serramento: Finestra bagno", s)
         Assert.Contains("Ψg [W/mK]", s)
@@ -59,10 +63,14 @@ Public Class RelazioneTests
     <Fact>
     Public Sub RelazioneDiProgetto_DueSerramentiSpuntati()
         Dim pr = Progetto(ClsProg.TipoIntervento.Riqualificazione, "Finestra A", "Finestra B")
+        pr.Clima.ID = 6
         Dim s = Pdf(pr.CreaDoc)
         Assert.Contains("RELAZIONE DI PROGETTO - ANALISI INVOLUCRO TRASPARENTE", s)
         Assert.Contains("LEGENDA", s)
         Assert.Contains("DATI CLIMATICI", s)
+        ' The relative humidity is written as a fraction, under the unit of a fraction.
+        Assert.Matches("\[°C\]\s+\[Pa\]\s+\[-\]", s)
+        Assert.Matches($"Gennaio\s+\S+\s+\S+\s+{Regex.Escape(pr.Clima.Mesi(1).Urel.ToString("0.0"))}\s", s)
         For i = 0 To 1
             Dim fin = pr.Finestre(i)
             Assert.Contains($"Serramento {i + 1}: {fin.Descr}", s)

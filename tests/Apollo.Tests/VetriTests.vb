@@ -128,6 +128,60 @@ Public Class VetriTests
     End Sub
 
     <Fact>
+    Public Sub ArchivioVetri_ListaVuota_UnaSpuntaElimina()
+        Ambiente.Apri()
+        If AnitIO.Prog Is Nothing Then AnitIO.Prog = New ClsProgApollo
+        Dim nome = "Da eliminare " & Guid.NewGuid().ToString("N")
+        Call New ClsVetro With {.Descr = nome, .Spess = 0.004, .tau = 0.8, .rho = 0.1}.Salva(AnitIO.connUte)
+        Using frm As New FrmArchVetri
+            frm.Show()
+            ' No manufacturer's glass: an empty list.
+            frm.rbtVetriAziende.Checked = True
+            Assert.Equal(0, frm.grdVetri.Rows.Count)
+            frm.rbtVetriUte.Checked = True
+            Dim riga = frm.grdVetri.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells("colDescr").Value) = nome)
+            Ambiente.Clicca(frm.grdVetri, frm.grdVetri.Columns("colChk").Index, riga.Index)
+            Ambiente.ConDialogo(Sub() frm.btnElim.PerformClick(), Sub(d) d.DialogResult = DialogResult.Yes)
+            Assert.DoesNotContain(nome, frm.grdVetri.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells("colDescr").Value)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SuperficieVetrata_IlVetroUtenteDopoArchivio_ELaVetrataRiapertaDaApri()
+        Ambiente.Principale().Show()
+        AnitIO.Prog = New ClsProgApollo
+        Dim nome = "Vetro utente " & Guid.NewGuid().ToString("N")
+        Call New ClsVetro With {.Descr = nome, .Spess = 0.005, .tau = 0.8, .rho = 0.1}.Salva(AnitIO.connUte)
+        Dim salvata = Doppio(1, 0.837)
+        salvata.Descr = "Vetrata " & Guid.NewGuid().ToString("N")
+        salvata.Salva(AnitIO.connUte, AnitIO.Salva.Locale)
+        Dim fin As New ClsFinestraApollo(AnitIO.Prog.Clima) With {.Tipo = 1}
+        Using frm As New FrmVetri With {.finestra = fin}
+            frm.Show()
+            ' Pane 1, Archivio, then a user glass.
+            Ambiente.Clicca(frm.grdSerr, 0, 1)
+            Ambiente.ConDialogo(Sub() frm.btnArch.PerformClick(), Sub(d) d.Close())
+            frm.grdVetri.CurrentCell = frm.grdVetri.Rows.Cast(Of DataGridViewRow).Single(Function(x) CStr(x.Cells("colDescr").Value) = nome).Cells(0)
+            frm.btnAggiungi.PerformClick()
+            Assert.Equal(nome, fin.Trasp.Vetro(1).Descr)
+            ' Apri lists the saved glazing and opens it.
+            fin.Trasp = New ClsTrasp
+            Dim elenco As String() = Nothing
+            Ambiente.ConDialogo(Sub() frm.BtnApri.PerformClick(),
+                                Sub(d)
+                                    Dim g = CType(d, FrmApriVet).grdSupVet
+                                    elenco = g.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells(0).Value)).ToArray()
+                                    Dim i = Array.IndexOf(elenco, salvata.Descr)
+                                    If i < 0 Then d.Close() : Return
+                                    Ambiente.Clicca(g, 0, i)
+                                    CType(d, FrmApriVet).btnApri.PerformClick()
+                                End Sub)
+            Assert.Contains(salvata.Descr, elenco)
+            Assert.Equal(salvata.Descr, fin.Trasp.Descr)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub SalvaERiapreUnaSuperficieVetrata()
         Ambiente.Apri()
         Dim t = Doppio(2, 0.04)
