@@ -82,8 +82,7 @@ Namespace Global.it.anit.base
             End Get
             Set(value As Integer)
                 If value = mID AndAlso mIDute = (mIndNorma < 0) Then Return
-                mID = value
-                mIDute = mIndNorma < 0
+                mID = value : mIDute = False
                 If mIndNorma < 0 Then
                     ApriDb(ConnCliUte, value)
                     Return
