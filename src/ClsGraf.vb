@@ -101,7 +101,8 @@ Public Class ClsGraf
         val = angMin
         g.DrawString(angMin.ToString, myfont, New SolidBrush(Color.Black), xAnt, dimY - ofY)
 
-        While (xnext < (angMax - angMin - salto) * mScalaX)
+        ' One tick every salto degrees between angMin and angMax, counted on the angle itself.
+        While (val < angMax - salto)
             xnext = xAnt + salto * mScalaX
             val += salto
             g.DrawLine(penna, xnext, ofY, xnext, dimY - ofY)
@@ -182,7 +183,8 @@ Public Class ClsGraf
 
             g.DrawLine(penna, xPix1, yPix1, xPix2, yPix2)
             myFont = New Font("Microsoft Sans Serif", 8, FontStyle.Regular)
-            g.DrawString(s, myFont, New SolidBrush(Color.Black), xPix2, yPix2)
+            g.DrawString(s, myFont, Brushes.Black, xPix2, yPix2)
+            myFont.Dispose()
 
         Catch
         End Try

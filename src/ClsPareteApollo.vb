@@ -44,7 +44,7 @@ Public Class ClsPareteApollo
 
                     f = Nothing
                     ' A negative dialog result means the user declined, so nothing is saved.
-                    If bSalva < 0 Then Exit Sub
+                    If bSalva < 0 Then R.Close() : Exit Sub
                 ElseIf bSalva = AnitIO.Salva.Ignora Then
                     If MessageBox.Show($"Elemento '{Descr}' già presente, sovrascrivere?", "Salva", MessageBoxButtons.YesNo, MessageBoxIcon.Question) = DialogResult.No Then
                         R.Close()
@@ -70,8 +70,9 @@ Public Class ClsPareteApollo
                 If bSalva <= 0 Then bSalva = AnitIO.Salva.Sovrascrivi
             End If
         Catch ex As Exception
-            ' When the table is missing it is created, and ID keeps its starting value 1.
-            If ex.Message Like "*no such table*" Then CreaTabella(cnn, "pannelli")
+            ' When the table is missing it is created, and ID keeps its starting value 1. Any other
+            ' error is shown and nothing is saved.
+            If ex.Message Like "*no such table*" Then CreaTabella(cnn, "pannelli") Else MessageBox.Show(ex.Message, "Salva", MessageBoxButtons.OK, MessageBoxIcon.Hand) : bSalva = AnitIO.Salva.No : Exit Sub
         End Try
 
         Salva(cnn, "pannelli", "pannelliMat", ID, 0)

@@ -272,8 +272,8 @@ Public Class ClsProgApollo
 
 
     Public Overrides Async Function Salva(cnn As OleDbConnection) As Task
-        ' The connection is always closed in Finally. Errors are only shown, not rethrown, so the
-        ' caller cannot tell that a save failed.
+        ' The connection is always closed in Finally. Errors are shown, then rethrown, so the
+        ' caller does not go on as if the project were saved.
         cnn.Open()
         Dim frm As FrmMainApollo = My.Forms.FrmMainApollo  '<-- Accedi al form principale
         Try
@@ -329,6 +329,7 @@ Public Class ClsProgApollo
                            End Sub).ConfigureAwait(False)
         Catch ex As Exception
             MessageBox.Show($"Errore durante il salvataggio: {ex.Message}", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Throw
         Finally
             cnn.Close()
             ' After ConfigureAwait(False) this can run off the UI thread, so the bar is hidden
@@ -377,12 +378,13 @@ Public Class ClsProgApollo
                            End Sub).ConfigureAwait(False)
         Catch ex As Exception
             MessageBox.Show($"Errore durante l'apertura: {ex.Message}", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' A project that failed to load is not returned: the caller gets an empty one.
+            Return New ClsProgApollo
         Finally
             cnn.Close()
         End Try
 
-        ' Me is returned even after an error, which is only shown. Finestre keeps the windows
-        ' added before the failure and is not cleared first, so loading appends.
+        ' Finestre is not cleared first, so loading appends.
         Return Me
     End Function
 
@@ -424,11 +426,12 @@ Public Class ClsProgApollo
                            End Sub).ConfigureAwait(False)
         Catch ex As Exception
             MessageBox.Show($"Errore durante l'apertura: {ex.Message}", "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            ' A project that failed to load is not returned: the caller gets an empty one.
+            Return New ClsProgApollo
         Finally
             cnn.Close()
         End Try
-        ' As in the SQLite overload, Me is returned even when loading failed, and windows are
-        ' appended to Finestre.
+        ' As in the SQLite overload, windows are appended to Finestre.
         Return Me
     End Function
 

@@ -37,26 +37,32 @@ Public Class FrmApriPan
             dtr = qry.ExecuteReader
         End Try
 
-        With grdPar
+        ' The reader and its command are released on an error too, so the shared connection is
+        ' left free.
+        Try
+            With grdPar
 
-            'aggiorno le dimensioni e metto in griglia
-            .Rows.Clear()
-            btnApri.Enabled = False
-            Do While dtr.Read
+                'aggiorno le dimensioni e metto in griglia
+                .Rows.Clear()
+                btnApri.Enabled = False
+                Do While dtr.Read
 
-                .Rows.Add()
-                .Rows(.RowCount - 1).HeaderCell.Value = dtr.Item(ordStr).ToString
-                .Rows(.RowCount - 1).Cells(0).Value = dtr.Item("descr").ToString
-                .Rows(.RowCount - 1).Cells(1).Value = CDbl(dtr.Item("spess"))
-                .Rows(.RowCount - 1).Cells(2).Value = CDbl(dtr.Item("massaSup"))
-                .Rows(.RowCount - 1).Cells(3).Value = CDbl(dtr.Item("U"))
+                    .Rows.Add()
+                    .Rows(.RowCount - 1).HeaderCell.Value = dtr.Item(ordStr).ToString
+                    .Rows(.RowCount - 1).Cells(0).Value = dtr.Item("descr").ToString
+                    .Rows(.RowCount - 1).Cells(1).Value = CDbl(dtr.Item("spess"))
+                    .Rows(.RowCount - 1).Cells(2).Value = CDbl(dtr.Item("massaSup"))
+                    .Rows(.RowCount - 1).Cells(3).Value = CDbl(dtr.Item("U"))
 
-            Loop
+                Loop
 
-            .CurrentCell = Nothing
-            .ClearSelection()
-        End With
-        dtr.Close()
+                .CurrentCell = Nothing
+                .ClearSelection()
+            End With
+        Finally
+            dtr.Close()
+            qry.Dispose()
+        End Try
 
         grdMat.Rows.Clear()
 

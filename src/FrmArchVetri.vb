@@ -16,8 +16,8 @@ Public Class FrmArchVetri
       From x As DataGridViewRow
       In grdVetri.Rows
       Where CBool(x.Cells("colChk").Value)
-      ' This is the ID that CellFormatting put into the header cell.
-      id = CInt(riga.HeaderCell.Value)
+      ' The ID of the bound row: CellFormatting fills the header cell only of the rows painted so far.
+      id = CInt(CType(riga.DataBoundItem, DataRowView).Row("ID"))
       cmd.CommandText = $"DELETE FROM vetri WHERE ID={id}"
       cmd.ExecuteNonQuery()
     Next
@@ -176,27 +176,27 @@ Public Class FrmArchVetri
 
   Private Sub TxtSpess_TextChanged(sender As Object, e As EventArgs) Handles txtSpess.TextChanged
     ' Millimetres entered are stored as metres, e.g. 4 becomes 0.004.
-    vet.Spess = AnitUtil.Val(txtSpess.Text) / 1000
+    vet.Spess = AnitUtil.Val(AnitUtil.VirgPunto(txtSpess.Text)) / 1000
   End Sub
 
   Private Sub TxtLambda_TextChanged(sender As Object, e As EventArgs) Handles txtLambda.TextChanged
-    vet.Lambda = AnitUtil.Val(txtLambda.Text)
+    vet.Lambda = AnitUtil.Val(AnitUtil.VirgPunto(txtLambda.Text))
   End Sub
 
   Private Sub TxtEpsInt_TextChanged(sender As Object, e As EventArgs) Handles txtEpsInt.TextChanged
-    vet.epsInt = AnitUtil.Val(txtEpsInt.Text)
+    vet.epsInt = AnitUtil.Val(AnitUtil.VirgPunto(txtEpsInt.Text))
   End Sub
 
   Private Sub TxtEpsEst_TextChanged(sender As Object, e As EventArgs) Handles txtEpsEst.TextChanged
-    vet.epsEst = AnitUtil.Val(txtEpsEst.Text)
+    vet.epsEst = AnitUtil.Val(AnitUtil.VirgPunto(txtEpsEst.Text))
   End Sub
 
   Private Sub TxtTau_TextChanged(sender As Object, e As EventArgs) Handles txtTau.TextChanged
-    vet.tau = AnitUtil.Val(txtTau.Text)
+    vet.tau = AnitUtil.Val(AnitUtil.VirgPunto(txtTau.Text))
   End Sub
 
   Private Sub TxtRho_TextChanged(sender As Object, e As EventArgs) Handles txtRho.TextChanged
-    vet.rho = AnitUtil.Val(txtRho.Text)
+    vet.rho = AnitUtil.Val(AnitUtil.VirgPunto(txtRho.Text))
   End Sub
 
 End Class

@@ -109,6 +109,8 @@ Friend Class FrmClima
         ' Checked = True. That runs the panel setup even if the button was already checked. Tags
         ' 0, 1 and -1 map to IndNorma.
         bLoading = False
+        ' The selections below only show the stored climate: their handlers leave it as it is.
+        bSyncing = True
         With Prog.Clima
             Dim rbtList = grpClima.Controls.OfType(Of RadioButton).ToList
             rbtList.ForEach(Sub(x) x.Checked = False)
@@ -119,7 +121,7 @@ Friend Class FrmClima
                 ' province.
                 cboProv.SelectedIndex = cboProv.FindString(.Sigla.Trim)
                 cboComune.SelectedValue = .ID
-                cboProv2.SelectedIndex = cboProv2.FindString(.Sigla)
+                cboProv2.SelectedIndex = cboProv2.FindString(.SiglaRif)
             End If
 
 
@@ -262,11 +264,11 @@ Friend Class FrmClima
             Exit Sub
         End If
 
-        Prog.Clima.LatGr = AnitUtil.Val(txtLatGr.Text)
+        Prog.Clima.LatGr = AnitUtil.Val(AnitUtil.VirgPunto(txtLatGr.Text))
 
-        ' When the typed degrees no longer match CInt(Lat), minutes and seconds are cleared so
-        ' stale values do not combine with new degrees.
-        If CInt(Prog.Clima.Lat) <> Prog.Clima.LatGr Then
+        ' When the typed degrees no longer match the whole degrees of Lat, minutes and seconds are
+        ' cleared so stale values do not combine with new degrees.
+        If Fix(Prog.Clima.Lat) <> Prog.Clima.LatGr Then
             Prog.Clima.LatMin = 0
             Prog.Clima.LatSec = 0
             txtLatPr.Text = ""
@@ -296,9 +298,9 @@ Friend Class FrmClima
             Exit Sub
         End If
 
-        Prog.Clima.LongGr = AnitUtil.Val(txtLongGr.Text)
+        Prog.Clima.LongGr = AnitUtil.Val(AnitUtil.VirgPunto(txtLongGr.Text))
 
-        If CInt(Prog.Clima.Longitudine) <> Prog.Clima.LongGr Then
+        If Fix(Prog.Clima.Longitudine) <> Prog.Clima.LongGr Then
             Prog.Clima.LongMin = 0
             Prog.Clima.LongSec = 0
 
@@ -457,8 +459,9 @@ Friend Class FrmClima
     End Sub
 
     Private Sub BtnDbUte_Click(sender As Object, e As EventArgs) Handles BtnDbUte.Click
-        Dim Frm As New it.anit.base.FrmLocUte
-        Frm.ShowDialog()
+        Using Frm As New it.anit.base.FrmLocUte
+            Frm.ShowDialog()
+        End Using
         ' The list is reloaded because the archive dialog may have added or removed locations.
         CaricaLocalita()
     End Sub

@@ -149,7 +149,7 @@ Public Class FrmDatiEdif
 
     Private Sub GrdUlimUte_CellEndEdit(sender As Object, e As DataGridViewCellEventArgs) Handles GrdUlimUte.CellEndEdit
         If e.RowIndex < 0 Then Exit Sub
-        Prog.Uute = AnitUtil.Val(GrdUlimUte.Rows(0).Cells(0).Value.ToString)
+        Prog.Uute = AnitUtil.Val(AnitUtil.VirgPunto(Convert.ToString(GrdUlimUte.Rows(0).Cells(0).Value)))
     End Sub
 
 End Class

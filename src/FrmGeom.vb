@@ -145,30 +145,30 @@ Public Class FrmGeom
 
     Private Sub TxtLw_KeyUp(sender As Object, e As EventArgs) Handles txtLw.KeyUp
         ' Each key press stores the value at once, and the derived areas follow it.
-        finestra.Lw = AnitUtil.Val(txtLw.Text)
+        finestra.Lw = AnitUtil.Val(AnitUtil.VirgPunto(txtLw.Text))
         ScriviA()
         Controllo()
     End Sub
 
     Private Sub TxtHw_KeyUp(sender As Object, e As EventArgs) Handles txtHw.KeyUp
-        finestra.Hw = AnitUtil.Val(txtHw.Text)
+        finestra.Hw = AnitUtil.Val(AnitUtil.VirgPunto(txtHw.Text))
         ScriviA()
         Controllo()
     End Sub
 
     Private Sub TxtLg_KeyUp(sender As Object, e As EventArgs) Handles txtLg.KeyUp
-        finestra.Lg = AnitUtil.Val(txtLg.Text)
+        finestra.Lg = AnitUtil.Val(AnitUtil.VirgPunto(txtLg.Text))
         ScriviA()
         Controllo()
     End Sub
     Private Sub TxtHg1_KeyUp(sender As Object, e As EventArgs) Handles txtHg1.KeyUp
-        finestra.Hg = AnitUtil.Val(txtHg1.Text)
+        finestra.Hg = AnitUtil.Val(AnitUtil.VirgPunto(txtHg1.Text))
         ScriviA()
         Controllo()
     End Sub
 
     Private Sub TxtHg2_KeyUp(sender As Object, e As EventArgs) Handles txtHg2.KeyUp
-        finestra.Hg2 = AnitUtil.Val(txtHg2.Text)
+        finestra.Hg2 = AnitUtil.Val(AnitUtil.VirgPunto(txtHg2.Text))
         ScriviA()
         Controllo()
     End Sub
@@ -176,7 +176,7 @@ Public Class FrmGeom
     Private Sub TxtAw_KeyUp(sender As Object, e As KeyEventArgs) Handles txtAw.KeyUp
         ' Setting the overall area changes the frame, glass and panel areas, but the joint lengths
         ' are not redrawn.
-        finestra.Area = AnitUtil.Val(txtAw.Text)
+        finestra.Area = AnitUtil.Val(AnitUtil.VirgPunto(txtAw.Text))
         lblAf.Text = finestra.Telaio.Area.ToString("0.00")
         txtAg.Text = finestra.Trasp.Area.ToString("0.00")
         txtAp.Text = finestra.Pann.Area.ToString("0.00")
@@ -185,13 +185,13 @@ Public Class FrmGeom
 
     Private Sub TxtAg_KeyUp(sender As Object, e As KeyEventArgs) Handles txtAg.KeyUp
         ' Only the frame area depends on the glass area here.
-        finestra.Trasp.Area = AnitUtil.Val(txtAg.Text)
+        finestra.Trasp.Area = AnitUtil.Val(AnitUtil.VirgPunto(txtAg.Text))
         lblAf.Text = finestra.Telaio.Area.ToString("0.00")
         Controllo()
     End Sub
 
     Private Sub TxtAp_KeyUp(sender As Object, e As KeyEventArgs) Handles txtAp.KeyUp
-        finestra.Pann.Area = AnitUtil.Val(txtAp.Text)
+        finestra.Pann.Area = AnitUtil.Val(AnitUtil.VirgPunto(txtAp.Text))
         lblAf.Text = finestra.Telaio.Area.ToString("0.00")
         Controllo()
     End Sub
@@ -199,10 +199,10 @@ Public Class FrmGeom
     ''' Joint lengths feed no other field on this form, so nothing else is refreshed.
     ''' </summary>
     Private Sub TxtLunghG_KeyUp(sender As Object, e As KeyEventArgs) Handles txtLunghG.KeyUp
-        finestra.GiuntoTrasp.LunghTot = AnitUtil.Val(txtLunghG.Text)
+        finestra.GiuntoTrasp.LunghTot = AnitUtil.Val(AnitUtil.VirgPunto(txtLunghG.Text))
     End Sub
     Private Sub TxtLunghP_KeyUp(sender As Object, e As KeyEventArgs) Handles txtLunghP.KeyUp
-        finestra.GiuntoPann.LunghTot = AnitUtil.Val(txtLunghP.Text)
+        finestra.GiuntoPann.LunghTot = AnitUtil.Val(AnitUtil.VirgPunto(txtLunghP.Text))
     End Sub
 
     Private Sub TxtDescr_Validated(sender As Object, e As EventArgs) Handles txtDescr.Validated

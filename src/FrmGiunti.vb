@@ -21,14 +21,18 @@ Public Class FrmGiunti
                 grpPannello.Left = 15
         End Select
         lblLg.Text = finestra.GiuntoTrasp.LunghTot.ToString("0.00")
-        ' Assigning the text raises TxtPsiG_TextChanged, which writes the rounded text back into
-        ' Psi, so 0.0456 becomes 0.046 after each activation.
+        ' The TextChanged handlers are detached while the values are shown, so the rounded text
+        ' is not written back into Psi (0.0456 stays 0.0456).
+        RemoveHandler txtPsiG.TextChanged, AddressOf TxtPsiG_TextChanged
         txtPsiG.Text = finestra.GiuntoTrasp.Psi.ToString("0.000")
         ' CheckedChanged fires only when the value differs, and that handler overwrites txtPsiG
         ' again.
         chkMiglio.Checked = finestra.GiuntoTrasp.BMiglio = 1
+        AddHandler txtPsiG.TextChanged, AddressOf TxtPsiG_TextChanged
         lblLp.Text = finestra.GiuntoPann.LunghTot.ToString("0.00")
+        RemoveHandler txtPsiP.TextChanged, AddressOf TxtPsiP_TextChanged
         txtPsiP.Text = finestra.GiuntoPann.Psi.ToString("0.000")
+        AddHandler txtPsiP.TextChanged, AddressOf TxtPsiP_TextChanged
     End Sub
 
     Private Sub ChkMiglio_CheckedChanged(sender As Object, e As EventArgs) Handles chkMiglio.CheckedChanged
@@ -43,11 +47,11 @@ Public Class FrmGiunti
     End Sub
 
     Private Sub TxtPsiP_TextChanged(sender As Object, e As EventArgs) Handles txtPsiP.TextChanged
-        finestra.GiuntoPann.Psi = AnitUtil.Val(txtPsiP.Text)
+        finestra.GiuntoPann.Psi = AnitUtil.Val(AnitUtil.VirgPunto(txtPsiP.Text))
     End Sub
 
     Private Sub TxtPsiG_TextChanged(sender As Object, e As EventArgs) Handles txtPsiG.TextChanged
-        finestra.GiuntoTrasp.Psi = AnitUtil.Val(txtPsiG.Text)
+        finestra.GiuntoTrasp.Psi = AnitUtil.Val(AnitUtil.VirgPunto(txtPsiG.Text))
     End Sub
 
     Private Sub BtnCalcPsi_Click(sender As Object, e As EventArgs) Handles btnCalcPsi.Click

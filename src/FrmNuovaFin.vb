@@ -23,7 +23,11 @@ Public Class frmNuovaFin
 
     End Sub
 
-    Private Sub CboCat_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboCat.SelectedIndexChanged
+    ''' <summary>
+    ''' The choice is taken when the list closes on an item, so moving through it with the arrow
+    ''' keys or the mouse wheel only shows the entries.
+    ''' </summary>
+    Private Sub CboCat_DropDownClosed(sender As Object, e As EventArgs) Handles cboCat.DropDownClosed
         If cboCat.SelectedIndex >= 0 Then
             Dim lbl As New KeyValuePair(Of String, String)
             lbl = catKeyValue(cboCat.SelectedIndex)
@@ -50,8 +54,8 @@ Public Class frmNuovaFin
     End Sub
 
     Private Sub FrmNuovaFin_Activated(sender As Object, e As EventArgs) Handles Me.Activated
-        ' Setting -1 raises SelectedIndexChanged, which skips negative indexes; clearing
-        ' DialogResult keeps a reused form from returning the previous OK.
+        ' The list starts with no entry chosen; clearing DialogResult keeps a reused form from
+        ' returning the previous OK.
         cboCat.SelectedIndex = -1
         ActiveControl = Nothing
         DialogResult = Windows.Forms.DialogResult.None

@@ -50,9 +50,9 @@ Public Class FrmOscur
 
 	Private Sub TxtDeltaR_KeyUp(sender As Object, e As EventArgs) Handles txtDeltaR.KeyUp
 
-		' Val reads only a leading number with a dot as decimal separator: "0,15" and empty text
-		' give 0.
-		finestra.Oscur.DeltaR = Val(txtDeltaR.Text)
+		' Val reads only a leading number with a dot as decimal separator, so a comma (as the
+		' Italian culture shows "0,15") becomes a dot first; empty text gives 0.
+		finestra.Oscur.DeltaR = Val(VirgPunto(txtDeltaR.Text))
 		lblUshut.Text = finestra.Ushut.ToString("0.000")
 		lblUcorr.Text = finestra.Ucorr.ToString("0.000")
 

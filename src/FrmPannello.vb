@@ -452,7 +452,10 @@ Partial Public Class FrmPannello
                 End Try
 
             End With
-        Catch
+        Catch ex As Exception
+            ' A grid that cannot be built is not followed by results and a graph as if it were.
+            MessageBox.Show(ex.Message, "Errore", MessageBoxButtons.OK, MessageBoxIcon.Error)
+            Exit Sub
         End Try
 
         ' CalcF runs after the layer rows are built and before U is read for the results grid.
@@ -520,6 +523,7 @@ Partial Public Class FrmPannello
             Do While reader.Read
                 .Items.Add(reader("cat").ToString & " - " & reader("descr").ToString)
             Loop
+            reader.Close()
         End With
     End Sub
 

@@ -325,7 +325,9 @@ Partial Public Class FrmRadI
         Dim xPadded As Single = rectBounds.Left + ((rectBounds.Width - tSize.Width) / 2)
         Dim yPadded As Single = rectBounds.Top + ((rectBounds.Height - tSize.Height) / 2)
         e.Graphics.DrawString(TooltipText, e.Font, Brushes.Black, xPadded, yPadded)
-        e.Graphics.DrawRectangle(New Pen(TooltipColor) With {.Width = 5}, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        Using penna As New Pen(TooltipColor) With {.Width = 5}
+            e.Graphics.DrawRectangle(penna, New Rectangle(0, 0, e.Bounds.Width - 1, e.Bounds.Height - 1))
+        End Using
         e.DrawBorder()
     End Sub
 

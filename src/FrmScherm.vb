@@ -86,7 +86,8 @@ Public Class FrmScherm
         grp11300.Visible = True
         With finestra.Scherm
             cboTenda.SelectedIndex = -1
-            cboTenda.SelectedIndex = .Tipo
+            ' A UNI EN 13363-1 colour kept shifted (5 to 8) has no entry here, so none is selected.
+            cboTenda.SelectedIndex = If(.Tipo < cboTenda.Items.Count, .Tipo, -1)
             cboTrasm.SelectedIndex = -1
             cboTrasm.SelectedIndex = .Btrasm - 1
             grp11300Besterna.Controls.OfType(Of RadioButton)().ToList().ForEach(Sub(x) x.Checked = False)
@@ -96,14 +97,14 @@ Public Class FrmScherm
     End Sub
 
     ''' <summary>
-    ''' Both lists write their index straight into Scherm.Tipo. Derived values are read back only
-    ''' after the assignment.
+    ''' Both lists write their index into Scherm.Tipo (a colour stored above 3 keeps its shift of 5,
+    ''' the inverse of Carica13363). Derived values are read back only after the assignment.
     ''' </summary>
     Private Sub CboTipo_SelectedIndexChanged(sender As Object, e As EventArgs) Handles cboTenda.SelectedIndexChanged, cboColore.SelectedIndexChanged
         Dim cbo As ComboBox = DirectCast(sender, ComboBox)
         If cbo.SelectedIndex >= 0 Then
             With finestra
-                .Scherm.Tipo = cbo.SelectedIndex
+                .Scherm.Tipo = cbo.SelectedIndex + If(cbo Is cboColore AndAlso .Scherm.Tipo > 3, 5, 0)
                 If .Scherm.TipoCalc = 1 Then
                     txtRid.Text = .Scherm.Fshut.ToString("0.000")
                 Else
@@ -150,8 +151,9 @@ Public Class FrmScherm
         With finestra
             ' KeyUp fires on every key, so the value typed here replaces Fshut while the user is
             ' still typing.
-            .Scherm.Fshut = AnitUtil.Val(txtRid.Text)
+            .Scherm.Fshut = AnitUtil.Val(AnitUtil.VirgPunto(txtRid.Text))
             lblGglSh.Text = .GglSh.ToString("0.000")
+            lblFshut.Text = .Scherm.Fshut.ToString("0.000")
         End With
     End Sub
 
@@ -168,7 +170,7 @@ Public Class FrmScherm
 
     Private Sub TxtTau_KeyUp(sender As Object, e As EventArgs) Handles txtTau.KeyUp
         With finestra
-            .Scherm.Tau = AnitUtil.Val(txtTau.Text)
+            .Scherm.Tau = AnitUtil.Val(AnitUtil.VirgPunto(txtTau.Text))
             lblGglSh.Text = .GglSh.ToString("0.000")
             lblFshut.Text = .Scherm.Fshut.ToString("0.000")
         End With
@@ -176,7 +178,7 @@ Public Class FrmScherm
 
     Private Sub TxtRho_KeyUp(sender As Object, e As EventArgs) Handles txtRho.KeyUp
         With finestra
-            .Scherm.Rho = AnitUtil.Val(txtRho.Text)
+            .Scherm.Rho = AnitUtil.Val(AnitUtil.VirgPunto(txtRho.Text))
             lblGglSh.Text = .GglSh.ToString("0.000")
             lblFshut.Text = .Scherm.Fshut.ToString("0.000")
         End With

@@ -14,10 +14,12 @@ Public Class FrmTelai
     Private Sub FrmTelai_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         txtDescr.Text = finestra.Telaio.Descr
 
-        ' The handler is detached while resetting so the model's BcalcU is not cleared. Setting
-        ' the stored value afterwards then raises CheckedChanged when it is True.
+        ' The handler is detached while resetting so the model's BcalcU is not cleared; the field
+        ' is made editable as an unchecked box leaves it. Setting the stored value afterwards then
+        ' raises CheckedChanged when it is True.
         RemoveHandler chkCalcU.CheckedChanged, AddressOf ChkCalcU_CheckedChanged
         chkCalcU.Checked = False
+        txtUf.ReadOnly = False
         AddHandler chkCalcU.CheckedChanged, AddressOf ChkCalcU_CheckedChanged
         chkCalcU.Checked = finestra.Telaio.BcalcU
 
@@ -156,7 +158,7 @@ Public Class FrmTelai
                 pnlSpessMet.Visible = True
                 ' With a thermal break, the minimum distance between metal sections is stored as
                 ' Spess. Val gives 0 for text that is not numeric.
-                finestra.Telaio.Spess = Val(txtDmet.Text) / 1000
+                finestra.Telaio.Spess = Val(VirgPunto(txtDmet.Text)) / 1000
             Else
                 pnlSpessMet.Visible = False
             End If
@@ -167,13 +169,13 @@ Public Class FrmTelai
         End If
     End Sub
     Private Sub TxtDmet_KeyUp(sender As Object, e As EventArgs) Handles txtDmet.KeyUp
-        finestra.Telaio.Spess = Val(txtDmet.Text) / 1000
+        finestra.Telaio.Spess = Val(VirgPunto(txtDmet.Text)) / 1000
         If chkCalcU.Checked Then finestra.Telaio.BcalcU = True
 
         txtUf.Text = finestra.Telaio.U.ToString("0.000")
     End Sub
     Private Sub TxtDlegno_KeyUp(sender As Object, e As EventArgs) Handles txtDlegno.KeyUp
-        finestra.Telaio.Spess = Val(txtDlegno.Text) / 1000
+        finestra.Telaio.Spess = Val(VirgPunto(txtDlegno.Text)) / 1000
         If chkCalcU.Checked Then finestra.Telaio.BcalcU = True
 
         txtUf.Text = finestra.Telaio.U.ToString("0.000")
@@ -198,7 +200,7 @@ Public Class FrmTelai
         Dim rbt As RadioButton = CType(sender, RadioButton)
         If rbt.Checked Then
             finestra.Telaio.IndMat = Convert.ToByte(rbt.TabIndex)
-            finestra.Telaio.Spess = Val(txtDlegno.Text) / 1000
+            finestra.Telaio.Spess = Val(VirgPunto(txtDlegno.Text)) / 1000
 
             If chkCalcU.Checked Then finestra.Telaio.BcalcU = True
 
@@ -211,19 +213,19 @@ Public Class FrmTelai
         Dim txt As TextBox = CType(sender, TextBox)
         Select Case CInt(txt.Tag)
             Case 1
-                finestra.Telaio.Afe = Val(txt.Text)
+                finestra.Telaio.Afe = Val(VirgPunto(txt.Text))
                 ' The 0.011 m² margin allows for Area being shown rounded to two decimals.
                 If finestra.Telaio.Afe > finestra.Telaio.Area + 0.011 Then errArea.SetError(txt, "L'area proiettata non può essere maggiore dell'area del telaio") : bErr = True Else errArea.SetError(txt, "")
 
             Case 2
-                finestra.Telaio.Afde = Val(txt.Text)
+                finestra.Telaio.Afde = Val(VirgPunto(txt.Text))
                 If finestra.Telaio.Afde <= 0 Then errArea.SetError(txt, "Inserisci un valore positivo") : bErr = True Else errArea.SetError(txt, "")
             Case 3
-                finestra.Telaio.Afi = Val(txt.Text)
+                finestra.Telaio.Afi = Val(VirgPunto(txt.Text))
                 If finestra.Telaio.Afi > finestra.Telaio.Area + 0.011 Then errArea.SetError(txt, "L'area proiettata non può essere maggiore dell'area del telaio") : bErr = True Else errArea.SetError(txt, "")
 
             Case 4
-                finestra.Telaio.Afdi = Val(txt.Text)
+                finestra.Telaio.Afdi = Val(VirgPunto(txt.Text))
                 If finestra.Telaio.Afdi <= 0 Then errArea.SetError(txt, "Inserisci un valore positivo") : bErr = True Else errArea.SetError(txt, "")
 
         End Select
@@ -259,9 +261,9 @@ Public Class FrmTelai
 
     Private Sub TxtUf_KeyUp(sender As Object, e As EventArgs) Handles txtUf.KeyUp
 
-        ' Val only accepts '.' as the decimal separator and stops at the first other character.
-        ' For example, "1,5" reads as 1.
-        finestra.Telaio.U = Val(txtUf.Text)
+        ' Val only accepts '.' as the decimal separator and stops at the first other character, so
+        ' a comma becomes a dot first: "1,5" reads as 1.5.
+        finestra.Telaio.U = Val(VirgPunto(txtUf.Text))
 
 
     End Sub
@@ -276,7 +278,7 @@ Public Class FrmTelai
 
             ' On switching to manual entry, the value last shown (possibly computed) becomes the
             ' typed U.
-            finestra.Telaio.U = Val(txtUf.Text)
+            finestra.Telaio.U = Val(VirgPunto(txtUf.Text))
 
             txtUf.ReadOnly = False
         End If

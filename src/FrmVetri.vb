@@ -119,14 +119,14 @@ Public Class FrmVetri
 
         ' An out-of-range tilt exits before Incl is written, so the model keeps the last valid
         ' value.
-        If AnitUtil.Val(txtIncl.Text) > 90 Or AnitUtil.Val(txtIncl.Text) < 0 Then
+        If AnitUtil.Val(AnitUtil.VirgPunto(txtIncl.Text)) > 90 Or AnitUtil.Val(AnitUtil.VirgPunto(txtIncl.Text)) < 0 Then
             errVetri.SetError(txtIncl, "Inserisci un valore compreso tra 0° e 90° (orizzontale=0°, verticale=90°)")
             Exit Sub
         Else
             errVetri.SetError(txtIncl, "")
         End If
 
-        finestra.Trasp.Incl = AnitUtil.Val(txtIncl.Text)
+        finestra.Trasp.Incl = AnitUtil.Val(AnitUtil.VirgPunto(txtIncl.Text))
 
         If chkCalcU.Checked Then finestra.Trasp.BcalcU = True
 
@@ -250,7 +250,7 @@ Public Class FrmVetri
 
     Private Sub TxtResInterc_KeyUp(sender As Object, e As KeyEventArgs) Handles txtResInterc.KeyUp
 
-        finestra.Trasp.IntGas(indInterc).R = AnitUtil.Val(txtResInterc.Text)
+        finestra.Trasp.IntGas(indInterc).R = AnitUtil.Val(AnitUtil.VirgPunto(txtResInterc.Text))
 
         grpGas.Visible = False
 
@@ -311,7 +311,7 @@ Public Class FrmVetri
         ' inserisci lo spessore se non  a database
         If vet.Spess = 0 Then
             Dim sMsg As String = InputBox("Inserisci lo spessore del vetro in mm", "Spessore")
-            vet.Spess = AnitUtil.Val(sMsg) / 1000
+            vet.Spess = AnitUtil.Val(AnitUtil.VirgPunto(sMsg)) / 1000
             If vet.Spess = 0 Then Exit Sub
         End If
 
@@ -366,7 +366,7 @@ Public Class FrmVetri
 
         ' Thickness is typed in mm and stored in metres. With a gas chosen, the resistance is
         ' computed again from the new thickness.
-        finestra.Trasp.IntGas(indInterc).Spess = AnitUtil.Val(txtSpessInterc.Text) / 1000
+        finestra.Trasp.IntGas(indInterc).Spess = AnitUtil.Val(AnitUtil.VirgPunto(txtSpessInterc.Text)) / 1000
 
         If finestra.Trasp.IntGas(indInterc).IDgas > 0 Then
 
@@ -376,7 +376,8 @@ Public Class FrmVetri
 
         Else
 
-            btnAggInterc.Enabled = False
+            ' A typed resistance (no gas) needs only the thickness as well.
+            btnAggInterc.Enabled = finestra.Trasp.IntGas(indInterc).R > 0 And finestra.Trasp.IntGas(indInterc).Spess > 0
 
         End If
 
@@ -401,7 +402,7 @@ Public Class FrmVetri
             grpGas.Controls.OfType(Of RadioButton)().ToList().ForEach(Sub(x) x.Checked = False)
 
             finestra.Trasp.IntGas(indInterc).IDgas = 0
-            finestra.Trasp.IntGas(indInterc).R = AnitUtil.Val(txtResInterc.Text)
+            finestra.Trasp.IntGas(indInterc).R = AnitUtil.Val(AnitUtil.VirgPunto(txtResInterc.Text))
 
         Else
             grpGas.Visible = True
@@ -437,13 +438,16 @@ Public Class FrmVetri
         AggGriglia()
 
         ' The handlers are detached so that forcing both boxes to False does not write BcalcU =
-        ' False or read U and Ggln back from the text boxes. They are attached again before the
-        ' model values are restored, so a True value runs the handler and makes the box read-only.
+        ' False or read U and Ggln back from the text boxes; the boxes are made editable as an
+        ' unchecked box leaves them. The handlers are attached again before the model values are
+        ' restored, so a True value runs the handler and makes the box read-only.
         RemoveHandler chkCalcU.CheckedChanged, AddressOf ChkCalcU_CheckedChanged
         RemoveHandler chkCalcG.CheckedChanged, AddressOf ChkCalcG_CheckedChanged
 
         chkCalcU.Checked = False
         chkCalcG.Checked = False
+        txtUg.ReadOnly = False
+        txtG.ReadOnly = False
 
         AddHandler chkCalcU.CheckedChanged, AddressOf ChkCalcU_CheckedChanged
         AddHandler chkCalcG.CheckedChanged, AddressOf ChkCalcG_CheckedChanged
@@ -463,11 +467,11 @@ Public Class FrmVetri
 
 
     Private Sub TxtUg_KeyUp(sender As Object, e As KeyEventArgs) Handles txtUg.KeyUp
-        finestra.Trasp.U = AnitUtil.Val(txtUg.Text)
+        finestra.Trasp.U = AnitUtil.Val(AnitUtil.VirgPunto(txtUg.Text))
     End Sub
 
     Private Sub TxtG_KeyUp(sender As Object, e As KeyEventArgs) Handles txtG.KeyUp
-        finestra.Trasp.Ggln = AnitUtil.Val(txtG.Text)
+        finestra.Trasp.Ggln = AnitUtil.Val(AnitUtil.VirgPunto(txtG.Text))
     End Sub
 
     Private Sub ChkCalcU_CheckedChanged(sender As Object, e As EventArgs) Handles chkCalcU.CheckedChanged
@@ -481,7 +485,7 @@ Public Class FrmVetri
         Else
             ' Turning automatic calculation off takes the value in the text box as a value entered
             ' by hand.
-            finestra.Trasp.U = AnitUtil.Val(txtUg.Text)
+            finestra.Trasp.U = AnitUtil.Val(AnitUtil.VirgPunto(txtUg.Text))
             txtUg.ReadOnly = False
         End If
 
@@ -496,7 +500,7 @@ Public Class FrmVetri
         Else
             ' Turning automatic calculation off takes the value in the text box as a value entered
             ' by hand.
-            finestra.Trasp.Ggln = AnitUtil.Val(txtG.Text)
+            finestra.Trasp.Ggln = AnitUtil.Val(AnitUtil.VirgPunto(txtG.Text))
             txtG.ReadOnly = False
         End If
 

@@ -175,10 +175,16 @@ Module modIO
         End Try
 
 
-        ' The connection is disposed before copying so the temp file is closed.
-        Using connProg As New OleDbConnection(StringaConn(TipoConn.MDB, strCopy, ""))
-            Await Prog.Salva(connProg)
-        End Using
+        ' The connection is disposed before copying so the temp file is closed. A failed save (Salva
+        ' has shown why) leaves sFile as it was and reaches the caller.
+        Try
+            Using connProg As New OleDbConnection(StringaConn(TipoConn.MDB, strCopy, ""))
+                Await Prog.Salva(connProg)
+            End Using
+        Catch
+            Application.UseWaitCursor = False
+            Throw
+        End Try
 
         Try
             My.Computer.FileSystem.CopyFile(strCopy, sFile, True)

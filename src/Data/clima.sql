@@ -27,9 +27,9 @@ INSERT INTO comuni (ID, comune, sigla, alt, lat, lon, gg, zona) VALUES
  (10, 'Torino', 'TO', 239, 45.0703, 7.6869, 2617, 'E'),
  (11, 'Sestriere', 'TO', 2035, 44.9585, 6.8793, 5165, 'F');
 
--- Reference province for the climate data of each province (itself where it has data).
+-- Bordering provinces offered as reference province for the climate data (the province itself is always offered).
 CREATE TABLE confProv (sigla TEXT, siglaConf TEXT);
-INSERT INTO confProv (sigla, siglaConf) SELECT sigla, sigla FROM prov;
+INSERT INTO confProv (sigla, siglaConf) VALUES ('CN', 'TO'), ('TO', 'CN');
 
 -- Monthly climate data by province (UNI 10349) are added below with their own CREATE TABLE and INSERT statements.
 

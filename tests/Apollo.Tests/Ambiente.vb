@@ -35,6 +35,17 @@ Public Module Ambiente
         t.Stop()
     End Sub
 
+    ''' <summary>Runs azione under the Italian culture of the program's users: numbers are shown with a decimal comma.</summary>
+    Public Sub InItaliano(azione As Action)
+        Dim prima = Threading.Thread.CurrentThread.CurrentCulture
+        Threading.Thread.CurrentThread.CurrentCulture = New Globalization.CultureInfo("it-IT")
+        Try
+            azione()
+        Finally
+            Threading.Thread.CurrentThread.CurrentCulture = prima
+        End Try
+    End Sub
+
     ''' <summary>A mouse click in the middle of a shown grid's cell, as the grid receives a user's.</summary>
     Public Sub Clicca(grd As DataGridView, col As Integer, riga As Integer)
         Dim r = grd.GetCellDisplayRectangle(col, riga, False)

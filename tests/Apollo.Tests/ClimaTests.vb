@@ -59,11 +59,19 @@ Public Class ClimaTests
         AnitIO.Prog = New ClsProgApollo
         Dim frm = Scegli("TO", "Sestriere")
         frm.txtAlt.Text = "1500"
-        GetType(FrmClima).GetMethod("TxtAlt_KeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm.txtAlt, EventArgs.Empty})
+        Dim tasto = Sub(nome As String, txt As TextBox) GetType(FrmClima).GetMethod(nome, Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {txt, New KeyEventArgs(Keys.D4)})
+        tasto("TxtAlt_KeyUp", frm.txtAlt)
+        ' The bordering province CN as reference.
+        frm.cboProv2.SelectedIndex = frm.cboProv2.FindString("CN")
         Nodo(Of FrmDatiEdif)("ndEdificio")
         frm = Nodo(Of FrmClima)("ndClimaEst")
-        Assert.Equal({"Sestriere", "1500", "TO - TORINO"}, {frm.cboComune.Text, frm.txtAlt.Text, frm.cboProv2.Text})
-        Assert.Equal(1500, AnitIO.Prog.Clima.Alt)
+        Assert.Equal({"Sestriere", "1500", "CN - CUNEO"}, {frm.cboComune.Text, frm.txtAlt.Text, frm.cboProv2.Text})
+        Assert.Equal({"1500", "TO", "CN"}, {AnitIO.Prog.Clima.Alt.ToString, AnitIO.Prog.Clima.Sigla, AnitIO.Prog.Clima.SiglaRif})
+        ' Sestriere lies at 44°57' N, 6°52' E: the same degrees typed again keep the minutes.
+        tasto("TxtLatGr_KeyUp", frm.txtLatGr)
+        tasto("TxtLongGr_KeyUp", frm.txtLongGr)
+        Assert.Equal({"44", "57", "6", "52"}, {frm.txtLatGr.Text, frm.txtLatPr.Text, frm.txtLongGr.Text, frm.txtLongPr.Text})
+        Assert.Equal({57, 52}, {AnitIO.Prog.Clima.LatMin, AnitIO.Prog.Clima.LongMin})
     End Sub
 
     <Fact>

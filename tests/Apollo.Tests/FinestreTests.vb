@@ -160,6 +160,21 @@ Public Class FinestreTests
                    Sub(d) d.DialogResult = DialogResult.Yes)
         Assert.Same(fin, l.Single())
         Assert.Equal(1, ndFin.Nodes.Count)
+        ' The list of types: moving through it (as the arrow keys do) chooses nothing, closing it on an entry does.
+        tree.SelectedNode = ndFin
+        lista = Figlio(Of FrmFinestre)(main)
+        Dim aperta As Boolean, voce As String = Nothing
+        ConDialogo(Sub() Ctl(Of Button)(lista, "btnAgg").PerformClick(),
+                   Sub(d)
+                       Dim cbo = CType(d.Controls.Find("cboCat", True)(0), ComboBox)
+                       cbo.SelectedIndex = 0
+                       cbo.SelectedIndex = 3
+                       aperta = d.Visible
+                       voce = cbo.Text
+                       Chiama(cbo, "OnDropDownClosed", EventArgs.Empty)
+                   End Sub)
+        Assert.True(aperta)
+        Assert.StartsWith(l(1).TipoDescr & " - ", voce)
     End Sub
 
     <Fact>

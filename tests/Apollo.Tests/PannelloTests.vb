@@ -52,6 +52,21 @@ Public Class PannelloTests
         q.Apri(AnitIO.connUte, "pannelli", "pannelliMat", CInt(cmd.ExecuteScalar()), 0, "")
         Assert.Equal(p.materiali.Select(Function(m) m.Descr), q.materiali.Select(Function(m) m.Descr))
         Assert.Equal(p.U, q.U, 9)
+        ' A damaged archive: the error is shown and nothing is saved.
+        Dim rotto As String = Path.GetTempFileName()
+        File.WriteAllText(rotto, New String("x"c, 2048))
+        Using cnn As New SQLite.SQLiteConnection(AnitIO.StringaConn(TipoConn.SQLite, rotto, ""))
+            cnn.Open()
+            Dim testo As String = Nothing
+            x = AnitIO.Salva.Locale
+            Ambiente.ConDialogo(Sub() p.Salva(cnn, x), Sub(d)
+                                                           testo = d.Text
+                                                           d.Close()
+                                                       End Sub)
+            Assert.Equal("Salva", testo)
+            Assert.True(x <= 0)
+        End Using
+        File.Delete(rotto)
         ' Project file (the template through the OleDb stand-in), key = window ID.
         Dim f As String = Path.Combine(Path.GetTempPath(), Guid.NewGuid().ToString("N") & ".apollo")
         File.Copy(Path.Combine(AnitIO.percorsoAppl, "PROG", "progApollo.mdb"), f)

@@ -36,13 +36,23 @@ Public Class PartiTests
             frm.txtDmet.Text = "16"
             Evento(frm, "TxtDmet_KeyUp", frm.txtDmet, EventArgs.Empty)
             Assert.Equal(3.2.ToString("0.000"), frm.txtUf.Text)
-            ' Developed and internal areas first, then a projected external area larger than the frame.
+            ' Shown as "3,200" in Italian, the computed value becomes the typed one when the box is unticked.
+            InItaliano(Sub() Evento(frm, "TxtDmet_KeyUp", frm.txtDmet, EventArgs.Empty))
+            frm.chkCalcU.Checked = False
+            Assert.Equal(3.2, frm.finestra.Telaio.U, 6)
+            ' Developed and internal areas first, then a projected external area larger than the frame, typed in Italian.
             For Each txt In {frm.txtAfde, frm.txtAfi, frm.txtAfdi, frm.txtAfe}
-                txt.Text = If(txt Is frm.txtAfe, "0.6", If(txt Is frm.txtAfi, "0.3", "0.7"))
+                txt.Text = If(txt Is frm.txtAfe, "0,6", If(txt Is frm.txtAfi, "0,3", "0,7"))
                 Evento(frm, "TxtA_KeyUp", txt, New KeyEventArgs(Keys.None))
             Next
             Assert.Contains("area del telaio", frm.errArea.GetError(frm.txtAfe))
             Assert.Equal("", frm.txtUf.Text)
+            ' Activated again with the box ticked while the frame no longer computes U: U can be typed.
+            frm.chkCalcU.Checked = True
+            frm.finestra.Telaio.BcalcU = False
+            Evento(frm, "FrmTelai_Activated", frm, EventArgs.Empty)
+            Assert.False(frm.chkCalcU.Checked)
+            Assert.False(frm.txtUf.ReadOnly)
         End Using
     End Sub
 
@@ -74,6 +84,14 @@ Public Class PartiTests
             Assert.Equal(0.15.ToString("0.00"), frm.txtDeltaR.Text)
             Assert.Equal(1.157.ToString("0.000"), frm.lblUshut.Text)
             Assert.Equal(1.254.ToString("0.000"), frm.lblUcorr.Text)
+            ' A key in the field that shows "0,15" in Italian keeps ΔR.
+            InItaliano(Sub()
+                           frm.cboPerm.SelectedIndex = 1
+                           frm.cboPerm.SelectedIndex = 2
+                           Evento(frm, "TxtDeltaR_KeyUp", frm.txtDeltaR, EventArgs.Empty)
+                           Assert.Equal("1,157", frm.lblUshut.Text)
+                       End Sub)
+            Assert.Equal(0.15, frm.finestra.Oscur.DeltaR, 6)
         End Using
     End Sub
 
@@ -87,6 +105,20 @@ Public Class PartiTests
             frm.rbtTendaEst.Checked = True
             Assert.Equal(0.1.ToString("0.000"), frm.lblFshut.Text)
             Assert.Equal(0.054.ToString("0.000"), frm.lblGglSh.Text)
+        End Using
+        ' A UNI EN 13363-1 screen stored with a dark colour as 7 (shifted by 5) and its own ρ: shown, both kept.
+        Using frm As New FrmScherm
+            frm.finestra = Fin()
+            frm.finestra.Scherm.TipoCalc = 2
+            frm.finestra.Scherm.Tipo = 7
+            frm.finestra.Scherm.Rho = 0.25
+            Evento(frm, "FrmArchTrasp_Activated", frm, EventArgs.Empty)
+            Assert.Equal("Scuro", frm.cboColore.Text)
+            Assert.Equal(7, frm.finestra.Scherm.Tipo)
+            Assert.Equal(0.25, frm.finestra.Scherm.Rho)
+            ' UNI/TS 11300-1 chosen next: no type of its list, nothing selected.
+            frm.rbtTipoCalc1.Checked = True
+            Assert.Equal(-1, frm.cboTenda.SelectedIndex)
         End Using
     End Sub
 

@@ -143,6 +143,46 @@ Public Class VetriTests
             Ambiente.Clicca(frm.grdVetri, frm.grdVetri.Columns("colChk").Index, riga.Index)
             Ambiente.ConDialogo(Sub() frm.btnElim.PerformClick(), Sub(d) d.DialogResult = DialogResult.Yes)
             Assert.DoesNotContain(nome, frm.grdVetri.Rows.Cast(Of DataGridViewRow).Select(Function(x) CStr(x.Cells("colDescr").Value)))
+            ' More glasses than the grid shows: all ticked with the header box, all deleted.
+            For i = 1 To 40
+                Call New ClsVetro With {.Descr = $"{nome} {i}", .Spess = 0.004, .tau = 0.8, .rho = 0.1}.Salva(AnitIO.connUte)
+            Next
+            frm.rbtVetriAziende.Checked = True
+            frm.rbtVetriUte.Checked = True
+            frm.chkSel.Checked = True
+            Ambiente.ConDialogo(Sub() frm.btnElim.PerformClick(), Sub(d) d.DialogResult = DialogResult.Yes)
+            Assert.Equal(0, frm.grdVetri.Rows.Count)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub SuperficieVetrata_IntercapedineDigitata_ECalcoloSpentoDiUnaNuova()
+        Ambiente.Principale().Show()
+        AnitIO.Prog = New ClsProgApollo
+        Dim fin As New ClsFinestraApollo(AnitIO.Prog.Clima) With {.Tipo = 1}
+        fin.Trasp.NrVetri = 2
+        Dim tasto = Sub(txt As TextBox, testo As String)
+                        txt.Text = testo
+                        GetType(Control).GetMethod("OnKeyUp", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(txt, {New KeyEventArgs(Keys.D1)})
+                    End Sub
+        Using frm As New FrmVetri With {.finestra = fin}
+            frm.Show()
+            ' The gap: its resistance typed, then its thickness.
+            Ambiente.Clicca(frm.grdSerr, 0, 2)
+            frm.rbtInsRes.Checked = True
+            tasto(frm.txtResInterc, "0.17")
+            tasto(frm.txtSpessInterc, "12")
+            Assert.True(frm.btnAggInterc.Enabled)
+            frm.btnAggInterc.PerformClick()
+            Assert.Equal({0.012, 0.17}, {fin.Trasp.IntGas(1).Spess, fin.Trasp.IntGas(1).R})
+            ' U_g computed, then a glazing typed by hand shows when the form comes back: its U_g can be typed.
+            frm.chkCalcU.Checked = True
+            Assert.True(frm.txtUg.ReadOnly)
+            fin.Trasp = New ClsTrasp With {.BcalcU = False, .U = 1.4}
+            GetType(FrmVetri).GetMethod("FrmVetri_Activated", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).Invoke(frm, {frm, EventArgs.Empty})
+            Assert.False(frm.txtUg.ReadOnly)
+            tasto(frm.txtUg, "1,3")
+            Assert.Equal(1.3, fin.Trasp.U)
         End Using
     End Sub
 
