@@ -131,7 +131,7 @@ Partial Public Class ClsFinestraApollo
 
         sec.AddParagraph()
 
-        Dim p1 As MigraDocCore.DocumentObjectModel.Paragraph = sec.AddParagraph(String.Format("Serramento: {0}", Descr), "Heading3")
+        sec.AddParagraph(String.Format("Serramento: {0}", Descr), "Heading3")
         ScriviDettaglioFin(sec)
         ' The footer is defined only after all the content sections are in place.
         Prog.DefinisciFooter(sec)
@@ -482,7 +482,7 @@ Partial Public Class ClsFinestraApollo
         ' The verdict codes are 1 for pass and 0 for fail, from Convert of the comparison, and 2
         ' where no check is made.
         Dim i1, i2 As Integer
-        If Prog.TipoInterv < 5 Then
+        If Prog.TipoInterv < ClsProg.TipoIntervento.Esistente Then
             If Prog.Bdetr Then
                 R = 3
                 ' A fourth row is added here so that tab(3, …) exists for g_tot.

@@ -63,7 +63,7 @@ Public Class ClsProgApollo
         MyBase.ScriviDatiEdif(sec)
         ' When IndNorma >= 0 and TipoInterv = 5, the transmittance table and its page break are
         ' skipped. When IndNorma < 0, the table always shows Uute.
-        If Clima.IndNorma >= 0 AndAlso TipoInterv = 5 Then Exit Sub
+        If Clima.IndNorma >= 0 AndAlso TipoInterv = TipoIntervento.Esistente Then Exit Sub
         sec.AddParagraph()
         Dim tab As Table = sec.AddTable
         tab.Borders.Width = 1
@@ -83,7 +83,7 @@ Public Class ClsProgApollo
         Else
             ' TipoInterv 0 to 2 (Tag "Urif") shows the reference value, and any other value shows the
             ' minimum-requirement limit. Urif, Ulim and Udetr are all read at index 3.
-            If TipoInterv < 3 Then
+            If TipoInterv < TipoIntervento.RistrutturazioneII Then
                 Dim p As Paragraph = row(0).AddParagraph
                 p.AddText("Trasmittanza dell'edificio di riferimento U")
                 p.AddFormattedText("w,rif", "ped")
@@ -153,8 +153,7 @@ Public Class ClsProgApollo
         Next
         ' Rows 4 and 37 are the empty rows added between blocks. Rows 18 and 23 hold data rows 41
         ' and 46. All four lose their borders and shading.
-        Dim arr As Integer() = {4, 18, 23, 37}
-        For Each x In arr
+        For Each x In {4, 18, 23, 37}
             tab.Rows(x).Borders.Width = 0
             tab.Rows(x).Shading.Color = Colors.Transparent
         Next
@@ -405,9 +404,8 @@ Public Class ClsProgApollo
                                    Dim idLoc As Integer = Clima.ID
                                    ' The ? placeholder is bound by position. bOre is true when
                                    ' datiOrari has at least one row for this location ID.
-                                   Dim queryBool As String = "SELECT COUNT(*) FROM datiOrari WHERE IDloc=?"
                                    Dim bOre As Boolean
-                                   Using cm As New OleDbCommand(queryBool, cnn)
+                                   Using cm As New OleDbCommand("SELECT COUNT(*) FROM datiOrari WHERE IDloc=?", cnn)
                                        cm.Parameters.AddWithValue("@IDloc", idLoc)
                                        bOre = Convert.ToInt32(cm.ExecuteScalar) > 0
                                    End Using

@@ -1,5 +1,3 @@
-Imports Apollo.Base
-
 ''' <summary>
 ''' Each string field shares its name with a bitmap in My.Resources, plus an "s" prefix.
 ''' </summary>

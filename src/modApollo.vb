@@ -21,7 +21,6 @@ Module modApollo
     ''' The index is zero-based. Any index outside 0 to 3 returns "" instead of throwing.
     ''' </summary>
     Public Function TipoProgDescr(ByVal index As Integer) As String
-        TipoProgDescr = ""
         Dim tipi As String() = {
             "Nuova costruzione",
             "Ristrutturazione importante di 1° livello",
@@ -41,7 +40,6 @@ Module modApollo
     ''' range gives "".
     ''' </summary>
     Public Function TipoOscurDescr(ByVal index As Integer) As String
-        TipoOscurDescr = ""
         Dim oscur As String() = {
             "Nessuna chiusura oscurante",
             "Chiusure avvolgibili in alluminio",
@@ -74,7 +72,6 @@ Module modApollo
     ''' Zero-based: 0 means no shading screen. Out of range gives "".
     ''' </summary>
     Public Function TipoSchermDescr(ByVal index As Integer) As String
-        TipoSchermDescr = ""
         Dim scherm As String() = {
             "Nessuna schermatura",
             "Veneziane bianche",

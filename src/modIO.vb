@@ -17,18 +17,15 @@ Module modIO
         Dim table As New DataTable
 
         Dim comm As IDbCommand
-        Dim sel As String
         If pv = "biblio" Then
-            sel = "SELECT * FROM vetri ORDER BY ID"
             comm = New OleDbCommand With {
                 .Connection = AnitIO.conn,
-                .CommandText = sel
+                .CommandText = "SELECT * FROM vetri ORDER BY ID"
             }
         Else
-            sel = "SELECT * FROM vetri WHERE provDato=@provDato ORDER BY ID"
             Dim commUte As New SQLiteCommand With {
                 .Connection = AnitIO.connUte,
-                .CommandText = sel
+                .CommandText = "SELECT * FROM vetri WHERE provDato=@provDato ORDER BY ID"
             }
             commUte.Parameters.AddWithValue("@provDato", pv.ToUpper)
             comm = commUte
@@ -236,16 +233,14 @@ Module modIO
             If primaRiga.StartsWith("SQLite") Then
 
                 Using connProg As New SQLiteConnection(StringaConn(TipoConn.SQLite, sFile, ""))
-                    Dim cp As ClsProg = Await Prog.Apri(connProg)
-                    Prog = DirectCast(cp, ClsProgApollo)
+                    Prog = DirectCast(Await Prog.Apri(connProg), ClsProgApollo)
 
                 End Using
 
             Else
 
                 Using connProg As New OleDbConnection(StringaConn(TipoConn.MDB, sFile, ""))
-                    Dim cp As ClsProg = Await Prog.Apri(connProg)
-                    Prog = DirectCast(cp, ClsProgApollo)
+                    Prog = DirectCast(Await Prog.Apri(connProg), ClsProgApollo)
 
                 End Using
             End If

@@ -114,7 +114,7 @@ Namespace Global.it.anit.base
             sec.AddParagraph("DATI DELL'EDIFICIO", "Heading2")
             Dim tab As Table = TabDati(sec)
             RigaDati(tab, "Ambito di applicazione secondo i Requisiti minimi", TipoIntervDescr.ElementAtOrDefault(TipoInterv))
-            If TipoInterv >= 5 Then Exit Sub
+            If TipoInterv >= TipoIntervento.Esistente Then Exit Sub
             RigaDati(tab, "Destinazione d'uso", If(DestUsoIsPriv = 0, "Pubblico", "Privato"))
             RigaDati(tab, "Data di richiesta titolo abilitativo", PeriodoLim().ElementAtOrDefault(AnnoLim))
             RigaDati(tab, "Zona climatica", Clima.ZC)

@@ -49,7 +49,7 @@ Namespace Global.it.anit.base
         ''' <summary>The reference-building value applies (types 0..2, Tag "Urif"); else the minimum requirement.</summary>
         Public ReadOnly Property BUrif As Boolean
             Get
-                Return TipoInterv <= 2
+                Return TipoInterv <= TipoIntervento.RistrutturazioneI
             End Get
         End Property
 

@@ -1,16 +1,9 @@
-Imports System.Data.SQLite
-Imports Apollo.modApollo
-Imports MigraDocCore.DocumentObjectModel
-Imports MigraDocCore.DocumentObjectModel.Styles
-Imports MigraDocCore.DocumentObjectModel.Tables
 Imports it.anit.base
-Imports it.anit.base.AnitRif
-Imports it.anit.base.AnitRtfRep
 
 Partial Public Class ClsFinestraApollo
     Inherits ClsFinestra
 
-#Region "Costructor"
+#Region "Constructor"
 
     Public Sub New(ByRef cli As ClsClima)
         MyBase.New(cli)
