@@ -37,7 +37,7 @@ Public Class FrmApriFin
         End If
     End Sub
 
-    Private Sub BtnApri_Click(sender As Object, e As EventArgs) Handles btnApriMany.Click
+    Private Sub BtnApriMany_Click(sender As Object, e As EventArgs) Handles btnApriMany.Click
         For Each riga As DataGridViewRow In (From x As DataGridViewRow In grdFin.Rows.OfType(Of DataGridViewRow) Where CBool(x.Cells("colChk").Value))
             Dim key As Integer = CInt(riga.HeaderCell.Value)
             Dim finestra As ClsFinestra = CallNewFinestra()

@@ -13,7 +13,7 @@ Public Class FrmApriPan
     ''' This runs every time the form is activated, so the list is reloaded and the selection and
     ''' Apri are reset.
     ''' </summary>
-    Private Sub FrmApriPar_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
+    Private Sub FrmApriPan_Activated(sender As Object, e As EventArgs) Handles Me.Activated, Me.Shown
 
         Dim qry As SQLiteCommand
         Dim dtr As SQLiteDataReader

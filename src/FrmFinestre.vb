@@ -40,7 +40,7 @@ Public Class FrmFinestre
     ''' <summary>
     ''' Reloads on every activation so changes made in other windows show here.
     ''' </summary>
-    Private Sub FrmProg_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmFinestre_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         '**Carica Grigliato
         Carica()
     End Sub
@@ -113,7 +113,7 @@ Public Class FrmFinestre
 
     Public Sub Salva(ID As Integer)
         '**Salvataggio involucro in archivio
-        Dim ris As AnitIO.Salva = 0
+        Dim ris As AnitIO.Salva = AnitIO.Salva.Locale
         Prog.Finestre(ID).Salva(AnitIO.connUte, ris)
         ' ris stays 0 unless the save sets a positive result, so no message appears otherwise.
         If ris > 0 Then MessageBox.Show("Salvataggio completato")

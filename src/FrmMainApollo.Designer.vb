@@ -31,9 +31,9 @@ Partial Class FrmMainApollo
         Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(FrmMainApollo))
         Me.MenuStrip = New System.Windows.Forms.MenuStrip()
         Me.mnuProg = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuItemNuovoTrasp = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuItemApriTrasp = New System.Windows.Forms.ToolStripMenuItem()
-        Me.mnuItemSalvaTrasp = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuItemNuovoProg = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuItemApriProg = New System.Windows.Forms.ToolStripMenuItem()
+        Me.mnuItemSalvaProg = New System.Windows.Forms.ToolStripMenuItem()
         Me.SalvaConNomeToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem1 = New System.Windows.Forms.ToolStripSeparator()
         Me.SalvaTuttiGliElementiInArchivioToolStripMenuItem = New System.Windows.Forms.ToolStripMenuItem()
@@ -84,34 +84,34 @@ Partial Class FrmMainApollo
         '
         'mnuProg
         '
-        Me.mnuProg.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuItemNuovoTrasp, Me.mnuItemApriTrasp, Me.mnuItemSalvaTrasp, Me.SalvaConNomeToolStripMenuItem, Me.ToolStripMenuItem1, Me.SalvaTuttiGliElementiInArchivioToolStripMenuItem, Me.ToolStripMenuItem2, Me.EsciToolStripMenuItem})
+        Me.mnuProg.DropDownItems.AddRange(New System.Windows.Forms.ToolStripItem() {Me.mnuItemNuovoProg, Me.mnuItemApriProg, Me.mnuItemSalvaProg, Me.SalvaConNomeToolStripMenuItem, Me.ToolStripMenuItem1, Me.SalvaTuttiGliElementiInArchivioToolStripMenuItem, Me.ToolStripMenuItem2, Me.EsciToolStripMenuItem})
         Me.mnuProg.Name = "mnuProg"
         Me.mnuProg.Size = New System.Drawing.Size(65, 20)
         Me.mnuProg.Text = "Progetto"
         '
-        'mnuItemNuovoTrasp
+        'mnuItemNuovoProg
         '
-        Me.mnuItemNuovoTrasp.Name = "mnuItemNuovoTrasp"
-        Me.mnuItemNuovoTrasp.ShortcutKeyDisplayString = "(Ctrl+N)"
-        Me.mnuItemNuovoTrasp.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
-        Me.mnuItemNuovoTrasp.Size = New System.Drawing.Size(249, 22)
-        Me.mnuItemNuovoTrasp.Text = "Nuovo"
+        Me.mnuItemNuovoProg.Name = "mnuItemNuovoProg"
+        Me.mnuItemNuovoProg.ShortcutKeyDisplayString = "(Ctrl+N)"
+        Me.mnuItemNuovoProg.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.N), System.Windows.Forms.Keys)
+        Me.mnuItemNuovoProg.Size = New System.Drawing.Size(249, 22)
+        Me.mnuItemNuovoProg.Text = "Nuovo"
         '
-        'mnuItemApriTrasp
+        'mnuItemApriProg
         '
-        Me.mnuItemApriTrasp.Name = "mnuItemApriTrasp"
-        Me.mnuItemApriTrasp.ShortcutKeyDisplayString = "(Ctrl+O)"
-        Me.mnuItemApriTrasp.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
-        Me.mnuItemApriTrasp.Size = New System.Drawing.Size(249, 22)
-        Me.mnuItemApriTrasp.Text = "Apri"
+        Me.mnuItemApriProg.Name = "mnuItemApriProg"
+        Me.mnuItemApriProg.ShortcutKeyDisplayString = "(Ctrl+O)"
+        Me.mnuItemApriProg.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.O), System.Windows.Forms.Keys)
+        Me.mnuItemApriProg.Size = New System.Drawing.Size(249, 22)
+        Me.mnuItemApriProg.Text = "Apri"
         '
-        'mnuItemSalvaTrasp
+        'mnuItemSalvaProg
         '
-        Me.mnuItemSalvaTrasp.Name = "mnuItemSalvaTrasp"
-        Me.mnuItemSalvaTrasp.ShortcutKeyDisplayString = "(Ctrl+S)"
-        Me.mnuItemSalvaTrasp.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
-        Me.mnuItemSalvaTrasp.Size = New System.Drawing.Size(249, 22)
-        Me.mnuItemSalvaTrasp.Text = "Salva"
+        Me.mnuItemSalvaProg.Name = "mnuItemSalvaProg"
+        Me.mnuItemSalvaProg.ShortcutKeyDisplayString = "(Ctrl+S)"
+        Me.mnuItemSalvaProg.ShortcutKeys = CType((System.Windows.Forms.Keys.Control Or System.Windows.Forms.Keys.S), System.Windows.Forms.Keys)
+        Me.mnuItemSalvaProg.Size = New System.Drawing.Size(249, 22)
+        Me.mnuItemSalvaProg.Text = "Salva"
         '
         'SalvaConNomeToolStripMenuItem
         '
@@ -345,7 +345,7 @@ Partial Class FrmMainApollo
         'MnuFinestra
         '
         Me.MnuFinestra.Items.AddRange(New System.Windows.Forms.ToolStripItem() {Me.DuplicaToolStripMenuItem, Me.EliminaToolStripMenuItem, Me.SalvaInArchivioToolStripMenuItem})
-        Me.MnuFinestra.Name = "MnuParete"
+        Me.MnuFinestra.Name = "MnuFinestra"
         Me.MnuFinestra.Size = New System.Drawing.Size(160, 70)
         '
         'DuplicaToolStripMenuItem
@@ -410,9 +410,9 @@ Partial Class FrmMainApollo
     Friend WithEvents lblAnit As Label
     Friend WithEvents lblTep As Label
     Friend WithEvents mnuProg As ToolStripMenuItem
-    Friend WithEvents mnuItemNuovoTrasp As ToolStripMenuItem
-    Friend WithEvents mnuItemApriTrasp As ToolStripMenuItem
-    Friend WithEvents mnuItemSalvaTrasp As ToolStripMenuItem
+    Friend WithEvents mnuItemNuovoProg As ToolStripMenuItem
+    Friend WithEvents mnuItemApriProg As ToolStripMenuItem
+    Friend WithEvents mnuItemSalvaProg As ToolStripMenuItem
     Friend WithEvents pnlLeft As Panel
     Friend WithEvents Label1 As Label
     Friend WithEvents StrumentiToolStripMenuItem As ToolStripMenuItem

@@ -116,17 +116,17 @@ Public Class FrmMainApollo
         Nodo.Nodes.Clear()
         Nodo.Nodes.Add(New TreeNode("Dati geometrici"))
         Nodo.Nodes.Add(New TreeNode("Telaio"))
-        Dim IIndice As Integer = Nodo.Nodes.Add(New TreeNode("Giunzioni"))
+        Dim indice As Integer = Nodo.Nodes.Add(New TreeNode("Giunzioni"))
         If Fin.BOpa < 2 Then
-            Nodo.Nodes.Insert(IIndice, New TreeNode("Superficie vetrata"))
+            Nodo.Nodes.Insert(indice, New TreeNode("Superficie vetrata"))
             ' Moves the insert point back onto Giunzioni, so the opaque panel lands after the
             ' glazed surface and before Giunzioni.
-            IIndice += 1
+            indice += 1
             Nodo.Nodes.Add(New TreeNode("Chiusure oscuranti"))
             Nodo.Nodes.Add(New TreeNode("Schermature mobili"))
         End If
         If Fin.BOpa > 0 Then
-            Nodo.Nodes.Insert(IIndice, New TreeNode("Pannello opaco"))
+            Nodo.Nodes.Insert(indice, New TreeNode("Pannello opaco"))
         End If
         Nodo.Nodes.Add(New TreeNode("Risultati"))
         Nodo.Nodes.Add(New TreeNode("Relazione"))
@@ -220,7 +220,7 @@ Public Class FrmMainApollo
     End Sub
 
 
-    Private Async Sub MnuItemNuovoTrasp_Click(sender As Object, e As EventArgs) Handles mnuItemNuovoTrasp.Click
+    Private Async Sub MnuItemNuovoProg_Click(sender As Object, e As EventArgs) Handles mnuItemNuovoProg.Click
         If Prog.Finestre.Any Then
             Dim DiagRes = MessageBox.Show("Salvare il progetto corrente?", "Salva", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
             If DiagRes = DialogResult.Cancel Then Return
@@ -234,11 +234,11 @@ Public Class FrmMainApollo
 		CaricaProg()
 	End Sub
 
-    Private Async Sub MnuItemSalvaTrasp_Click(sender As Object, e As EventArgs) Handles mnuItemSalvaTrasp.Click
+    Private Async Sub MnuItemSalvaProg_Click(sender As Object, e As EventArgs) Handles mnuItemSalvaProg.Click
         Await SalvaProgApollo()
     End Sub
 
-    Private Async Sub MnuItemApriTrasp_Click(sender As Object, e As EventArgs) Handles mnuItemApriTrasp.Click
+    Private Async Sub MnuItemApriProg_Click(sender As Object, e As EventArgs) Handles mnuItemApriProg.Click
         Dim DiagRes As DialogResult
         If Prog.Finestre.Any Then
             DiagRes = MessageBox.Show("Salvare il progetto corrente?", "Salva", MessageBoxButtons.YesNoCancel, MessageBoxIcon.Question)
@@ -277,7 +277,7 @@ Public Class FrmMainApollo
         End If
 	End Sub
 
-	Private Async Sub FrmMainPan_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+	Private Async Sub FrmMainApollo_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 		If My.Forms.m_FrmSplash IsNot Nothing Then FrmSplash.Close()
 
         ' Element 0 is the available version (empty when there is none) and element 1 is its

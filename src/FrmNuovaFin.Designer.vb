@@ -23,7 +23,6 @@ Partial Class frmNuovaFin
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.components = New System.ComponentModel.Container()
-        Dim resources As System.ComponentModel.ComponentResourceManager = New System.ComponentModel.ComponentResourceManager(GetType(frmNuovaFin))
         Me.Panel1 = New System.Windows.Forms.Panel()
         Me.cboCat = New System.Windows.Forms.ComboBox()
         Me.lblFin9c = New System.Windows.Forms.Label()

@@ -29,10 +29,8 @@ Public Class frmNuovaFin
     ''' </summary>
     Private Sub CboCat_DropDownClosed(sender As Object, e As EventArgs) Handles cboCat.DropDownClosed
         If cboCat.SelectedIndex >= 0 Then
-            Dim lbl As New KeyValuePair(Of String, String)
-            lbl = catKeyValue(cboCat.SelectedIndex)
             Dim TipoBOpa As String
-            TipoBOpa = lbl.Value
+            TipoBOpa = catKeyValue(cboCat.SelectedIndex).Value
             'In name all'ultima posizione c'è la lettera del BOpa
             fin = New ClsFinestraApollo(modApollo.Prog.Clima) With {.Tipo = Asc(TipoBOpa(TipoBOpa.Length - 2)) - 48,
                                                                     .BOpa = Asc(TipoBOpa.Last) - 97}

@@ -19,7 +19,7 @@ Public Module Ambiente
     Public Function Principale() As FrmMainApollo
         Apri()
         Dim frm As FrmMainApollo = Apollo.My.MyProject.Forms.FrmMainApollo
-        If senzaAvvio.Add(frm) Then RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "FrmMainPan_Load"), EventHandler)
+        If senzaAvvio.Add(frm) Then RemoveHandler frm.Load, CType([Delegate].CreateDelegate(GetType(EventHandler), frm, "FrmMainApollo_Load"), EventHandler)
         Return frm
     End Function
 

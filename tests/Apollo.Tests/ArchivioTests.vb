@@ -144,7 +144,7 @@ Public Class ArchivioTests
         Dim nome = Path.Combine(Path.GetTempPath(), $"prova{Guid.NewGuid():N}.apollo")
         modIO.sFile = nome
         Using u As New Utente
-            GetType(FrmMainApollo).GetMethod("MnuItemNuovoTrasp_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
+            GetType(FrmMainApollo).GetMethod("MnuItemNuovoProg_Click", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(frm, {Nothing, EventArgs.Empty})
             Attendi(Function() AnitIO.Prog IsNot vecchio)
             Assert.Equal({"Salvare il progetto corrente?", "Salvataggio completato"}, u.Testi)
         End Using
