@@ -112,8 +112,7 @@ Friend Class FrmClima
         ' The selections below only show the stored climate: their handlers leave it as it is.
         bSyncing = True
         With Prog.Clima
-            Dim rbtList = grpClima.Controls.OfType(Of RadioButton).ToList
-            rbtList.ForEach(Sub(x) x.Checked = False)
+            grpClima.Controls.OfType(Of RadioButton).ToList.ForEach(Sub(x) x.Checked = False)
             grpClima.Controls.OfType(Of RadioButton).ToList.ForEach(Sub(x) x.Checked = (CInt(x.Tag) = .IndNorma))
 
             If Not String.IsNullOrEmpty(.Sigla) Then
@@ -420,7 +419,7 @@ Friend Class FrmClima
         ScriviDatiStag()
     End Sub
 
-    Private Sub BtnExcel_Click(sender As Object, e As EventArgs) Handles BtnImporta.Click
+    Private Sub BtnImporta_Click(sender As Object, e As EventArgs) Handles BtnImporta.Click
         cmsImporta.Show(BtnImporta, BtnImporta.PointToClient(Cursor.Position))
     End Sub
 

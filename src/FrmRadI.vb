@@ -73,8 +73,8 @@ Partial Public Class FrmRadI
     Private Sub RbtRisc_CheckedChanged(sender As Object, e As EventArgs) Handles rbtRisc.CheckedChanged
         If rbtRisc.Checked Then
             ' The heating period follows the project's Zc.
-            DtpIni.Value = AnitStringhe.periodiRiscaldamento(CType(Prog.ClimaOra, ClsClima).Zc).Ini
-            DtpFin.Value = AnitStringhe.periodiRiscaldamento(CType(Prog.ClimaOra, ClsClima).Zc).Fin
+            DtpIni.Value = AnitStringhe.periodiRiscaldamento(Prog.ClimaOra.Zc).Ini
+            DtpFin.Value = AnitStringhe.periodiRiscaldamento(Prog.ClimaOra.Zc).Fin
         End If
     End Sub
 
@@ -234,16 +234,16 @@ Partial Public Class FrmRadI
     Public Overridable Sub FrmClimaOra_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         For i As Integer = 1 To 12
             ' Months 1 to 12 go to slots 0 to 11.
-            y_temp(i - 1) = CType(Prog.ClimaOra, ClsClima).Te(i)
-            y_pres(i - 1) = CType(Prog.ClimaOra, ClsClima).Press(i)
+            y_temp(i - 1) = Prog.ClimaOra.Te(i)
+            y_pres(i - 1) = Prog.ClimaOra.Press(i)
             ' Urel is scaled by 100 to fill the 0–100 % axis.
-            y_umid(i - 1) = CType(Prog.ClimaOra, ClsClima).Urel(i) * 100
+            y_umid(i - 1) = Prog.ClimaOra.Urel(i) * 100
             ' Columns 0, 1, 3 and 5 of Irr feed the horizontal, south, east-west and north
             ' buttons.
-            y_irr_oriz(i - 1) = CType(Prog.ClimaOra, ClsClima).Irr(i, 0)
-            y_irr_sud(i - 1) = CType(Prog.ClimaOra, ClsClima).Irr(i, 1)
-            y_irr_est_ovest(i - 1) = CType(Prog.ClimaOra, ClsClima).Irr(i, 3)
-            y_irr_nord(i - 1) = CType(Prog.ClimaOra, ClsClima).Irr(i, 5)
+            y_irr_oriz(i - 1) = Prog.ClimaOra.Irr(i, 0)
+            y_irr_sud(i - 1) = Prog.ClimaOra.Irr(i, 1)
+            y_irr_est_ovest(i - 1) = Prog.ClimaOra.Irr(i, 3)
+            y_irr_nord(i - 1) = Prog.ClimaOra.Irr(i, 5)
         Next
         Visualizza()
     End Sub
@@ -291,7 +291,7 @@ Partial Public Class FrmRadI
         End With
     End Sub
 
-    Private Sub ChrProfilo_MouseMove(sender As Object, e As MouseEventArgs) Handles ChrRad.MouseMove
+    Private Sub ChrRad_MouseMove(sender As Object, e As MouseEventArgs) Handles ChrRad.MouseMove
         Dim cp As Chart = sender
         With cp.HitTest(e.X, e.Y)
             If .ChartElementType = ChartElementType.DataPoint Then
