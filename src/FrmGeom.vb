@@ -9,7 +9,7 @@ Public Class FrmGeom
     End Sub
 
     Private Sub FrmGeom_Activated(sender As Object, e As System.EventArgs) Handles Me.Activated
-        txtDescr.Text = DirectCast(finestra, ClsInvolucro).Descr
+        txtDescr.Text = finestra.Descr
         ' With a type below 1 the form is left exactly as it was.
         If finestra.Tipo >= 1 Then
             ' Type 9 takes the areas typed in directly. The size panel is hidden and the area
@@ -212,10 +212,10 @@ Public Class FrmGeom
         ' count as a duplicate.
         Dim S As String = GetUniqueName(Prog.Finestre.Except(New ClsFinestraApollo() {finestra}), txtDescr.Text)
         txtDescr.Text = S
-        DirectCast(finestra, ClsInvolucro).Descr = S
+        finestra.Descr = S
         ' The tree node is found by the element's position in Prog.Finestre, so the children of
         ' "ndFinestre" must stay in the same order as that list.
-        FrmMainApollo.TrvProg.Nodes(0).Nodes("ndFinestre").Nodes(Prog.Finestre.IndexOf(finestra)).Text = DirectCast(finestra, ClsInvolucro).Descr
+        FrmMainApollo.TrvProg.Nodes(0).Nodes("ndFinestre").Nodes(Prog.Finestre.IndexOf(finestra)).Text = finestra.Descr
     End Sub
 
 End Class

@@ -21,7 +21,7 @@ Public Class FrmRisFin
     ''' </summary>
     Public finestra As New ClsFinestraApollo(Prog.Clima)
 
-    Private Sub FrmUlim_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmRisFin_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         lblLoc.Text = $"{Prog.Clima.Comune} ({Prog.Clima.Sigla})"
         lblGG.Text = Prog.Clima.GG.ToString("0")
         lblZC.Text = Prog.Clima.ZC
@@ -36,7 +36,7 @@ Public Class FrmRisFin
         PnlGlim.Visible = False
 
         ' Type 5 and above leaves every limit panel hidden.
-        If Prog.TipoInterv < 5 Then
+        If Prog.TipoInterv < ClsProg.TipoIntervento.Esistente Then
             pnlUlim.Visible = True
             PnlGlim.Visible = True
 
@@ -46,7 +46,7 @@ Public Class FrmRisFin
 
             ' Intervention types below 3 only show the reference U and mark both checks as not
             ' required (code 2). Types 3 and 4 check against the minimum-requirement limits.
-            If Prog.TipoInterv < 3 Then
+            If Prog.TipoInterv < ClsProg.TipoIntervento.RistrutturazioneII Then
                 ConfrGlim = AnitRif.SetComparisonResult(2)
                 ConfrUlim = AnitRif.SetComparisonResult(2)
                 lblUlim.Text = Prog.Urif(3).ToString("0.00")

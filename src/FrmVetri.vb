@@ -138,7 +138,7 @@ Public Class FrmVetri
     End Sub
 
 
-    Private Sub RbtArchVetri_CheckedChanged(sender As Object, e As EventArgs) Handles rbtVetri1.CheckedChanged,
+    Private Sub RbtNrVetri_CheckedChanged(sender As Object, e As EventArgs) Handles rbtVetri1.CheckedChanged,
         rbtVetri2.CheckedChanged, rbtVetri3.CheckedChanged
 
         Dim rb As RadioButton = sender
@@ -308,10 +308,10 @@ Public Class FrmVetri
 
         rdr.Close()
 
-        ' inserisci lo spessore se non  a database
+        ' inserisci lo spessore se non è a database
         If vet.Spess = 0 Then
-            Dim sMsg As String = InputBox("Inserisci lo spessore del vetro in mm", "Spessore")
-            vet.Spess = AnitUtil.Val(AnitUtil.VirgPunto(sMsg)) / 1000
+            Dim sSpess As String = InputBox("Inserisci lo spessore del vetro in mm", "Spessore")
+            vet.Spess = AnitUtil.Val(AnitUtil.VirgPunto(sSpess)) / 1000
             If vet.Spess = 0 Then Exit Sub
         End If
 

@@ -188,7 +188,7 @@ Public Class FinestreTests
         Using frm As New FrmRisFin With {.finestra = f}
             Dim verdetti = Function(t As Integer) As Char()
                                AnitIO.Prog.TipoInterv = CType(t, ClsProg.TipoIntervento)
-                               Chiama(frm, "FrmUlim_Activated", Nothing, EventArgs.Empty)
+                               Chiama(frm, "FrmRisFin_Activated", Nothing, EventArgs.Empty)
                                Return {Ctl(Of Label)(frm, "lblConfrUlim").Text(0), Ctl(Of Label)(frm, "lblConfrGglsh").Text(0)}
                            End Function
             ' Minimum requirements (types 3, 4): U_w above any limit and g_tot = 0.9 · 0.8 > 0.35 both fail.
