@@ -63,7 +63,6 @@ Partial Public Class FrmPannello
                 reader3 = cmd3.ExecuteReader
 
                 Do While reader3.Read
-                    reader3.Item("azienda").ToString()
                     ' An empty or "UTE" manufacturer value means a user material. Any other value
                     ' is added as a manufacturer choice.
                     If reader3.Item("azienda").ToString = "" Or reader3.Item("azienda").ToString = "UTE" Then
@@ -108,7 +107,7 @@ Partial Public Class FrmPannello
         End If
     End Sub
 
-    Private Sub TxtEpsEst_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSpess.KeyPress
+    Private Sub TxtSpess_KeyPress(sender As Object, e As KeyPressEventArgs) Handles txtSpess.KeyPress
         ' permette solo l'inserimento di valori reali
         e.KeyChar = AnitUtil.Reali(e.KeyChar)
     End Sub
@@ -240,8 +239,7 @@ Partial Public Class FrmPannello
     Private Sub InserisciMateriali(sender As Object, e As EventArgs) Handles btnInserisci.Click
         Dim mtrl As List(Of ClsMateriale) = GetMateriali()
         If mtrl IsNot Nothing Then
-            Dim nr As Integer = CInt(UpdNr.Value)
-            AggiungiMateriali(nr, mtrl)
+            AggiungiMateriali(CInt(UpdNr.Value), mtrl)
             AggiornaDati()
         End If
     End Sub
@@ -304,8 +302,7 @@ Partial Public Class FrmPannello
                 finestra.Pann.materiali.RemoveAt(row.Index - 1)
             Next
 
-            Dim nr As Integer = CInt(UpdNr.Value)
-            AggiungiMateriali(nr, mtrl)
+            AggiungiMateriali(CInt(UpdNr.Value), mtrl)
 
             AggiornaDati()
         End If
@@ -418,8 +415,6 @@ Partial Public Class FrmPannello
 
     Private Sub AggiornaDati()
 
-        Dim n As Integer
-
         ' Totals are computed before the rows are written, because ScriviRiga reads resistances
         ' that depend on them.
         finestra.Pann.CalcTot()
@@ -433,8 +428,7 @@ Partial Public Class FrmPannello
                 ' layers give 5 rows, with layers in rows 1 to 3.
                 .Rows.Add(finestra.Pann.materiali.Count + 2)
                 For Each m As ClsMateriale In finestra.Pann.materiali
-                    n = finestra.Pann.materiali.IndexOf(m) + 1
-                    ScriviRiga(n)
+                    ScriviRiga(finestra.Pann.materiali.IndexOf(m) + 1)
                 Next
                 .Rows(0).Cells(1).Value = "Superficie esterna"
                 If finestra.Pann.Bvent > 0 Then
@@ -530,7 +524,7 @@ Partial Public Class FrmPannello
     ''' <summary>
     ''' Runs on every activation, so the grid always reflects the current contents of finestra.Pann.
     ''' </summary>
-    Private Sub FrmParete_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
+    Private Sub FrmPannello_Activated(sender As Object, e As EventArgs) Handles MyBase.Activated
         txtDescr.Text = finestra.Pann.Descr
         AggiornaDati()
     End Sub
@@ -552,11 +546,9 @@ Partial Public Class FrmPannello
     End Sub
     Private Sub GrdStrati_CellClick(sender As Object, e As DataGridViewCellEventArgs) Handles GrdStrati.CellClick
         If e.RowIndex < 0 Then Exit Sub
-        Dim Index As Integer = e.RowIndex
         ' The row index is the layer number. A surface row gives 0 or Count + 1, which the move
         ' buttons reject.
-        UpdNr.Value = Index
-        Dim b As Boolean = Index = 0 Or Index > finestra.Pann.materiali.Count
+        UpdNr.Value = e.RowIndex
     End Sub
     Private Sub BtnSu_Click(sender As Object, e As EventArgs) Handles btnSu.Click
 
@@ -603,7 +595,7 @@ Partial Public Class FrmPannello
 
     End Sub
 
-    Private Sub FrmParete_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub FrmPannello_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         bLoading = False
     End Sub
 
@@ -686,10 +678,10 @@ Partial Public Class FrmPannello
             If dlg = Windows.Forms.DialogResult.Cancel Then Exit Sub
 
             If dlg = Windows.Forms.DialogResult.Yes Then
-                Dim x As AnitIO.Salva
-                finestra.Pann.Salva(AnitIO.connUte, x)
-                ' The confirmation appears only when x converts to a positive value.
-                If CInt(x) > 0 Then
+                Dim esito As AnitIO.Salva
+                finestra.Pann.Salva(AnitIO.connUte, esito)
+                ' The confirmation appears only when esito converts to a positive value.
+                If CInt(esito) > 0 Then
                     MessageBox.Show("Salvataggio effettuato")
                 End If
 
@@ -716,9 +708,9 @@ Partial Public Class FrmPannello
                 Exit Sub
             ElseIf dlg = Windows.Forms.DialogResult.Yes Then
 
-                Dim x As AnitIO.Salva
-                finestra.Pann.Salva(AnitIO.connUte, x)
-                If CInt(x) > 0 Then
+                Dim esito As AnitIO.Salva
+                finestra.Pann.Salva(AnitIO.connUte, esito)
+                If CInt(esito) > 0 Then
                     MessageBox.Show("Salvataggio effettuato")
                 End If
 
@@ -740,9 +732,9 @@ Partial Public Class FrmPannello
             MsgBox("Inserire almeno uno strato")
         Else
 
-            Dim x As AnitIO.Salva
-            finestra.Pann.Salva(AnitIO.connUte, x)
-            If CInt(x) > 0 Then
+            Dim esito As AnitIO.Salva
+            finestra.Pann.Salva(AnitIO.connUte, esito)
+            If CInt(esito) > 0 Then
                 MessageBox.Show("Salvataggio effettuato")
             End If
 

@@ -40,7 +40,7 @@ Partial Class FrmScherm
         Me.GrpCalc = New System.Windows.Forms.GroupBox()
         Me.rbtTipoCalc2 = New System.Windows.Forms.RadioButton()
         Me.rbtTipoCalc1 = New System.Windows.Forms.RadioButton()
-        Me.grp133636 = New System.Windows.Forms.GroupBox()
+        Me.grp13363 = New System.Windows.Forms.GroupBox()
         Me.txtRho = New System.Windows.Forms.TextBox()
         Me.Label9 = New System.Windows.Forms.Label()
         Me.txtTau = New System.Windows.Forms.TextBox()
@@ -49,7 +49,7 @@ Partial Class FrmScherm
         Me.cboColore = New System.Windows.Forms.ComboBox()
         Me.Label3 = New System.Windows.Forms.Label()
         Me.cboTrasm13363 = New System.Windows.Forms.ComboBox()
-        Me.grp133636Besterna = New System.Windows.Forms.GroupBox()
+        Me.grp13363Besterna = New System.Windows.Forms.GroupBox()
         Me.rbtSchermIntegr = New System.Windows.Forms.RadioButton()
         Me.rbtSchermEst = New System.Windows.Forms.RadioButton()
         Me.rbtSchermInt = New System.Windows.Forms.RadioButton()
@@ -81,8 +81,8 @@ Partial Class FrmScherm
         Me.grp11300.SuspendLayout()
         Me.grp11300Besterna.SuspendLayout()
         Me.GrpCalc.SuspendLayout()
-        Me.grp133636.SuspendLayout()
-        Me.grp133636Besterna.SuspendLayout()
+        Me.grp13363.SuspendLayout()
+        Me.grp13363Besterna.SuspendLayout()
         Me.pnlScherm.SuspendLayout()
         CType(Me.picScherm, System.ComponentModel.ISupportInitialize).BeginInit()
         Me.Panel3.SuspendLayout()
@@ -259,24 +259,24 @@ Partial Class FrmScherm
         Me.rbtTipoCalc1.Text = "Secondo UNI TS 11300-1"
         Me.rbtTipoCalc1.UseVisualStyleBackColor = True
         '
-        'grp133636
+        'grp13363
         '
-        Me.grp133636.Controls.Add(Me.txtRho)
-        Me.grp133636.Controls.Add(Me.Label9)
-        Me.grp133636.Controls.Add(Me.txtTau)
-        Me.grp133636.Controls.Add(Me.Label8)
-        Me.grp133636.Controls.Add(Me.Label7)
-        Me.grp133636.Controls.Add(Me.cboColore)
-        Me.grp133636.Controls.Add(Me.Label3)
-        Me.grp133636.Controls.Add(Me.cboTrasm13363)
-        Me.grp133636.Controls.Add(Me.grp133636Besterna)
-        Me.grp133636.Location = New System.Drawing.Point(15, 86)
-        Me.grp133636.Name = "grp133636"
-        Me.grp133636.Size = New System.Drawing.Size(456, 144)
-        Me.grp133636.TabIndex = 0
-        Me.grp133636.TabStop = False
-        Me.grp133636.Text = "Calcolo UNI EN 13363-1"
-        Me.grp133636.Visible = False
+        Me.grp13363.Controls.Add(Me.txtRho)
+        Me.grp13363.Controls.Add(Me.Label9)
+        Me.grp13363.Controls.Add(Me.txtTau)
+        Me.grp13363.Controls.Add(Me.Label8)
+        Me.grp13363.Controls.Add(Me.Label7)
+        Me.grp13363.Controls.Add(Me.cboColore)
+        Me.grp13363.Controls.Add(Me.Label3)
+        Me.grp13363.Controls.Add(Me.cboTrasm13363)
+        Me.grp13363.Controls.Add(Me.grp13363Besterna)
+        Me.grp13363.Location = New System.Drawing.Point(15, 86)
+        Me.grp13363.Name = "grp13363"
+        Me.grp13363.Size = New System.Drawing.Size(456, 144)
+        Me.grp13363.TabIndex = 0
+        Me.grp13363.TabStop = False
+        Me.grp13363.Text = "Calcolo UNI EN 13363-1"
+        Me.grp13363.Visible = False
         '
         'txtRho
         '
@@ -352,17 +352,17 @@ Partial Class FrmScherm
         Me.cboTrasm13363.Size = New System.Drawing.Size(70, 21)
         Me.cboTrasm13363.TabIndex = 8
         '
-        'grp133636Besterna
+        'grp13363Besterna
         '
-        Me.grp133636Besterna.Controls.Add(Me.rbtSchermIntegr)
-        Me.grp133636Besterna.Controls.Add(Me.rbtSchermEst)
-        Me.grp133636Besterna.Controls.Add(Me.rbtSchermInt)
-        Me.grp133636Besterna.Location = New System.Drawing.Point(14, 22)
-        Me.grp133636Besterna.Name = "grp133636Besterna"
-        Me.grp133636Besterna.Size = New System.Drawing.Size(147, 105)
-        Me.grp133636Besterna.TabIndex = 61
-        Me.grp133636Besterna.TabStop = False
-        Me.grp133636Besterna.Text = "Posizione"
+        Me.grp13363Besterna.Controls.Add(Me.rbtSchermIntegr)
+        Me.grp13363Besterna.Controls.Add(Me.rbtSchermEst)
+        Me.grp13363Besterna.Controls.Add(Me.rbtSchermInt)
+        Me.grp13363Besterna.Location = New System.Drawing.Point(14, 22)
+        Me.grp13363Besterna.Name = "grp13363Besterna"
+        Me.grp13363Besterna.Size = New System.Drawing.Size(147, 105)
+        Me.grp13363Besterna.TabIndex = 61
+        Me.grp13363Besterna.TabStop = False
+        Me.grp13363Besterna.Text = "Posizione"
         '
         'rbtSchermIntegr
         '
@@ -429,7 +429,7 @@ Partial Class FrmScherm
         Me.pnlScherm.Controls.Add(Me.lblGgln)
         Me.pnlScherm.Controls.Add(Me.Label32)
         Me.pnlScherm.Controls.Add(Me.grp11300)
-        Me.pnlScherm.Controls.Add(Me.grp133636)
+        Me.pnlScherm.Controls.Add(Me.grp13363)
         Me.pnlScherm.Location = New System.Drawing.Point(1, 195)
         Me.pnlScherm.Name = "pnlScherm"
         Me.pnlScherm.Size = New System.Drawing.Size(757, 380)
@@ -692,10 +692,10 @@ Partial Class FrmScherm
         Me.grp11300Besterna.PerformLayout()
         Me.GrpCalc.ResumeLayout(False)
         Me.GrpCalc.PerformLayout()
-        Me.grp133636.ResumeLayout(False)
-        Me.grp133636.PerformLayout()
-        Me.grp133636Besterna.ResumeLayout(False)
-        Me.grp133636Besterna.PerformLayout()
+        Me.grp13363.ResumeLayout(False)
+        Me.grp13363.PerformLayout()
+        Me.grp13363Besterna.ResumeLayout(False)
+        Me.grp13363Besterna.PerformLayout()
         Me.pnlScherm.ResumeLayout(False)
         Me.pnlScherm.PerformLayout()
         CType(Me.picScherm, System.ComponentModel.ISupportInitialize).EndInit()
@@ -722,7 +722,7 @@ Partial Class FrmScherm
     Friend WithEvents GrpCalc As GroupBox
     Friend WithEvents rbtTipoCalc1 As RadioButton
     Friend WithEvents rbtTipoCalc2 As RadioButton
-    Friend WithEvents grp133636 As GroupBox
+    Friend WithEvents grp13363 As GroupBox
     Friend WithEvents Label7 As Label
     Friend WithEvents cboColore As ComboBox
     Friend WithEvents Label3 As Label
@@ -751,7 +751,7 @@ Partial Class FrmScherm
     Friend WithEvents Label13 As Label
     Friend WithEvents lblFshut As Label
     Friend WithEvents grp11300Besterna As GroupBox
-    Friend WithEvents grp133636Besterna As GroupBox
+    Friend WithEvents grp13363Besterna As GroupBox
     Friend WithEvents Label17 As Label
     Friend WithEvents Label16 As Label
     Friend WithEvents Label15 As Label

@@ -19,7 +19,7 @@ Public Class FrmScherm
 
     End Sub
 
-    Private Sub FrmArchTrasp_Activated(sender As Object, e As EventArgs) Handles Me.Activated
+    Private Sub FrmScherm_Activated(sender As Object, e As EventArgs) Handles Me.Activated
         With finestra
             '-------------------------------------------------------------
             'CONTROLLI SULL'UTILIZZO DELLE SCHERMATURE METTERLI SE SI VUOLE
@@ -63,12 +63,12 @@ Public Class FrmScherm
     End Sub
 
     Private Sub Carica13363()
-        grp133636.Visible = True
+        grp13363.Visible = True
         With finestra.Scherm
-            grp133636Besterna.Controls.OfType(Of RadioButton)().ToList().ForEach(Sub(x) x.Checked = False)
+            grp13363Besterna.Controls.OfType(Of RadioButton)().ToList().ForEach(Sub(x) x.Checked = False)
             ' Position TabIndex equals Besterna: 0 interna, 1 esterna, 2 integrata. The same
             ' number indexes the images in imlScherm.
-            grp133636Besterna.Controls.OfType(Of RadioButton)().ToList().ForEach(Sub(x) x.Checked = (x.TabIndex = .Besterna))
+            grp13363Besterna.Controls.OfType(Of RadioButton)().ToList().ForEach(Sub(x) x.Checked = (x.TabIndex = .Besterna))
             ' Resetting to -1 makes the next assignment raise SelectedIndexChanged even when the
             ' index is unchanged.
             cboColore.SelectedIndex = -1
@@ -197,7 +197,7 @@ Public Class FrmScherm
                 ' Both groups sit at the same location, so only the one loaded by Carica13363 or
                 ' Carica11300 may stay visible.
                 grp11300.Visible = False
-                grp133636.Visible = False
+                grp13363.Visible = False
             End If
         End With
     End Sub

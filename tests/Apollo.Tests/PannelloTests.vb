@@ -43,9 +43,9 @@ Public Class PannelloTests
         Assert.Equal(1600 * 0.03 + 20 * 0.1 + 1.23 * 0.025, p.MassaSup, 6)
         ' User archive, through the program's own Salva, then opened as FrmApriPan does.
         p.Descr = "Prova " & Guid.NewGuid().ToString("N")
-        Dim x As AnitIO.Salva
-        p.Salva(AnitIO.connUte, x)
-        Assert.True(x > 0)
+        Dim esito As AnitIO.Salva
+        p.Salva(AnitIO.connUte, esito)
+        Assert.True(esito > 0)
         Dim cmd As New SQLite.SQLiteCommand("SELECT ID FROM pannelli WHERE descr=@d", AnitIO.connUte)
         cmd.Parameters.AddWithValue("@d", p.Descr)
         Dim q As New ClsPareteApollo
@@ -58,13 +58,13 @@ Public Class PannelloTests
         Using cnn As New SQLite.SQLiteConnection(AnitIO.StringaConn(TipoConn.SQLite, rotto, ""))
             cnn.Open()
             Dim testo As String = Nothing
-            x = AnitIO.Salva.Locale
-            Ambiente.ConDialogo(Sub() p.Salva(cnn, x), Sub(d)
+            esito = AnitIO.Salva.Locale
+            Ambiente.ConDialogo(Sub() p.Salva(cnn, esito), Sub(d)
                                                            testo = d.Text
                                                            d.Close()
                                                        End Sub)
             Assert.Equal("Salva", testo)
-            Assert.True(x <= 0)
+            Assert.True(esito <= 0)
         End Using
         File.Delete(rotto)
         ' Project file (the template through the OleDb stand-in), key = window ID.

@@ -112,7 +112,7 @@ Public Class PartiTests
             frm.finestra.Scherm.TipoCalc = 2
             frm.finestra.Scherm.Tipo = 7
             frm.finestra.Scherm.Rho = 0.25
-            Evento(frm, "FrmArchTrasp_Activated", frm, EventArgs.Empty)
+            Evento(frm, "FrmScherm_Activated", frm, EventArgs.Empty)
             Assert.Equal("Scuro", frm.cboColore.Text)
             Assert.Equal(7, frm.finestra.Scherm.Tipo)
             Assert.Equal(0.25, frm.finestra.Scherm.Rho)

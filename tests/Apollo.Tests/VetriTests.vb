@@ -89,7 +89,7 @@ Public Class VetriTests
     End Sub
 
     <Fact>
-    Public Sub AggiungeUnVetroUtenteEleggeLaVecchiaColonnaEps()
+    Public Sub AggiungeUnVetroUtenteELeggeLaVecchiaColonnaEps()
         Ambiente.Apri()
         If AnitIO.Prog Is Nothing Then AnitIO.Prog = New ClsProgApollo
         Dim nome = "Vetro di prova " & Guid.NewGuid().ToString("N")
